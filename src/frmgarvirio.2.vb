@@ -1,0 +1,42 @@
+Imports WMPLib
+Imports System.Text
+
+Partial Public Class frmgarvirio
+    Inherits System.Windows.Forms.Form
+    Implements IWMPCdrom
+
+    'Used with INI stuff
+    Private Declare Function GetPrivateProfileString Lib "kernel32.dll" (ByVal lpApplicationName As String, ByVal lpKeyName As String, ByVal lpDefault As String, ByVal lpReturnedString As StringBuilder, ByVal nSize As Integer, ByVal lpFileName As String) As Integer
+    Private Declare Function WritePrivateProfileString Lib "kernel32.dll" (ByVal lpApplicationName As String, ByVal lpKeyName As String, ByVal lpString As String, ByVal lpFileName As String) As Boolean
+
+    Dim _dragPending As Boolean = False
+    Public mySelectedNode As New TreeNode
+    Public TabTarget As New SizeF
+    ''' <summary>
+    ''' Holds 500 characters; nSize passed with it must not exceed that, and longer INI values come
+    ''' back truncated.
+    ''' </summary>
+    Private _iniBuffer As StringBuilder = New StringBuilder(500)
+
+    'Required by the Windows Form Designer
+
+    Public Sub New()
+        InitializeComponents()
+    End Sub
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            ' Components are touched only on an explicit Dispose, never from the finalizer.
+            If disposing AndAlso _components IsNot Nothing Then
+                _components.Dispose()
+            End If
+        Finally
+            ' Runs in Finally so the base form is still disposed even if disposing the components
+            ' throws.
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+End Class

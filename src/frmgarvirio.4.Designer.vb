@@ -1,0 +1,61 @@
+Partial Class frmgarvirio
+    Inherits System.Windows.Forms.Form
+    Implements WMPLib.IWMPCdrom
+
+    Friend WithEvents wavOptionRadio As System.Windows.Forms.RadioButton
+    Friend WithEvents lameOptionRadio As System.Windows.Forms.RadioButton
+    Friend WithEvents bitrateTrackBar As System.Windows.Forms.TrackBar
+    Friend WithEvents qualityTrackBar As System.Windows.Forms.TrackBar
+    Friend WithEvents vbrCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents ripProgressLabel As System.Windows.Forms.Label
+    Friend WithEvents overallProgressLabel As System.Windows.Forms.Label
+    Friend WithEvents burnTreeView As System.Windows.Forms.TreeView
+    Friend WithEvents burnProgressBar As System.Windows.Forms.ProgressBar
+    Friend WithEvents spaceRequiredLabel As System.Windows.Forms.Label
+    Friend WithEvents blankSizeLabel As System.Windows.Forms.Label
+    Friend WithEvents driveTimeLabel As System.Windows.Forms.Label
+    Friend WithEvents burnListView As System.Windows.Forms.ListView
+    Public WithEvents ColumnHeader1 As System.Windows.Forms.ColumnHeader
+    Public WithEvents ColumnHeader2 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents burnColumn3 As System.Windows.Forms.ColumnHeader
+    Public WithEvents ColumnHeader4 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents cdRomNameLabel As System.Windows.Forms.Label
+    Friend WithEvents cdVolumeTextBox As System.Windows.Forms.TextBox
+    Public WithEvents cmdmlists As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents burnTypeGroupBox As System.Windows.Forms.GroupBox
+    Friend WithEvents audioRadio As System.Windows.Forms.RadioButton
+    Friend WithEvents dataRadio As System.Windows.Forms.RadioButton
+    Friend WithEvents burnTimer As System.Windows.Forms.Timer
+    Friend WithEvents splitContainer3 As System.Windows.Forms.SplitContainer
+    Friend WithEvents webTreeView As System.Windows.Forms.TreeView
+    Friend WithEvents toolStripMenuItem10 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents totalSpaceLabel As System.Windows.Forms.Label
+    Friend WithEvents freeSpaceLabel As System.Windows.Forms.Label
+    Friend WithEvents webGoForwardMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents webSearchTextBox As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents webRefreshMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents webStopMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents filesBurnPercentageLabel As System.Windows.Forms.Label
+    Friend WithEvents discSpaceWarningLabel As System.Windows.Forms.Label
+    Friend WithEvents filesBurnProgressBar As System.Windows.Forms.ProgressBar
+    Friend WithEvents styleColumn As System.Windows.Forms.ColumnHeader
+    Friend WithEvents webGoMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents webContextMenu As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents addCurrentWebPageMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents createNewMainEntryMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents deleteMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mainEntryAllMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents webPageMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents openCurrentTabMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents openNewTabMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents toolStripSeparator10 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents toolStripSeparator11 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ieFavsMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents webBrowserContextMenu As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents openInNewTabMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents addToFavsMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents printMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents printPreviewMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents saveAsMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents copyMenuItem As System.Windows.Forms.ToolStripMenuItem
+End Class
