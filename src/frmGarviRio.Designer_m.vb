@@ -2,16 +2,16 @@ Partial Class frmgarvirio
     Inherits System.Windows.Forms.Form
     Implements WMPLib.IWMPCdrom
 
-    Private Sub AddFilesClick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub AddFilesClick(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripButtonTwo.Click
         ' Multiselect must be set before the dialog opens for FileNames to hold more than one
         ' path. The dialog result is not checked here.
         SetOpenFileDialog.Multiselect = True
         SetOpenFileDialog.ShowDialog()
     End Sub
 
-    Private Sub ShowAboutDialogClick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ShowAboutDialogClick(ByVal sender As Object, ByVal e As EventArgs) Handles MenuItemNineteen.Click
         ' Opens the about form modally, so the player form waits until it closes.
-        AppServices.Forms.AboutForm.ShowDialog()
+        My.Forms.AboutForm.ShowDialog()
     End Sub
 
     Private Sub BurnErrorHandler(ByVal sender As Object, ByVal e As AxWMPLib._WMPOCXEvents_CdromBurnErrorEvent) Handles AxWindowsMediaPlayer1.CdromBurnError
@@ -29,62 +29,62 @@ Partial Class frmgarvirio
                     ' burnProgress is a 0 to 100 percentage. Only the exact value 100 closes the
                     ' burn here; a burn that stops at 98 or 99 is closed in the Stopped branch
                     ' instead.
-                    burnProgressBar.Value = burn.burnProgress
+                    ProgressBarB.Value = burn.burnProgress
                     ' Passed False while a burn or erase runs and True once it ends. The True call
                     ' must follow the False call here, or a finished burn leaves the controls in
                     ' the running state.
                     refreshcontrols(False)
-                    If burnProgressBar.Value = 100 Then
-                        burnProgressBar.Stop()
+                    If ProgressBarB.Value = 100 Then
+                        RefreshTimer.Stop()
                         refreshcontrols(True)
-                        burnSelectedButton.BackColor = Control.DefaultBackColor
+                        FullscreenButton.BackColor = Control.DefaultBackColor
                     End If
-                    burnStatusLabel.Text = ResourceStrings2.GetString(1477241004) & burn.burnProgress.ToString() & ResourceStrings2.GetString(1477241014)
+                    StatusToolStripLabel.Text = ResourceStrings2.GetString(1477241004) & burn.burnProgress.ToString() & ResourceStrings2.GetString(1477241014)
                 Case WMPLib.WMPBurnState.wmpbsBusy
-                    burnStatusLabel.Text = ResourceStrings2.GetString(1477241039)
+                    StatusToolStripLabel.Text = ResourceStrings2.GetString(1477241039)
                 Case WMPLib.WMPBurnState.wmpbsDownloading
-                    burnStatusLabel.Text = ResourceStrings2.GetString(1477241041)
+                    StatusToolStripLabel.Text = ResourceStrings2.GetString(1477241041)
                 Case WMPLib.WMPBurnState.wmpbsErasing
-                    burnStatusLabel.Text = ResourceStrings2.GetString(1477241074)
+                    StatusToolStripLabel.Text = ResourceStrings2.GetString(1477241074)
                     ' Set so the next Stopped state counts as the end of an erase, not of a burn.
                     ' It is cleared again in that branch.
                     AppSettings.IsErasing = True
                     refreshcontrols(False)
                     ' A fixed value, because this branch reads no progress from the burn object.
-                    burnProgressBar.Value = 45
+                    ProgressBarB.Value = 45
                 Case WMPLib.WMPBurnState.wmpbsPreparingToBurn
-                    burnStatusLabel.Text = ResourceStrings2.GetString(1477241111)
+                    StatusToolStripLabel.Text = ResourceStrings2.GetString(1477241111)
                 Case WMPLib.WMPBurnState.wmpbsReady
-                    burnStatusLabel.Text = ResourceStrings2.GetString(1477241166)
+                    StatusToolStripLabel.Text = ResourceStrings2.GetString(1477241166)
                 Case WMPLib.WMPBurnState.wmpbsRefreshStatusPending
-                    burnStatusLabel.Text = ResourceStrings2.GetString(1477241169)
+                    StatusToolStripLabel.Text = ResourceStrings2.GetString(1477241169)
                 Case WMPLib.WMPBurnState.wmpbsStopped
                     If AppSettings.IsErasing Then
                         AppSettings.IsErasing = False
-                        burnStatusLabel.Text = ResourceStrings2.GetString(1477241206)
+                        StatusToolStripLabel.Text = ResourceStrings2.GetString(1477241206)
                         refreshcontrols(True)
-                        burnProgressBar.Value = 100
+                        ProgressBarB.Value = 100
                     Else
-                        burnProgressBar.Stop()
+                        RefreshTimer.Stop()
                         ' A stop counts as a finished burn only above 97. For example, 98 shows
                         ' the completion text and restores the controls, while 60 only resets the
                         ' button colour.
-                        If burnProgressBar.Value > 97 Then
-                            burnProgressBar.Stop()
+                        If ProgressBarB.Value > 97 Then
+                            RefreshTimer.Stop()
                             refreshcontrols(True)
-                            burnStatusLabel.Text = ResourceStrings2.GetString(1477241258)
-                            burnSelectedButton.BackColor = Control.DefaultBackColor
+                            StatusToolStripLabel.Text = ResourceStrings2.GetString(1477241258)
+                            FullscreenButton.BackColor = Control.DefaultBackColor
                         End If
                         ' The burn button colour is reset on every stop that is not an erase,
                         ' whether or not the burn finished.
-                        burnSelectedButton.BackColor = Control.DefaultBackColor
+                        FullscreenButton.BackColor = Control.DefaultBackColor
                     End If
                 Case WMPLib.WMPBurnState.wmpbsWaitingForDisc
-                    burnStatusLabel.Text = ResourceStrings2.GetString(1477241315)
+                    StatusToolStripLabel.Text = ResourceStrings2.GetString(1477241315)
             End Select
             ' Runs after every state, including states not listed, so LabelC always shows the last
-            ' text set on burnStatusLabel.
-            LabelC.Text = burnStatusLabel.Text
+            ' text set on StatusToolStripLabel.
+            LabelC.Text = StatusToolStripLabel.Text
             burn = Nothing
         Catch ex As Exception
             ' Errors are shown to the user rather than rethrown, because this code runs from a
@@ -113,7 +113,7 @@ Partial Class frmgarvirio
         End Try
     End Sub
 
-    Private Sub RewindClick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub RewindClick(ByVal sender As Object, ByVal e As EventArgs) Handles MenuItemV.Click
         Try
             ' The member names come from resource strings and are resolved at run time. A wrong
             ' name only fails here and is caught below.
@@ -141,13 +141,11 @@ Partial Class frmgarvirio
         End Get
     End Property
 
-    Private Sub PlaylistOpeningHandler(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub PlaylistOpeningHandler(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles SetOpenFileDialog.FileOk
         Try
-            ' If no file was chosen, FileNames is empty and nothing is added. Paths are added as
-            ' they are, with no duplicate check, so opening the same file twice lists it twice.
-            For Each fileName As String In SetOpenFileDialog.FileNames
-                SetMusicList.Items.Add(fileName)
-            Next
+            ' If no file was chosen, FileNames is empty and nothing is added. Each media file gets a
+            ' row with no duplicate check, so opening the same file twice lists it twice.
+            opensubfolders(New ArrayList(SetOpenFileDialog.FileNames))
         Catch ex As Exception
             AppSettings.ShowError(ex.Message.ToString(), ResourceStrings2.GetString(1477241510))
         End Try

@@ -6,30 +6,20 @@ Partial Public Class frmgarvirio
     Inherits System.Windows.Forms.Form
     Implements WMPLib.IWMPCdrom
 
-    ''' <summary>
-    ''' With SetLastError, the Win32 error can be read through Marshal.GetLastWin32Error. nSize
-    ''' must not exceed the StringBuilder's capacity.
-    ''' </summary>
-    <DllImport("kernel32.dll", EntryPoint:="GetPrivateProfileString", SetLastError:=True)>
-    Private Shared Function GetPrivateProfileString(ByVal lpApplicationName As String, ByVal lpKeyName As String, ByVal lpDefault As String, ByVal lpReturnedString As StringBuilder, ByVal nSize As Integer, ByVal lpFileName As String) As Integer
-    End Function
 
-    <DllImport("kernel32.dll", EntryPoint:="WritePrivateProfileString", SetLastError:=True)>
-    Private Shared Function WritePrivateProfileString(ByVal lpApplicationName As String, ByVal lpKeyName As String, ByVal lpString As String, ByVal lpFileName As String) As Boolean
-    End Function
 
     ''' <summary>
     ''' The same rules as in refreshscreen apply: "Empty" means no disc, and an empty volume
     ''' text makes Remove throw.
     ''' </summary>
-    Private Sub OnPathSegmentEightSelected(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnPathSegmentEightSelected(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripLabelD.Click
         Dim arrlistnames As New ArrayList
         If VolumeComboBox.Text.Contains("Empty") <> True Then
             arrlistnames = getriparrayforcurrentcd(8, VolumeComboBox.Text.Remove(VolumeComboBox.Text.Length - 1, 1))
         End If
     End Sub
 
-    Private Sub OnPathSegmentZeroSelected(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnPathSegmentZeroSelected(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VolumeComboBox.DropDownClosed
         Dim arrlistnames As New ArrayList
         If VolumeComboBox.Text.Contains("Empty") <> True Then
             arrlistnames = getriparrayforcurrentcd(0, VolumeComboBox.Text.Remove(VolumeComboBox.Text.Length - 1, 1))
@@ -39,17 +29,17 @@ Partial Public Class frmgarvirio
     Private Sub OnNoOpClicked(ByVal sender As System.Object, ByVal e As System.EventArgs)
     End Sub
 
-    Private Sub OnRefreshRequested(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnRefreshRequested(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonTwentyFive.Click, VolumeComboBox.SelectedIndexChanged
         refreshscreen()
     End Sub
 
     Sub refreshcontrols(ByVal bvalue As Boolean)
-        Me.btngofoward.Enabled = bvalue
+        Me.ToolStripButtonTwentyFive.Enabled = bvalue
         Me.EjectButton.Enabled = bvalue
         Me.SeekForwardButton.Enabled = bvalue
         Me.DeviceComboBox.Enabled = bvalue
         Me.VolumeComboBox.Enabled = bvalue
-        Me.stsstripbtnpstripbtnplayorpause.Enabled = bvalue
+        Me.ToolStripButtonTwentyThree.Enabled = bvalue
         Me.PauseButton.Enabled = bvalue
         Me.StopButton.Enabled = bvalue
         Me.OpenFileButton.Enabled = bvalue
@@ -73,8 +63,8 @@ Partial Public Class frmgarvirio
                 arrlistnames = getriparrayforcurrentcd(1, VolumeComboBox.Text.Remove(VolumeComboBox.Text.Length - 1, 1))
                 Me.LabelE.Text = "Folder name: " & arrlistnames(0).ToString
                 Me.LabelD.Text = "Total: " & arrlistnames(1).ToString
-                Me.lblhourlistenedto.Text = "(Listened to: " & arrlistnames(2).ToString
-                Me.lblamtburned.Text = "Burned: " & arrlistnames(3).ToString
+                Me.LabelH.Text = "(Listened to: " & arrlistnames(2).ToString
+                Me.LabelG.Text = "Burned: " & arrlistnames(3).ToString
                 ' CLng throws on an empty string, so the listened value is parsed only when
                 ' present. Otherwise g_Longhourlisteneddif keeps its previous value.
                 If arrlistnames(2) <> String.Empty Then
@@ -85,13 +75,13 @@ Partial Public Class frmgarvirio
             Else
                 Me.LabelE.Text = "Folder name: -- -- --"
                 Me.LabelD.Text = "Total: -- -- --"
-                Me.lblhourlistenedto.Text = "(Listened to: --:--:--"
-                Me.lblamtburned.Text = "Burned: --:--:--)"
+                Me.LabelH.Text = "(Listened to: --:--:--"
+                Me.LabelG.Text = "Burned: --:--:--)"
                 g_Longhourlisteneddif = 0
             End If
             ' Both bars are reset whether or not a disc is present.
             Me.ProgressBarB.Value = 0
-            Me.pgbarplaylist.Value = 0
+            Me.ProgressBarC.Value = 0
         Catch ex As Exception
             logerror(ex.Message.ToString, "Refresh Screen")
         End Try
@@ -102,7 +92,7 @@ Partial Public Class frmgarvirio
     ''' for the same selection. Nothing is raised when the old index is already 0. It throws if
     ''' the list has no items.
     ''' </summary>
-    Private Sub OnComboSelectionReapplied(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnComboSelectionReapplied(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PositionLabel.Click
         Dim intcount As Integer = 0
         intcount = Me.DeviceComboBox.SelectedIndex
         Me.DeviceComboBox.SelectedIndex = 0
@@ -137,8 +127,8 @@ Partial Public Class frmgarvirio
     End Sub
 
 
-    Private Sub OnShowOptionsClicked(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        My.Forms.frmaddPlaylist.ShowDialog()
+    Private Sub OnShowOptionsClicked(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetUpdateMenuItem.Click, OptionsMenuItem.Click
+        My.Forms.frmplaylistname.ShowDialog()
     End Sub
 
 
@@ -151,7 +141,7 @@ Partial Public Class frmgarvirio
     End Sub
 
 
-    Private Sub OnCollectSelectedFilesClicked(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnCollectSelectedFilesClicked(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonTwentyThree.Click, FileMenuItem.Click
         Dim nametoaddtoarray As New TreeNode
         Dim tstring As String = String.Empty
         Dim arrlistnames As New ArrayList
@@ -162,8 +152,8 @@ Partial Public Class frmgarvirio
             Cursor.Current = Cursors.WaitCursor
             ' Node Name holds the path. A node that is neither a file nor a folder is treated
             ' as a grouping node, and its children are checked by Text instead.
-            If IsNothing(Me.tvsourcemp3.SelectedNode) = False Then
-                strsringfordfiltering = Me.tvsourcemp3.SelectedNode.Name
+            If IsNothing(Me.FolderTree.SelectedNode) = False Then
+                strsringfordfiltering = Me.FolderTree.SelectedNode.Name
                 'either a file or folder
                 If Directory.Exists(strsringfordfiltering) = True Then
                     getfileslist(strsringfordfiltering, False)
@@ -173,7 +163,7 @@ Partial Public Class frmgarvirio
                     Else
                         ' Only direct children are examined. Folders among them are walked
                         ' recursively.
-                        For Each folderenu In Me.tvsourcemp3.SelectedNode.Nodes
+                        For Each folderenu In Me.FolderTree.SelectedNode.Nodes
                             If File.Exists(folderenu.Text) = True Then
                                 g_Strtreeviewstartstruct.Add(folderenu.Text)
                             Else
@@ -202,7 +192,7 @@ Partial Public Class frmgarvirio
     End Sub
 
 
-    Private Sub OnShowBurnSizeClicked(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnShowBurnSizeClicked(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StopButton.Click, MenuItemTwentySix.Click
         Dim arrlistnames As New ArrayList
         Dim strsringfordfiltering As String
         Dim objleiistsize As System.IO.FileInfo
@@ -213,9 +203,9 @@ Partial Public Class frmgarvirio
             g_Longstreeviewtottl = 0
             g_Strtreeviewstartstruct.Clear()
             Cursor.Current = Cursors.WaitCursor
-            If IsNothing(Me.tvsourcemp3.SelectedNode) = False Then
+            If IsNothing(Me.FolderTree.SelectedNode) = False Then
                 lngsizeoffiles = 0
-                strsringfordfiltering = Me.tvsourcemp3.SelectedNode.Name
+                strsringfordfiltering = Me.FolderTree.SelectedNode.Name
                 'either a file or folder
                 If Directory.Exists(strsringfordfiltering) = True Then
                     getfileslist(strsringfordfiltering, False)
@@ -277,10 +267,10 @@ Partial Public Class frmgarvirio
         End Try
     End Sub
 
-    Private Sub OnAddSubNodeClicked(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnAddSubNodeClicked(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PlaylistMenuItem.Click
         Try
             If IsNothing(Me.SetNetworkTree.SelectedNode) = False Then
-                If Me.SetNetworkTree.SelectedNode.Level < 1 And Me.SetNetworkTree.SelectedNode.Parent.Text <> "Files/Folders to burn to CD" = True Then
+                If Me.SetNetworkTree.SelectedNode.Level < 1 And Me.SetNetworkTree.SelectedNode.Text <> "Files/Folders to burn to CD" = True Then
                     Me.SetNetworkTree.SelectedNode.Nodes.Add("Empty Folder")
                 Else
                     MsgBox("You can not add a folder to a file/cannot add folder to this node ", MsgBoxStyle.Information, "Add/remove methods")
@@ -294,7 +284,7 @@ Partial Public Class frmgarvirio
 
     End Sub
 
-    Private Sub OnAddRootNodeClicked(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnAddRootNodeClicked(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItemG2.Click
         Try
             If IsNothing(Me.WebViewTree.SelectedNode) = False Then
                 ' Only root-level nodes take children, and "Empty Folder" is a placeholder
@@ -311,12 +301,12 @@ Partial Public Class frmgarvirio
         End Try
     End Sub
 
-    Private Sub OnResetPathClicked(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnResetPathClicked(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItemA.Click
         Me.SearchTextBox.Text = g_Strdefaultpath
         Me.ExecuteBrowserCommand(0)
     End Sub
 
-    Private Sub OnLateBoundSelectionChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnLateBoundSelectionChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetNetworkTree.AfterSelect
         Dim strstringname, strstringfordfiltering As String
         Dim uriaddress As Uri
         Dim nametoaddtoarray As New TreeView
@@ -336,9 +326,9 @@ Partial Public Class frmgarvirio
         End Try
     End Sub
 
-    Private Sub OnShowHiddenControls(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnShowHiddenControls(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItemSixteen.Click
         Me.SeparatorOne.Visible = True
-        Me.tsbshowhidden.Visible = True
+        Me.AboutButton.Visible = True
         Me.PauseButton.Visible = True
     End Sub
 

@@ -6,8 +6,6 @@ Partial Public Class frmgarvirio
     Implements IWMPCdrom
 
     'Used with INI stuff
-    Private Declare Function GetPrivateProfileString Lib "kernel32.dll" (ByVal lpApplicationName As String, ByVal lpKeyName As String, ByVal lpDefault As String, ByVal lpReturnedString As StringBuilder, ByVal nSize As Integer, ByVal lpFileName As String) As Integer
-    Private Declare Function WritePrivateProfileString Lib "kernel32.dll" (ByVal lpApplicationName As String, ByVal lpKeyName As String, ByVal lpString As String, ByVal lpFileName As String) As Boolean
 
     Dim _dragPending As Boolean = False
     Public mySelectedNode As New TreeNode

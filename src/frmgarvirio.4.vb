@@ -8,16 +8,8 @@ Partial Public Class frmgarvirio
     Implements WMPLib.IWMPCdrom
 
 
-    <DllImport("kernel32.dll", EntryPoint:="GetPrivateProfileString", SetLastError:=True)> _
-      Private Shared Function GetPrivateProfileString(ByVal Section As String, ByVal Key As String, ByVal DefaultValue As String, ByVal StrBuffer As System.Text.StringBuilder, ByVal BufferLength As Integer, ByVal Filename As String) As Integer
-
-    End Function
 
 
-    <DllImport("kernel32.dll", EntryPoint:="WritePrivateProfileString", SetLastError:=True)> _
-    Private Shared Function WritePrivateProfileString(ByVal Section As String, ByVal Key As String, ByVal Value As String, ByVal FileName As String) As Boolean
-
-    End Function
 
 
     Private Sub OnUnusedFormEvent(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -25,7 +17,7 @@ Partial Public Class frmgarvirio
 
     End Sub
 
-    Private Sub UpdateDropEffectForFiles(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs)
+    Private Sub UpdateDropEffectForFiles(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles SetMusicList.DragEnter
         Try
 
             ' FileDrop allows every effect and a dragged TreeNode only Copy. Anything else gets
@@ -48,12 +40,12 @@ Partial Public Class frmgarvirio
     End Sub
 
 
-    Sub treenetwork_ItemDrag(ByVal sender As Object, ByVal e As System.Windows.Forms.ItemDragEventArgs)
+    Sub treenetwork_ItemDrag(ByVal sender As Object, ByVal e As System.Windows.Forms.ItemDragEventArgs) Handles SetNetworkTree.ItemDrag
         SetNetworkTree.DoDragDrop(e.Item, DragDropEffects.Move)
     End Sub
 
 
-    Private Sub ValidateNodeLabelEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.NodeLabelEditEventArgs)
+    Private Sub ValidateNodeLabelEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.NodeLabelEditEventArgs) Handles WebViewTree.AfterLabelEdit
 
 
         Try
@@ -83,17 +75,17 @@ Partial Public Class frmgarvirio
     End Sub
 
 
-    Private Sub NavigateToNodeUrl(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs)
+    Private Sub NavigateToNodeUrl(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles WebViewTree.AfterSelect
         Dim tap As TreeNode
         Dim treeview_Control As New TreeView
         tap = e.Node
-        Dim Url As Object = sender.Url.ToString
+        Dim Url As Object = e.Node.Text
         Dim treeViewName As String = treeview_Control.Name
         Dim uriStuff As Uri = Nothing
         Try
 
 
-            If Not IsNothing(sender.Url) Then
+            If Not IsNothing(Url) Then
                 If Uri.TryCreate(Url, UriKind.RelativeOrAbsolute, uriStuff) Then
                     SetWebBrowser.Navigate(uriStuff)
                 End If
@@ -108,12 +100,12 @@ Partial Public Class frmgarvirio
     End Sub
 
 
-    Sub Treewebview_ItemDrag(ByVal sender As Object, ByVal e As System.Windows.Forms.ItemDragEventArgs)
+    Sub Treewebview_ItemDrag(ByVal sender As Object, ByVal e As System.Windows.Forms.ItemDragEventArgs) Handles WebViewTree.ItemDrag
         SetNetworkTree.DoDragDrop(e.Item, DragDropEffects.Move)
     End Sub
 
 
-    Sub Treewebview_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs)
+    Sub Treewebview_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles WebViewTree.DragEnter
 
         Try
             ' Text is copied; everything else, files included, is shown as Move.
@@ -127,12 +119,12 @@ Partial Public Class frmgarvirio
 
         End Try
     End Sub
-    Sub treenetwork_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs)
+    Sub treenetwork_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles SetNetworkTree.DragEnter
         ' Every drag over the network tree shows Move, whatever the data.
         e.Effect = DragDropEffects.Move
     End Sub
 
-    Sub Treewebview_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs)
+    Sub Treewebview_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles WebViewTree.DragDrop
 
         Dim errArray As New ArrayList
         Dim flagArray As New ArrayList
@@ -210,7 +202,7 @@ Partial Public Class frmgarvirio
     '           files and the media files of the folders and their
     '           subfolders to the node under the mouse.
     '=============================================================================================
-    Sub treenetwork_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs)
+    Sub treenetwork_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles SetNetworkTree.DragDrop
 
         Dim filterdArray As New ArrayList
         Dim errArray As New ArrayList
@@ -313,13 +305,12 @@ End Sub
     'write name to node  and add child node [root triangle appears]
     '=============================================================================================
 
-    Sub PopulateDirectoryNode(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs)
+    Sub PopulateDirectoryNode(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles SetNetworkTree.AfterSelect
 
 
         Dim tap As TreeNode
         Dim treeview_Control As New TreeView
         tap = e.Node
-        Dim Url As Object = sender.Url.ToString
         Dim treeViewName As String = treeview_Control.Name
         Dim validdirectory As Boolean = False
         Dim filterdArray As New ArrayList
@@ -374,7 +365,7 @@ End Sub
                             If grandChildNodes.Length = 0 Then
                                 Dim newNode As TreeNode
 
-                                allDirectory = directoryName.Split("\")
+                                allDirectory = directoryName.Split("\"c, "/"c)
                                 If allDirectory.Count > 0 Then
 
                                     directName = allDirectory(allDirectory.Count - 1)
@@ -422,7 +413,7 @@ End Sub
 
                         For Each FilesName As String In System.IO.Directory.GetFiles(directoryLast)
 
-                            allFiles = FilesName.Split("\")
+                            allFiles = FilesName.Split("\"c, "/"c)
                             If allFiles.Count > 0 Then
 
                                 eachFilesLast = allFiles(allFiles.Count - 1)
@@ -524,7 +515,7 @@ End Sub
     'Does:      when the node is not selected, add its subfolders
     '           and its files of a known extension as child nodes
     '=============================================================================================
-    Private Sub LoadDirectoryChildren(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewCancelEventArgs)
+    Private Sub LoadDirectoryChildren(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewCancelEventArgs) Handles SetNetworkTree.BeforeExpand
         Dim grandChildNodes() As TreeNode
         Dim directSplit() As String
         Dim direct As String = Nothing
@@ -555,7 +546,7 @@ End Sub
                             grandChildNodes = e.Node.Nodes.Find(directoryName, False)
                             If grandChildNodes.Length = 0 Then
                                 Dim newNode As TreeNode
-                                directSplit = directoryName.Split("\")
+                                directSplit = directoryName.Split("\"c, "/"c)
                                 If directSplit.Count > 0 Then
                                     directName = directSplit(directSplit.Count - 1)
                                     ' direct is reused here for each subfolder path, which is why
@@ -598,7 +589,7 @@ End Sub
                         direct = direct.Replace("root", String.Empty)
 
                         For Each FilesName As String In System.IO.Directory.GetFiles(direct)
-                            directSplit = FilesName.Split("\")
+                            directSplit = FilesName.Split("\"c, "/"c)
                             If directSplit.Count > 0 Then
 
                                 directName = directSplit(directSplit.Count - 1)
@@ -608,7 +599,7 @@ End Sub
                                 direct = FilesName
                             End If
 
-                            lastBackSlash = directName.LastIndexOf("")
+                            lastBackSlash = directName.LastIndexOf(".")
                             lastSubstring = directName.Substring(lastBackSlash + 1, directName.Length - (lastBackSlash + 1))
 
 
@@ -655,7 +646,7 @@ End Sub
 
 
     'in Treenetwork, Node.checked if the parent node is set, its child node  touched checked propertied was changed.
-    Private Sub CheckChildNodes(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs)
+    Private Sub CheckChildNodes(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles SetNetworkTree.AfterCheck
         Dim childnode As TreeNode
 
         ' Each assignment raises the tree's check events for that child. Only children already
@@ -695,7 +686,7 @@ End Sub
 
         ' Rip is checked before burn. When both prompts appear, the burn answer is set last and
         ' decides e.Cancel.
-        If cdromR.ripState = WMPLib.WMPRipState.wmprsRipping Then
+        If Not IsNothing(cdromR) AndAlso cdromR.ripState = WMPLib.WMPRipState.wmprsRipping Then
 
             result = MsgBox("Ripping is in process. Do you want to stop it?", MsgBoxStyle.YesNo)
 
@@ -742,14 +733,14 @@ End Sub
 
         SetMusicList.View = View.Details
         TrackList.View = View.Details
-        TreeCDROMDrive.View = View.Details
+        FileList.View = View.Details
 
     End Sub
 
-    Private Sub ShowPlayerControls(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub ShowPlayerControls(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles SetMusicList.MouseDown
 
         SetOptionsMenuItem.Visible = True
-        mnuExit.Visible = True
+        SetExitMenuItem.Visible = True
         MenuItemR.Visible = True
 
     End Sub
@@ -760,7 +751,7 @@ End Sub
     End Sub
 
 
-    Private Sub UpdateDropEffectAll(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs)
+    Private Sub UpdateDropEffectAll(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles AxWindowsMediaPlayer1.DragEnter
         Try
             ' Here a dragged TreeNode gets every effect, unlike the tree handler, which allows
             ' only Copy.

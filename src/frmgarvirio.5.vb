@@ -5,22 +5,13 @@ Partial Public Class frmgarvirio
     Inherits System.Windows.Forms.Form
     Implements WMPLib.IWMPCdrom
 
-    ''' <summary>
-    ''' SetLastError lets Marshal.GetLastWin32Error report the failure cause after these calls.
-    ''' </summary>
-    <DllImport("kernel32.dll", EntryPoint:="GetPrivateProfileString", SetLastError:=True)>
-    Private Shared Function GetPrivateProfileString(ByVal lpAppName As String, ByVal lpKeyName As String, ByVal lpDefault As String, ByVal lpReturnedString As StringBuilder, ByVal nSize As Integer, ByVal lpFileName As String) As Integer
-    End Function
 
-    <DllImport("kernel32.dll", EntryPoint:="WritePrivateProfileString", SetLastError:=True)>
-    Private Shared Function WritePrivateProfileString(ByVal lpAppName As String, ByVal lpKeyName As String, ByVal lpString As String, ByVal lpFileName As String) As Boolean
-    End Function
 
     ''' <summary>
     ''' Collects dropped paths into OpensubFoldersloaded and opens them in one batch. Tree nodes
     ''' carry the full path in Name; Explorer drops carry a String array of paths.
     ''' </summary>
-    Private Sub HandleDragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs)
+    Private Sub HandleDragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles SetMusicList.DragDrop, AxWindowsMediaPlayer1.DragDrop
         Dim _folderorfilename As New ArrayList
 
         Dim _FolderOrFileInTree As System.Windows.Forms.TreeNode
@@ -83,7 +74,7 @@ Partial Public Class frmgarvirio
             writelog(ex.Message.ToString, "form1_dragdrop()")
         End Try
     End Sub
-    Public Sub lstmusicplay_ItemDrag(ByVal sender As Object, ByVal e As System.Windows.Forms.ItemDragEventArgs)
+    Public Sub lstmusicplay_ItemDrag(ByVal sender As Object, ByVal e As System.Windows.Forms.ItemDragEventArgs) Handles SetMusicList.ItemDrag
         ' DoDragDrop blocks until the drop finishes, so the lines after it run only once the drag
         ' has ended.
         Me.DoDragDrop(e.Item, DragDropEffects.Move)
@@ -91,7 +82,7 @@ Partial Public Class frmgarvirio
         _query = _query + e.Item.SubItems.ToString
     End Sub
 
-    Private Sub PlaySelected(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub PlaySelected(ByVal sender As Object, ByVal e As System.EventArgs) Handles SetMusicList.DoubleClick, MenuItemTwentyFive.Click
 
         Dim _list As Integer
         Dim _songname As String = String.Empty
@@ -116,7 +107,7 @@ Partial Public Class frmgarvirio
         End Try
     End Sub
 
-    Private Sub SavePlaylist(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub SavePlaylist(ByVal sender As Object, ByVal e As System.EventArgs) Handles SetRegisterMenuItem.Click, RecentMenuItem.Click
         Dim _files As New ArrayList
         Dim _lvi As ListViewItem
         Dim _tempstring As String = String.Empty
@@ -134,7 +125,7 @@ Partial Public Class frmgarvirio
         End Try
     End Sub
 
-    Private Sub SaveSelectedItems(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub SaveSelectedItems(ByVal sender As Object, ByVal e As System.EventArgs) Handles SetDonateMenuItem.Click
         Dim _list As Integer
         Dim _songname As String = String.Empty
         Dim _songpath As String = String.Empty
@@ -153,7 +144,7 @@ Partial Public Class frmgarvirio
             writelog(ex.Message.ToString, "mnuselect_click()")
         End Try
     End Sub
-    Private Sub SortByColumn(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs)
+    Private Sub SortByColumn(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles SetMusicList.ColumnClick
         Try
             ' Any column click just flips between ascending and descending; e.Column is not read.
             If SetMusicList.Sorting = Windows.Forms.SortOrder.Ascending Then
@@ -184,7 +175,7 @@ Partial Public Class frmgarvirio
     End Sub
 
     'this is add to lists menustrip
-    Private Sub BuildListMenu(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub BuildListMenu(ByVal sender As Object, ByVal e As System.EventArgs) Handles SetListContextMenu.Opening
         Dim mmenuitem2 As New ToolStripMenuItem()
         Dim _playlists As String
         Dim _counter As Integer
@@ -194,13 +185,13 @@ Partial Public Class frmgarvirio
             ' Clearing first keeps reopened menus from piling up duplicates. It also makes
             ' _counter equal the index of the item just added, which is the one that gets the
             ' Click handler.
-            mnusaveplaylist.DropDownItems.Clear()
+            SetRemoveMenuItem.DropDownItems.Clear()
             For Each _playlists In playlists
-                mnusaveplaylist.DropDownItems.Add(_playlists)
+                SetRemoveMenuItem.DropDownItems.Add(_playlists)
 
                 ' sender.ToString in mylist_Click returns this item's text, which is the playlist
                 ' name.
-                AddHandler mnusaveplaylist.DropDownItems(_counter).Click, AddressOf mylist_Click
+                AddHandler SetRemoveMenuItem.DropDownItems(_counter).Click, AddressOf mylist_Click
                 _counter += 1
             Next
         Catch ex As Exception
@@ -223,7 +214,7 @@ Partial Public Class frmgarvirio
 
     End Sub
 
-    Private Sub BuildAddMenu(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub BuildAddMenu(ByVal sender As Object, ByVal e As System.EventArgs) Handles SetListContextMenu.Opening
         Dim mmenuitem2 As New ToolStripMenuItem()
         Dim _playlists As String
         Dim _counter As Integer
@@ -270,16 +261,16 @@ Partial Public Class frmgarvirio
         End Try
     End Sub
 
-    Private Sub ShowOptionsDialog(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ShowOptionsDialog(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItemU.Click, MenuItemThirteen.Click
         Try
-            frmlists.ShowDialog()
+            frminfo.ShowDialog()
 
         Catch ex As Exception
             writelog(ex.Message.ToString, "efforganize_click()")
         End Try
     End Sub
 
-    Private Sub RemoveSelectedItems(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub RemoveSelectedItems(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItemR.Click
         Dim strAudio As New ArrayList
         Dim intMusic As Integer
         Dim strMusicName As String = String.Empty
@@ -305,7 +296,7 @@ Partial Public Class frmgarvirio
         End Try
     End Sub
     'this is for play next
-    Private Sub ClearSelectedItems(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ClearSelectedItems(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripButtonTwenty.Click
         Dim strAudio As New ArrayList
         Dim intMusic As Integer
         Dim strMusicName As String = String.Empty
@@ -390,7 +381,7 @@ Partial Public Class frmgarvirio
     End Sub
 
 
-    Private Sub StopPlayback(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub StopPlayback(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripButtonSix.Click, MenuItemZ.Click
         cleardisplayDetails()
     End Sub
 
@@ -477,7 +468,7 @@ Partial Public Class frmgarvirio
     End Function
 
 
-    Private Sub ClearPlaylist(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ClearPlaylist(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VolumeDownButton.Click, MenuItemTwentyFour.Click
         Dim _selection As Integer = 0
         Try
             If SetMusicList.Items.Count > 0 Then
@@ -509,14 +500,14 @@ Partial Public Class frmgarvirio
         End Try
     End Sub
 
-    Private Sub ShowSettingsDialog(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ShowSettingsDialog(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonFive.Click, MenuItemE2.Click
         frmSettings.ShowDialog()
     End Sub
     ''' <summary>
     ''' Same collection flow as a tree drop, but it starts from the selected node. Its children are
     ''' matched by Name, not Text.
     ''' </summary>
-    Private Sub AddTreeNodeFiles(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub AddTreeNodeFiles(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonTwentyOne.Click, MenuItemX.Click, MenuItemTwelve.Click
         Dim _folderspath As New ArrayList
         Dim _selectedTreenodefolder As System.Windows.Forms.TreeNode = SetNetworkTree.SelectedNode
         Dim _treenodetouse As System.Windows.Forms.TreeNode
@@ -560,7 +551,7 @@ Partial Public Class frmgarvirio
         End Try
     End Sub
 
-    Private Sub ResetTree(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ResetTree(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonEighteen.Click, MenuItemY.Click
         Try
             ' The tree is saved before it is cleared, so restartTreeView rebuilds from the current
             ' nodes rather than an older copy.
@@ -573,7 +564,7 @@ Partial Public Class frmgarvirio
         End Try
     End Sub
 
-    Private Sub AddTreeNode(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub AddTreeNode(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonSeventeen.Click, MenuItemHa.Click
         Try
             ' Key and text are the same string. RemoveTreeNode and CancelNodeLabelEdit compare
             ' against this exact text, so changing it means changing all three places.
@@ -583,7 +574,7 @@ Partial Public Class frmgarvirio
             writelog(ex.Message.ToString, "removefolder()")
         End Try
     End Sub
-    Private Sub RemoveTreeNode(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RemoveTreeNode(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonNineteen.Click, MenuItemHc.Click
         Dim resultYesNo As Integer
         Dim selectedTreenode As System.Windows.Forms.TreeNode = SetNetworkTree.SelectedNode
 
@@ -618,7 +609,7 @@ Partial Public Class frmgarvirio
         End Try
     End Sub
 
-    Private Sub CancelNodeLabelEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.NodeLabelEditEventArgs)
+    Private Sub CancelNodeLabelEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.NodeLabelEditEventArgs) Handles SetNetworkTree.BeforeLabelEdit
         Try
             If Not IsNothing(e.Node) Then
                 ' Edits that leave an empty label, or any label containing the search node's text,

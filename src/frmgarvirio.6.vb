@@ -12,18 +12,7 @@ Imports System.Drawing.Color
 Partial Public Class frmgarvirio
     Inherits System.Windows.Forms.Form
 
-    ''' <summary>
-    ''' SetLastError lets Marshal.GetLastWin32Error report why an INI read or write failed.
-    ''' </summary>
-    <System.Runtime.InteropServices.DllImport("kernel32.dll", EntryPoint:="GetPrivateProfileString", SetLastError:=True)>
-    Private Shared Function GetPrivateProfileString(ByVal lpApplicationName As String, ByVal lpKeyName As String, ByVal lpDefault As String, ByVal lpReturnedString As System.Text.StringBuilder, ByVal nSize As Integer, ByVal lpFileName As String) As Integer
-    End Function
-
-    <System.Runtime.InteropServices.DllImport("kernel32.dll", EntryPoint:="WritePrivateProfileString", SetLastError:=True)>
-    Private Shared Function WritePrivateProfileString(ByVal lpApplicationName As String, ByVal lpKeyName As String, ByVal lpString As String, ByVal lpFileName As String) As Boolean
-    End Function
-
-    Private Sub HandleNodeLabelEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.NodeLabelEditEventArgs)
+    Private Sub HandleNodeLabelEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.NodeLabelEditEventArgs) Handles SetNetworkTree.AfterLabelEdit
         Dim existingtrackslist As New ArrayList
         Try
             If Not IsNothing(e.Label) Then
@@ -63,8 +52,8 @@ Partial Public Class frmgarvirio
         End Try
     End Sub
 
-    Private Sub ShowSettingsDialog2(ByVal sender As Object, ByVal e As System.EventArgs)
-        Configmediasource.ShowDialog()
+    Private Sub ShowSettingsDialog2(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItemW.Click
+        frmsettings.ShowDialog()
     End Sub
 
     Private Sub HideMainWindow(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles timermenu.Tick
@@ -95,20 +84,20 @@ Partial Public Class frmgarvirio
         End If
     End Sub
 
-    Private Sub OnPlayerMouseActivity(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub OnPlayerMouseActivity(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles SetMusicList.MouseMove
         If AppSettings.screennumber = 1 Then
             ' The hide timer restarts only on screen number 1.
             timermenu.Start()
         End If
     End Sub
 
-    Private Sub RestartMenuTimer(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub RestartMenuTimer(ByVal sender As Object, ByVal e As System.EventArgs) Handles SetMusicList.MouseLeave
         If AppSettings.screennumber = 1 Then
             timermenu.Start()
         End If
     End Sub
 
-    Private Sub ToggleFullScreen(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToggleFullScreen(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetPlayMenuItem.Click
         Try
 
             ' Full screen is attempted only while the player is playing; any other state shows a
@@ -130,7 +119,7 @@ Partial Public Class frmgarvirio
         End Try
 
     End Sub
-    Private Sub ApplyPlaySettings(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ApplyPlaySettings(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VolumeUpDown.ValueChanged
         Set_play_settings(1)
 
     End Sub
@@ -217,7 +206,7 @@ Partial Public Class frmgarvirio
         End Try
 
     End Sub
-    Private Sub UpdateRipProgress(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub UpdateRipProgress(ByVal sender As Object, ByVal e As System.EventArgs) Handles PlaybackTimer.Tick
         Dim cdrom As WMPLib.IWMPCdrom
         Dim wmpsourcemedia As WMPLib.IWMPMedia
         Dim wmpdestplaylist As WMPLib.IWMPPlaylist
@@ -248,7 +237,7 @@ Partial Public Class frmgarvirio
                         PlaybackTimer.Stop()
                         refreshripcontrols(True)
                         resetripvalues()
-                        btnripcdromplaylists.Text = ResourceStrings2.Data(1477239685)
+                        MuteButton.Text = ResourceStrings2.Data(1477239685)
                         MuteButton.BackColor = Control.DefaultBackColor
 
                     End If
@@ -260,14 +249,14 @@ Partial Public Class frmgarvirio
                         PlaybackTimer.Stop()
                         refreshripcontrols(True)
                         resetripvalues()
-                        btnripcdromplaylists.Text = ResourceStrings2.Data(1477239685)
+                        MuteButton.Text = ResourceStrings2.Data(1477239685)
                     Else
-                        btnripcdromplaylists.Text = ResourceStrings2.Data(1477239736)
+                        MuteButton.Text = ResourceStrings2.Data(1477239736)
                     End If
                     MuteButton.BackColor = Control.DefaultBackColor
                 ' In the unknown state only the button text changes, and the timer keeps running.
                 Case WMPLib.WMPRipState.wmprsUnknown
-                    btnripcdromplaylists.Text = ResourceStrings2.Data(1477239791)
+                    MuteButton.Text = ResourceStrings2.Data(1477239791)
 
             End Select
         Catch ex As Exception
@@ -276,7 +265,7 @@ Partial Public Class frmgarvirio
 
     End Sub
 
-    Private Sub HandleTabIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub HandleTabIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SelectionComboBox.SelectedIndexChanged
 
         ' Indexes 0 to 3 choose the rip target, and any other index, including -1, does nothing.
         Select Case SelectionComboBox.SelectedIndex
@@ -291,7 +280,7 @@ Partial Public Class frmgarvirio
         End Select
 
     End Sub
-    Private Sub BrowseForFolder(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub BrowseForFolder(ByVal sender As Object, ByVal e As System.EventArgs) Handles PlayButton.Click
         Dim folderBrowserDialog1 As New FolderBrowserDialog
         Try
             folderBrowserDialog1.Description = ResourceStrings2.Data(1477221392)
@@ -305,7 +294,7 @@ Partial Public Class frmgarvirio
             AppSettings.CopyTextToClipboard(ex.Message.ToString, ResourceStrings2.Data(1477221456))
         End Try
     End Sub
-    Private Sub EnablePlaybackMode(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub EnablePlaybackMode(ByVal sender As Object, ByVal e As System.EventArgs) Handles RepeatRadio.CheckedChanged
         ' The sender's property is read by name and converted to Boolean. Enable sets 1, while
         ' Disable and Reset both set 0.
         If CallByName(sender, ResourceStrings2.Data(1477221497), CallType.Get) Then
@@ -313,20 +302,20 @@ Partial Public Class frmgarvirio
         End If
     End Sub
 
-    Private Sub DisablePlaybackMode(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub DisablePlaybackMode(ByVal sender As Object, ByVal e As System.EventArgs) Handles OptionRadioA.CheckedChanged
         If CallByName(sender, ResourceStrings2.Data(1477221497), CallType.Get) Then
             AppSettings.coverwritedestinationfile = 0
         End If
     End Sub
 
-    Private Sub ResetPlaybackMode(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ResetPlaybackMode(ByVal sender As Object, ByVal e As System.EventArgs) Handles OptionRadioB.CheckedChanged
         If CallByName(sender, ResourceStrings2.Data(1477221497), CallType.Get) Then
             AppSettings.coverwritedestinationfile = 0
         End If
     End Sub
 
 
-    Private Sub LoadTreeNodeChildren(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs)
+    Private Sub LoadTreeNodeChildren(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles DriveTree.AfterSelect
         Dim ParentNode As TreeNode
         Dim index As Integer
         Dim Node As TreeNode
@@ -371,7 +360,7 @@ Partial Public Class frmgarvirio
                                 ' The display text is the last backslash segment and the key is
                                 ' the full path; for example, "C:\Music\Rock" gives text "Rock". A
                                 ' trailing backslash gives empty text.
-                                splitpath = Directory.Split("\"c)
+                                splitpath = Directory.Split("\"c, "/"c)
                                 If splitpath.Count > 0 Then
                                     filename = splitpath(splitpath.Count - 1)
                                     key = Directory
@@ -406,7 +395,7 @@ Partial Public Class frmgarvirio
                         End If
                         path = path.Replace(ResourceStrings2.Data(1477221519), String.Empty)
                         For Each File As String In System.IO.Directory.GetFiles(path)
-                            splitpath = File.Split("\"c)
+                            splitpath = File.Split("\"c, "/"c)
                             If splitpath.Count > 0 Then
                                 filename = splitpath(splitpath.Count - 1)
                                 key = File
@@ -445,7 +434,7 @@ Partial Public Class frmgarvirio
 
     End Sub
 
-    Private Sub LoadTreeNodeOnExpand(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewCancelEventArgs)
+    Private Sub LoadTreeNodeOnExpand(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewCancelEventArgs) Handles DriveTree.BeforeExpand
         Dim index As Integer
         Dim Node As TreeNode
         Dim extension As String
@@ -474,7 +463,7 @@ Partial Public Class frmgarvirio
                         For Each Directory As String In System.IO.Directory.GetDirectories(path)
                             element = e.Node.Nodes.Find(Directory, False)
                             If element.Length = 0 Then
-                                splitpath = Directory.Split("\"c)
+                                splitpath = Directory.Split("\"c, "/"c)
                                 If splitpath.Count > 0 Then
                                     filename = splitpath(splitpath.Count - 1)
                                     key = Directory
@@ -503,7 +492,7 @@ Partial Public Class frmgarvirio
                         path = path.Replace(ResourceStrings2.Data(1477221519), String.Empty)
 
                         For Each File As String In System.IO.Directory.GetFiles(path)
-                            splitpath = File.Split("\"c)
+                            splitpath = File.Split("\"c, "/"c)
                             If splitpath.Count > 0 Then
                                 filename = splitpath(splitpath.Count - 1)
                                 key = File
@@ -537,11 +526,11 @@ Partial Public Class frmgarvirio
 
 
     End Sub
-    Public Sub treedrives_ItemDrag(ByVal sender As Object, ByVal e As System.Windows.Forms.ItemDragEventArgs)
+    Public Sub treedrives_ItemDrag(ByVal sender As Object, ByVal e As System.Windows.Forms.ItemDragEventArgs) Handles DriveTree.ItemDrag
         Me.DriveTree.DoDragDrop(e.Item, DragDropEffects.Move)
     End Sub
 
-    Public Sub treedrives_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs)
+    Public Sub treedrives_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles DriveTree.DragEnter
         e.Effect = DragDropEffects.Move
 
     End Sub
@@ -552,7 +541,7 @@ Partial Public Class frmgarvirio
     Public Sub treedrives_Dragover(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs)
 
     End Sub
-    Private Sub PropagateNodeChecked(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs)
+    Private Sub PropagateNodeChecked(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles DriveTree.AfterCheck
         Dim itm As TreeNode
         ' Only direct children are set here. Deeper levels change only if setting Checked raises
         ' this handler again for each child.
@@ -561,7 +550,7 @@ Partial Public Class frmgarvirio
         Next
     End Sub
 
-    Private Sub UpdateDragEffect(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs)
+    Private Sub UpdateDragEffect(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles SetTreeSplitter.Panel1.DragEnter
         Try
             ' Accepts files dragged from the shell or data in the named custom format; anything
             ' else is refused.
@@ -577,7 +566,7 @@ Partial Public Class frmgarvirio
         End Try
     End Sub
 
-    Private Sub DropFilesOntoTree(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs)
+    Private Sub DropFilesOntoTree(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles SetTreeSplitter.Panel1.DragDrop
         Dim existingtrackslist As New ArrayList
         Try
             ' The shared list is cleared first so entries from an earlier drop are not added
@@ -643,7 +632,7 @@ Partial Public Class frmgarvirio
     End Sub
 
 
-    Public Sub vwriptrackslist_ItemDrag(ByVal sender As Object, ByVal e As System.Windows.Forms.ItemDragEventArgs)
+    Public Sub vwriptrackslist_ItemDrag(ByVal sender As Object, ByVal e As System.Windows.Forms.ItemDragEventArgs) Handles TrackList.ItemDrag
         ' DoDragDrop does not return until the drag ends, so the lines below run only after the
         ' drop or cancel.
         Me.DoDragDrop(e.Item, DragDropEffects.Move)

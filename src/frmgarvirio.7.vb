@@ -4,18 +4,12 @@ Partial Public Class frmgarvirio
     Inherits System.Windows.Forms.Form
     Implements IWMPCdrom
 
-    ''' <summary>
-    ''' The API writes at most nSize characters, including the terminating null, into
-    ''' lpReturnedString. The StringBuilder needs at least that capacity.
-    ''' </summary>
-    Private Declare Function GetPrivateProfileString Lib "kernel32.dll" Alias "GetPrivateProfileString" (ByVal lpSectionName As String, ByVal lpKeyname As String, ByVal lpDefault As String, ByVal lpReturnedString As System.Text.StringBuilder, ByVal nSize As Integer, ByVal lpFilename As String) As Integer
-    Private Declare Function WritePrivateProfileString Lib "kernel32.dll" Alias "WritePrivateProfileString" (ByVal lpSectionName As String, ByVal lpKeyname As String, ByVal lpString As String, ByVal lpFilename As String) As Boolean
 
     ''' <summary>
     ''' ExecuteBrowserCommand(19) runs on every tab change. Only tabs 1 and 2 set the two burn
     ''' buttons from GrantAccess; other tabs leave them as they were.
     ''' </summary>
-    Private Sub OnModeSelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnModeSelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles SetMainTabs.SelectedIndexChanged
 
         ExecuteBrowserCommand(19)
 
@@ -25,10 +19,10 @@ Partial Public Class frmgarvirio
                 If AppSettings.GrantAccess = False Then
                     MsgBox(ResourceStrings2.cl(1477221642), MsgBoxStyle.Critical)
                     Me.ToolStripButtonFour.Enabled = False
-                    Me.btnburn.Enabled = False
+                    Me.FullscreenButton.Enabled = False
                 Else
                     Me.ToolStripButtonFour.Enabled = True
-                    Me.btnburn.Enabled = True
+                    Me.FullscreenButton.Enabled = True
                 End If
         End Select
 
@@ -47,7 +41,7 @@ Partial Public Class frmgarvirio
     ''' read yet. It is removed before the real subfolders and files are added, so it never sits
     ''' beside them.
     ''' </summary>
-    Private Sub ExpandDirectoryNode(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs)
+    Private Sub ExpandDirectoryNode(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles FolderTree.AfterSelect
         Dim treefolderlist As ArrayList
         Dim burnnodes As ArrayList
         Dim textcheck As Boolean
@@ -97,7 +91,7 @@ Partial Public Class frmgarvirio
                             folderfile = e.Node.Nodes.Find(filename, False)
 
                             If folderfile.Length = 0 Then
-                                filename1 = filename.Split("\"c)
+                                filename1 = filename.Split("\"c, "/"c)
 
                                 ' Split always yields at least one element, so the last one is the
                                 ' name. For "C:\Music\Jazz" it is "Jazz".
@@ -134,7 +128,7 @@ Partial Public Class frmgarvirio
                         End If
                         parentnodenamewithpath = parentnodenamewithpath.Replace(ResourceStrings2.cl(1477221519), String.Empty)
                         For Each filename In System.IO.Directory.GetFiles(parentnodenamewithpath)
-                            filename1 = filename.Split("\"c)
+                            filename1 = filename.Split("\"c, "/"c)
                             If filename1.Count > 0 Then
                                 foldername1 = filename1(filename1.Count - 1)
                                 foldernamewithpath = filename
@@ -180,7 +174,7 @@ Partial Public Class frmgarvirio
     ''' Fills a node before it expands, but only when the node is not selected. A selected node is
     ''' left exactly as it is.
     ''' </summary>
-    Private Sub LoadDirectoryNodes(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewCancelEventArgs)
+    Private Sub LoadDirectoryNodes(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewCancelEventArgs) Handles FolderTree.BeforeExpand
         Dim positionindex As Integer
         Dim orgparentnodename As String
         Dim pname As String
@@ -213,7 +207,7 @@ Partial Public Class frmgarvirio
                         For Each filename In System.IO.Directory.GetDirectories(pname)
                             folderfile = e.Node.Nodes.Find(filename, False)
                             If (folderfile.Length = 0) Then
-                                parentnodename = filename.Split("\"c)
+                                parentnodename = filename.Split("\"c, "/"c)
                                 If parentnodename.Count > 0 Then
                                     foldersplit = parentnodename(parentnodename.Count - 1)
                                     orgparentnodename = filename
@@ -240,7 +234,7 @@ Partial Public Class frmgarvirio
                         End If
                         parentnodenamewithpath = parentnodenamewithpath.Replace(ResourceStrings2.cl(1477221519), String.Empty)
                         For Each filename In System.IO.Directory.GetFiles(parentnodenamewithpath)
-                            namesplit = filename.Split("\"c)
+                            namesplit = filename.Split("\"c, "/"c)
                             If namesplit.Count > 0 Then
                                 foldername = namesplit(namesplit.Count - 1)
                                 foldernamewithpath = filename
@@ -271,12 +265,12 @@ Partial Public Class frmgarvirio
 
     End Sub
 
-    Public Sub treeburn_ItemDrag(ByVal sender As Object, ByVal e As System.Windows.Forms.ItemDragEventArgs)
+    Public Sub treeburn_ItemDrag(ByVal sender As Object, ByVal e As System.Windows.Forms.ItemDragEventArgs) Handles FolderTree.ItemDrag
         ' The node is dragged as a Move. treeburn_DragEnter accepts any data with Move.
-        Me.treeburn.DoDragDrop(e.Item, DragDropEffects.Move)
+        Me.FolderTree.DoDragDrop(e.Item, DragDropEffects.Move)
     End Sub
 
-    Public Sub treeburn_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs)
+    Public Sub treeburn_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles FolderTree.DragEnter
         e.Effect = DragDropEffects.Move
     End Sub
 
@@ -288,7 +282,7 @@ Partial Public Class frmgarvirio
 
     End Sub
 
-    Private Sub PropagateCheckToChildren(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs)
+    Private Sub PropagateCheckToChildren(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles FolderTree.AfterCheck
         Dim node As TreeNode
         ' Only direct children are set here, not deeper descendants.
         For Each node In e.Node.Nodes ' set node's children same as node
@@ -301,7 +295,7 @@ Partial Public Class frmgarvirio
     ''' Files from the shell and data in the custom format are both accepted. Everything else is
     ''' refused.
     ''' </summary>
-    Private Sub UpdateDragEffect2(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs)
+    Private Sub UpdateDragEffect2(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles FileList.DragEnter
 
         Try
             If e.Data.GetDataPresent(DataFormats.FileDrop) Then
@@ -321,7 +315,7 @@ Partial Public Class frmgarvirio
     ''' Collects dropped paths into the shared strbrowsefiletypes list and hands them to the burn
     ''' list in one call. The list is cleared first, so earlier leftovers are not burned again.
     ''' </summary>
-    Private Sub HandleFileDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs)
+    Private Sub HandleFileDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles FileList.DragDrop
         Dim burndraglist As New ArrayList()
         Dim foldertreenode As TreeNode
         Dim folderfilenode As TreeNode
@@ -390,7 +384,7 @@ Partial Public Class frmgarvirio
 
     End Sub
 
-    Public Sub lstvwburn_ItemDrag(ByVal sender As Object, ByVal e As System.Windows.Forms.ItemDragEventArgs)
+    Public Sub lstvwburn_ItemDrag(ByVal sender As Object, ByVal e As System.Windows.Forms.ItemDragEventArgs) Handles FileList.ItemDrag
         Dim itemdraggedthenDropped As String
         ' DoDragDrop blocks until the drag ends.
         Me.DoDragDrop(e.Item, DragDropEffects.Move)
@@ -416,10 +410,10 @@ Partial Public Class frmgarvirio
     ''' <summary>
     ''' Removes every burn entry and resets the stored burn totals.
     ''' </summary>
-    Private Sub ClearBurnList(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ClearBurnList(ByVal sender As Object, ByVal e As System.EventArgs) Handles PauseButton.Click
         Try
-            Me.lstvwburn.Items.Clear()
-            Me.lstvwburn.Refresh()
+            Me.FileList.Items.Clear()
+            Me.FileList.Refresh()
             AppSettings.pubBrowseData(AppSettings.strtotalburnfiles, False)
         Catch ex As Exception
             AppSettings.errmsgboxlog(ex.Message.ToString, ResourceStrings2.cl(1477221813))
@@ -429,13 +423,13 @@ Partial Public Class frmgarvirio
     ''' <summary>
     ''' Removes the selected entries and then recounts via burnfilesamountdisplay.
     ''' </summary>
-    Private Sub RemoveSelectedBurnItems(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub RemoveSelectedBurnItems(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripButtonTwentyFour.Click
         Dim getselectitem As ListViewItem
         Try
-            For Each getselectitem In Me.lstvwburn.SelectedItems
+            For Each getselectitem In Me.FileList.SelectedItems
                 getselectitem.Remove()
             Next
-            Me.lstvwburn.Refresh()
+            Me.FileList.Refresh()
             burnfilesamountdisplay()
         Catch ex As Exception
             AppSettings.errmsgboxlog(ex.Message.ToString, ResourceStrings2.cl(1477221851))
@@ -443,7 +437,7 @@ Partial Public Class frmgarvirio
 
     End Sub
 
-    Private Sub OnBurnItemsChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnBurnItemsChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles FileList.ItemChecked
 
         burnfilesamountdisplay()
 
@@ -524,7 +518,7 @@ Partial Public Class frmgarvirio
         Dim enumeratestrfilebytes, burnfilesamountlabel As String
         Dim selectedItem As ListViewItem
         Try
-            For Each selectedItem In Me.lstvwburn.CheckedItems
+            For Each selectedItem In Me.FileList.CheckedItems
                 enumeratestrfilebytes = selectedItem.Text
                 burnfilesamountlabel = selectedItem.SubItems.Item(1).Text
                 burnfilesincluded.Add(burnfilesamountlabel + ResourceStrings2.cl(1477240129) + enumeratestrfilebytes)
@@ -554,7 +548,7 @@ Partial Public Class frmgarvirio
         Me.VolumeBar.Value = 0
         Me.StatusLabelHl.Text = String.Empty
         Me.LabelA.Text = String.Empty
-        Me.txtwondername.Text = String.Empty
+        Me.LabelM.Text = String.Empty
         Me.LabelB.Text = String.Empty
     End Sub
 
@@ -574,7 +568,7 @@ Partial Public Class frmgarvirio
 
     End Sub
 
-    Private Sub OnTextMouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub OnTextMouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles SetSearchComboBox.MouseDown
         _dragPending = True
         _currentTrack = Me.SetSearchComboBox.SelectionStart
     End Sub
@@ -583,7 +577,7 @@ Partial Public Class frmgarvirio
 
     End Sub
 
-    Private Sub CompleteDragCopy(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub CompleteDragCopy(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles SetSearchComboBox.MouseMove
 
         ' And evaluates both operands, so GetPlayerVolumeStyle is called even when no drag is
         ' pending.
@@ -599,7 +593,7 @@ Partial Public Class frmgarvirio
     ''' Select takes a start and then a length. A negative or out-of-range value is logged, not
     ''' raised.
     ''' </summary>
-    Private Sub RestoreSelection(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub RestoreSelection(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles SetSearchComboBox.MouseUp
         Try
             If _currentTrack > Me.SetSearchComboBox.SelectionLength Then
                 Me.SetSearchComboBox.Select(Me.SetSearchComboBox.SelectionLength, _currentTrack)
@@ -615,7 +609,7 @@ Partial Public Class frmgarvirio
 
     End Sub
 
-    Private Sub OnPresetZeroClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnPresetZeroClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItemB.Click
         ExecuteBrowserCommand(0)
     End Sub
 
@@ -623,7 +617,7 @@ Partial Public Class frmgarvirio
         ExecuteBrowserCommand(4)
     End Sub
 
-    Private Sub OnPresetThreeClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnPresetThreeClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItemP.Click
         ExecuteBrowserCommand(3)
     End Sub
 
@@ -631,7 +625,7 @@ Partial Public Class frmgarvirio
 
     End Sub
 
-    Private Sub ValidateNodeLabelEdit2(ByVal sender As Object, ByVal e As System.Windows.Forms.NodeLabelEditEventArgs)
+    Private Sub ValidateNodeLabelEdit2(ByVal sender As Object, ByVal e As System.Windows.Forms.NodeLabelEditEventArgs) Handles WebViewTree.BeforeLabelEdit
         Try
             ' Or evaluates both sides every time. The second test upper-cases the text before
             ' Contains, so it can only match if the resource string is itself upper case.
@@ -646,7 +640,7 @@ Partial Public Class frmgarvirio
 
     End Sub
 
-    Private Sub OnShowAbout(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnShowAbout(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItemJ.Click
 
         OpenUrlInNewTab(AppSettings.pictdsgn)
 

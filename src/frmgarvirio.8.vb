@@ -8,18 +8,7 @@ Partial Public Class frmgarvirio
     Inherits System.Windows.Forms.Form
     Implements WMPLib.IWMPCdrom
 
-    <DllImport("kernel32.dll", EntryPoint:="GetPrivateProfileString", SetLastError:=True)> _
-    Private Shared Function GetPrivateProfileString(ByVal lpApplicationName As String, _
-                                                   ByVal lpKeyName As String, ByVal lpDefault As String, _
-                                                   ByVal lpReturnedString As StringBuilder, ByVal nSize As Integer, ByVal _
-                                                    lpFileName As String) As Integer
-    End Function
 
-    <DllImport("kernel32.dll", EntryPoint:="WritePrivateProfileString", SetLastError:=True)> _
-    Private Shared Function WritePrivateProfileString(ByVal lpApplicationName As String, _
-                                                   ByVal lpKeyName As String, ByVal lpString As String, _
-                                                   ByVal lpFileName As String) As Boolean
-    End Function
 
     ''' <summary>
     ''' Runs command code e (0 to 19) against the WebBrowser in the selected tab. Nothing happens
@@ -127,8 +116,8 @@ Partial Public Class frmgarvirio
                         Case 9
                             carrweb.ShowSaveAsDialog()
                         Case 10
-                            govfrm.mChromePreviewControl1.Text = carrweb.DocumentText
-                            govfrm.ShowDialog()
+                            frmviewsource.txtrichbox.Text = carrweb.DocumentText
+                            frmviewsource.ShowDialog()
                         Case 11
                             carrweb.Document.ExecCommand("Copy", False, vbNull)
                         Case 12
@@ -167,14 +156,14 @@ Partial Public Class frmgarvirio
         End Try
     End Sub
     ''' <summary>
-    ''' fr is late-bound and must expose NodeAt. Otherwise the missing member is reported through
+    ''' fr is late-bound and must expose GetNodeAt. Otherwise the missing member is reported through
     ''' ShowError.
     ''' </summary>
-    Private Sub BeginTreeNodeEdit(ByVal fr As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub BeginTreeNodeEdit(ByVal fr As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles WebViewTree.MouseDoubleClick
         Try
-            If IsNothing(fr.NodeAt) = False Then
-                If fr.NodeAt.Text <> String.Empty Then
-                    mySelectedNode = CType(fr.NodeAt, TreeNode)
+            If IsNothing(fr.GetNodeAt(e.X, e.Y)) = False Then
+                If fr.GetNodeAt(e.X, e.Y).Text <> String.Empty Then
+                    mySelectedNode = CType(fr.GetNodeAt(e.X, e.Y), TreeNode)
                     If mySelectedNode.IsEditing = False Then
                         mySelectedNode.BeginEdit()
                     End If
@@ -190,7 +179,7 @@ Partial Public Class frmgarvirio
     Private Sub AddFavoriteClick(ByVal e As Object, ByVal fr As System.EventArgs)
         ExecuteBrowserCommand(5)
     End Sub
-    Private Sub AddFolderClick(ByVal e As Object, ByVal fr As System.EventArgs)
+    Private Sub AddFolderClick(ByVal e As Object, ByVal fr As System.EventArgs) Handles MenuItemL2.Click
         Try
             WebViewTree.Nodes.Add("NewNodeName", "NewNodeName")
             AppSettings.refresh_RecentIEFavourites(WebViewTree)
@@ -198,7 +187,7 @@ Partial Public Class frmgarvirio
             AppSettings.ShowError(ex.Message.ToString, "AddFolderClick")
         End Try
     End Sub
-    Private Sub DeleteNodeClick(ByVal e As Object, ByVal fr As System.EventArgs)
+    Private Sub DeleteNodeClick(ByVal e As Object, ByVal fr As System.EventArgs) Handles MenuItemF.Click
         Dim nodeselected As TreeNode = WebViewTree.SelectedNode
         Try
             ' Nodes named MYCOMPUTER, and any node whose path contains that text, are protected.
@@ -219,7 +208,7 @@ Partial Public Class frmgarvirio
             AppSettings.ShowError(ex.Message.ToString, "DeleteNodeClick")
         End Try
     End Sub
-    Private Sub LoadFavoritesClick(ByVal e As Object, ByVal fr As System.EventArgs)
+    Private Sub LoadFavoritesClick(ByVal e As Object, ByVal fr As System.EventArgs) Handles MenuItemEleven.Click
         LoadFavoritesTree()
     End Sub
     Private Sub AddFilesToNode(ByVal dirf As IO.DirectoryInfo, ByVal iotree As TreeNode)
@@ -279,7 +268,7 @@ Partial Public Class frmgarvirio
             AppSettings.ShowError(ex.Message.ToString, "LoadFavoritesTree")
         End Try
     End Sub
-    Private Sub NavigateToSelectedFavorite(ByVal e As Object, ByVal fr As System.EventArgs)
+    Private Sub NavigateToSelectedFavorite(ByVal e As Object, ByVal fr As System.EventArgs) Handles LibraryMenuItem.Click
         Try
             If Not IsNothing(WebViewTree.SelectedNode) Then
                 SearchTextBox.Text = WebViewTree.SelectedNode.Text
@@ -289,7 +278,7 @@ Partial Public Class frmgarvirio
             AppSettings.ShowError(ex.Message.ToString, "NavigateToSelectedFavorite")
         End Try
     End Sub
-    Private Sub OpenSelectedFavoriteTab(ByVal e As Object, ByVal fr As System.EventArgs)
+    Private Sub OpenSelectedFavoriteTab(ByVal e As Object, ByVal fr As System.EventArgs) Handles MenuItemM.Click, MenuItemTwentyThree.Click
         Try
             If Not IsNothing(WebViewTree.SelectedNode) Then
                 SearchTextBox.Text = WebViewTree.SelectedNode.Text
@@ -320,9 +309,9 @@ Partial Public Class frmgarvirio
             ' The width of "..." in the tab font sets the close hit zone at the right edge of
             ' every tab header.
             TabTarget = Me.CreateGraphics.MeasureString("...", SetMainTabs.Font)
-            AddHandler carrbrowser.EncryptionLevelChanged, AddressOf OnWebBrowserEncryptionChanged
-            AddHandler carrbrowser.ProgressChanged, AddressOf OnWebBrowserProgressChanged
-            AddHandler carrbrowser.StatusTextChanged, AddressOf OnWebBrowserStatusChanged
+            AddHandler carrbrowser.EncryptionLevelChanged, AddressOf Webbrowser_Encrchanges
+            AddHandler carrbrowser.ProgressChanged, AddressOf Webbrowser_Progchages
+            AddHandler carrbrowser.StatusTextChanged, AddressOf Webbrowser_Statchanges
             ' This must run after the new tab is selected, because command 17 acts on the selected
             ' tab's browser.
             ExecuteBrowserCommand(17)
@@ -346,7 +335,7 @@ Partial Public Class frmgarvirio
     ''' Closes the selected tab when the mouse is released inside the rightmost TabTarget.Width
     ''' pixels of its header, and only while its title still ends with "...".
     ''' </summary>
-    Private Sub TabCloseMouseUp(ByVal e As Object, ByVal fr As System.Windows.Forms.MouseEventArgs)
+    Private Sub TabCloseMouseUp(ByVal e As Object, ByVal fr As System.Windows.Forms.MouseEventArgs) Handles SetMainTabs.MouseUp
         Dim tabctrl As TabControl
         Dim r As Rectangle
         Dim selidx As Integer
@@ -369,7 +358,7 @@ Partial Public Class frmgarvirio
             AppSettings.ShowError(ex.Message.ToString, "TabCloseMouseUp")
         End Try
     End Sub
-    Private Sub TabCloseMouseMove(ByVal e As Object, ByVal fr As System.Windows.Forms.MouseEventArgs)
+    Private Sub TabCloseMouseMove(ByVal e As Object, ByVal fr As System.Windows.Forms.MouseEventArgs) Handles SetMainTabs.MouseMove
         Dim tabctrl As TabControl
         Dim r As Rectangle
         Dim g As Graphics
@@ -392,60 +381,60 @@ Partial Public Class frmgarvirio
             AppSettings.ShowError(ex.Message.ToString, "TabCloseMouseMove")
         End Try
     End Sub
-    Private Sub OpenStatusInNewTab(ByVal e As Object, ByVal fr As System.EventArgs)
+    Private Sub OpenStatusInNewTab(ByVal e As Object, ByVal fr As System.EventArgs) Handles MenuItemOne.Click
         ExecuteBrowserCommand(18)
     End Sub
-    Private Sub AddCurrentPageClick(ByVal Sender As Object, ByVal e As System.EventArgs)
+    Private Sub AddCurrentPageClick(ByVal Sender As Object, ByVal e As System.EventArgs) Handles MenuItemK.Click
         ExecuteBrowserCommand(5)
     End Sub
-    Private Sub PrintPageClick(ByVal Sender As Object, ByVal e As System.EventArgs)
+    Private Sub PrintPageClick(ByVal Sender As Object, ByVal e As System.EventArgs) Handles MenuItemTwo.Click
         ExecuteBrowserCommand(6)
     End Sub
-    Private Sub PrintPreviewClick(ByVal Sender As Object, ByVal e As System.EventArgs)
+    Private Sub PrintPreviewClick(ByVal Sender As Object, ByVal e As System.EventArgs) Handles MenuItemR2.Click
         ExecuteBrowserCommand(7)
     End Sub
-    Private Sub SaveAsClick(ByVal Sender As Object, ByVal e As System.EventArgs)
+    Private Sub SaveAsClick(ByVal Sender As Object, ByVal e As System.EventArgs) Handles ViewMenuItem.Click
         ExecuteBrowserCommand(9)
     End Sub
-    Private Sub ShowEncryptionLevel(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ShowEncryptionLevel(ByVal sender As Object, ByVal e As System.EventArgs) Handles SetWebBrowser.EncryptionLevelChanged
         Try
             encryptbrowser(SetWebBrowser.EncryptionLevel, SetWebBrowser.EncryptionLevel.ToString)
         Catch ex As Exception
             AppSettings.ShowError(ex.Message.ToString, "ShowEncryptionLevel")
         End Try
     End Sub
-    Private Sub OnBrowserProgressChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.WebBrowserProgressChangedEventArgs)
+    Private Sub OnBrowserProgressChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.WebBrowserProgressChangedEventArgs) Handles SetWebBrowser.ProgressChanged
         MenuItemOne.Text = SetWebBrowser.StatusText
     End Sub
-    Private Sub ViewSourceClick(ByVal e As Object, ByVal fr As System.EventArgs)
+    Private Sub ViewSourceClick(ByVal e As Object, ByVal fr As System.EventArgs) Handles MenuItemSeven.Click
         ExecuteBrowserCommand(10)
     End Sub
     Private Sub ViewNoOp(ByVal e As Object, ByVal fr As System.EventArgs)
 
     End Sub
-    Private Sub RefreshIfExpiredClick(ByVal e As Object, ByVal fr As System.EventArgs)
+    Private Sub RefreshIfExpiredClick(ByVal e As Object, ByVal fr As System.EventArgs) Handles MenuItemSix.Click
         ExecuteBrowserCommand(16)
     End Sub
-    Private Sub RefreshCompletelyClick(ByVal e As Object, ByVal fr As System.EventArgs)
+    Private Sub RefreshCompletelyClick(ByVal e As Object, ByVal fr As System.EventArgs) Handles MenuItemFive.Click
         ExecuteBrowserCommand(15)
     End Sub
-    Private Sub RefreshNormalClick(ByVal e As Object, ByVal fr As System.EventArgs)
+    Private Sub RefreshNormalClick(ByVal e As Object, ByVal fr As System.EventArgs) Handles MenuItemFour.Click
         ExecuteBrowserCommand(14)
     End Sub
 
-    Private Sub ExecuteDocumentCommand(ByVal e As Object, ByVal fr As System.EventArgs)
+    Private Sub ExecuteDocumentCommand(ByVal e As Object, ByVal fr As System.EventArgs) Handles MenuItemEight.Click
         ExecuteBrowserCommand(11)
     End Sub
-    Private Sub ExecuteDocumentCommandAlt(ByVal e As Object, ByVal fr As System.EventArgs)
+    Private Sub ExecuteDocumentCommandAlt(ByVal e As Object, ByVal fr As System.EventArgs) Handles MenuItemNine.Click
         ExecuteBrowserCommand(12)
     End Sub
-    Private Sub ExecuteDocumentCommandLast(ByVal e As Object, ByVal fr As System.EventArgs)
+    Private Sub ExecuteDocumentCommandLast(ByVal e As Object, ByVal fr As System.EventArgs) Handles MenuItemTwentySeven.Click
         ExecuteBrowserCommand(13)
     End Sub
-    Private Sub ShowPrintDialogClick(ByVal e As Object, ByVal fr As System.EventArgs)
+    Private Sub ShowPrintDialogClick(ByVal e As Object, ByVal fr As System.EventArgs) Handles ToolsMenuItem.Click
         ExecuteBrowserCommand(8)
     End Sub
-    Private Sub HandleEnterKey(ByVal e As Object, ByVal fr As System.Windows.Forms.KeyEventArgs)
+    Private Sub HandleEnterKey(ByVal e As Object, ByVal fr As System.Windows.Forms.KeyEventArgs) Handles SearchTextBox.KeyDown
         If fr.KeyCode = Keys.Enter Then
             ExecuteBrowserCommand(0)
         End If
@@ -516,18 +505,18 @@ Partial Public Class frmgarvirio
             AppSettings.ShowError(ex.Message.ToString, "SaveIEFavourite")
         End Try
     End Sub
-    Private Sub FavouritesNoOp(ByVal e As Object, ByVal fr As System.EventArgs)
-
+    Private Sub FavouritesNoOp(ByVal e As Object, ByVal fr As System.EventArgs) Handles MenuItemI.Click
+        frmiedialogfavs.ShowDialog()
     End Sub
     Private Sub PanelMouseNoOp(ByVal e As Object, ByVal fr As System.Windows.Forms.MouseEventArgs)
     End Sub
     Private Sub ToolbarNoOp(ByVal e As Object, ByVal fr As System.EventArgs)
 
     End Sub
-    Private Sub ShowOptionsDialog2(ByVal e As Object, ByVal fr As EventArgs)
-        OptionsForm.ShowDialog()
+    Private Sub ShowOptionsDialog2(ByVal e As Object, ByVal fr As EventArgs) Handles MenuItemSeventeen.Click
+        frmsettings.ShowDialog()
     End Sub
-    Private Sub ToggleMediaPlayer(ByVal e As Object, ByVal fr As EventArgs)
+    Private Sub ToggleMediaPlayer(ByVal e As Object, ByVal fr As EventArgs) Handles ToolStripButtonThree.Click, MenuItemFourteen.Click, MenuItemFifteen.Click
         ' Exactly one of the browser pane and the media player is visible after this runs.
         If WebBrowserPane.Visible Then
             WebBrowserPane.Visible = False
@@ -537,7 +526,7 @@ Partial Public Class frmgarvirio
             Me.AxWindowsMediaPlayer1.Visible = False
         End If
     End Sub
-    Private Sub OpenFilesClick(ByVal e As Object, ByVal fr As EventArgs)
+    Private Sub OpenFilesClick(ByVal e As Object, ByVal fr As EventArgs) Handles ToolStripButtonOne.Click
         Dim fname As String = String.Empty
         Dim mimetype As New ArrayList
         Dim lmimetype As New ArrayList
@@ -585,16 +574,16 @@ Partial Public Class frmgarvirio
             AppSettings.ShowError(ex.Message.ToString, "OpenFilesClick")
         End Try
     End Sub
-    Private Sub RefreshPageClick(ByVal e As Object, ByVal fr As EventArgs)
+    Private Sub RefreshPageClick(ByVal e As Object, ByVal fr As EventArgs) Handles MenuItemQ.Click
         ExecuteBrowserCommand(4)
     End Sub
-    Private Sub GoBackClick(ByVal e As Object, ByVal fr As EventArgs)
+    Private Sub GoBackClick(ByVal e As Object, ByVal fr As EventArgs) Handles MenuItemN2.Click
         ExecuteBrowserCommand(1)
     End Sub
-    Private Sub GoForwardClick(ByVal e As Object, ByVal fr As EventArgs)
+    Private Sub GoForwardClick(ByVal e As Object, ByVal fr As EventArgs) Handles MenuItemO.Click
         ExecuteBrowserCommand(2)
     End Sub
-    Private Sub NavigateToNodeClick(ByVal e As Object, ByVal fr As EventArgs)
+    Private Sub NavigateToNodeClick(ByVal e As Object, ByVal fr As EventArgs) Handles MenuItemTwenty.Click, SetNetworkTree.DoubleClick
         Dim targetUri As Uri = Nothing
         Dim validfname As String = String.Empty
         Try
@@ -626,14 +615,14 @@ Partial Public Class frmgarvirio
     Private Sub HandleMediaError(ByVal sender As Object, ByVal e As AxWMPLib._WMPOCXEvents_MediaErrorEvent) Handles AxWindowsMediaPlayer1.MediaError
 
     End Sub
-    Private Sub StopPlaybackOnStateChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub StopPlaybackOnStateChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripButtonSix.Click, MenuItemZ.Click
         Select Case AxWindowsMediaPlayer1.playState
             ' Any active state, whether playing, paused or scanning, is stopped, and the button
             ' then shows image 4 on green.
             Case WMPLib.WMPPlayState.wmppsPaused, WMPLib.WMPPlayState.wmppsPlaying, WMPLib.WMPPlayState.wmppsScanForward, WMPLib.WMPPlayState.wmppsScanReverse
                 AxWindowsMediaPlayer1.Ctlcontrols.stop()
-                midiaplayerbutttonici.ImageIndex = 4
-                midiaplayerbutttonici.BackColor = Color.LightGreen
+                ToolStripButtonSeven.ImageIndex = 4
+                ToolStripButtonSeven.BackColor = Color.LightGreen
         End Select
     End Sub
 

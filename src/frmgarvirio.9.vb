@@ -8,7 +8,7 @@ Partial Public Class frmgarvirio
     ''' Play and pause share one button. Idle, ready, scanning and stopped states start or resume
     ''' play, paused resumes, and playing pauses.
     ''' </summary>
-    Private Sub TogglePlayback(ByVal sender As System.Object, ByVal e As EventArgs)
+    Private Sub TogglePlayback(ByVal sender As System.Object, ByVal e As EventArgs) Handles ToolStripButtonSeven.Click, SetFileMenuItem.Click, PlayMediaMenuItem.Click
         Dim objwmpcotrols As IWMPControls3 = CType(Me.AxWindowsMediaPlayer1.Ctlcontrols, IWMPControls3)
 
         Try
@@ -24,8 +24,8 @@ Partial Public Class frmgarvirio
                         End If
                         ' Image 4 on a green button marks playing, and image 3 on sky blue marks
                         ' paused. Scanning ends here, so both scan buttons go back to white.
-                        Me.btPlay.ImageIndex = 4
-                        Me.btPlay.BackColor = Color.LightGreen
+                        Me.ToolStripButtonSeven.ImageIndex = 4
+                        Me.ToolStripButtonSeven.BackColor = Color.LightGreen
                         Me.ToolStripButtonEight.BackColor = Color.White
                         Me.ToolStripButtonEleven.BackColor = Color.White
                     Case WMPLib.WMPPlayState.wmppsStopped
@@ -36,25 +36,25 @@ Partial Public Class frmgarvirio
                         Else
                             objwmpcotrols.play()
                         End If
-                        Me.btPlay.ImageIndex = 4
-                        Me.btPlay.BackColor = Color.LightGreen
+                        Me.ToolStripButtonSeven.ImageIndex = 4
+                        Me.ToolStripButtonSeven.BackColor = Color.LightGreen
                         Me.ToolStripButtonEight.BackColor = Color.White
                         Me.ToolStripButtonEleven.BackColor = Color.White
                     Case WMPLib.WMPPlayState.wmppsPaused
                         objwmpcotrols.play()
-                        Me.btPlay.ImageIndex = 4
-                        Me.btPlay.BackColor = Color.LightGreen
+                        Me.ToolStripButtonSeven.ImageIndex = 4
+                        Me.ToolStripButtonSeven.BackColor = Color.LightGreen
                     Case WMPLib.WMPPlayState.wmppsPlaying
                         objwmpcotrols.pause()
-                        Me.btPlay.ImageIndex = 3
-                        Me.btPlay.BackColor = Color.LightSkyBlue
+                        Me.ToolStripButtonSeven.ImageIndex = 3
+                        Me.ToolStripButtonSeven.BackColor = Color.LightSkyBlue
                 End Select
             End With
         Catch ex As Exception
             AppSettings.ErrMsg(ex.Message.ToString, "ReadWord")
         End Try
     End Sub
-    Private Sub Rewind(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Rewind(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripButtonEight.Click
         Dim objwmpcotrols As IWMPControls3 = CType(Me.AxWindowsMediaPlayer1.Ctlcontrols, IWMPControls3)
         Try
             With Me.AxWindowsMediaPlayer1
@@ -66,11 +66,11 @@ Partial Public Class frmgarvirio
                             objwmpcotrols.fastReverse()
                             Me.ToolStripButtonEight.BackColor = Color.Aqua
                             Me.ToolStripButtonEleven.BackColor = Color.White
-                            Me.btPlay.BackColor = Color.White
+                            Me.ToolStripButtonSeven.BackColor = Color.White
                         Case WMPLib.WMPPlayState.wmppsScanReverse
                             Me.ToolStripButtonEight.BackColor = Color.White
                             objwmpcotrols.play()
-                            Me.btPlay.BackColor = Color.LightGreen
+                            Me.ToolStripButtonSeven.BackColor = Color.LightGreen
                     End Select
                 Else
                     Select Case .playState
@@ -82,12 +82,12 @@ Partial Public Class frmgarvirio
                                 objwmpcotrols.currentPosition = objwmpcotrols.currentPosition - 10
                                 Me.ToolStripButtonEight.BackColor = Color.Aqua
                                 Me.ToolStripButtonEleven.BackColor = Color.White
-                                Me.btPlay.BackColor = Color.White
+                                Me.ToolStripButtonSeven.BackColor = Color.White
                             End If
                         Case WMPLib.WMPPlayState.wmppsScanReverse
                             Me.ToolStripButtonEight.BackColor = Color.White
                             objwmpcotrols.play()
-                            Me.btPlay.BackColor = Color.LightGreen
+                            Me.ToolStripButtonSeven.BackColor = Color.LightGreen
                     End Select
                 End If
             End With
@@ -95,7 +95,7 @@ Partial Public Class frmgarvirio
             AppSettings.ErrMsg(ex.Message.ToString, "showform")
         End Try
     End Sub
-    Private Sub PlayPrevious(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub PlayPrevious(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripButtonNine.Click, MenuItemL.Click
         Dim objwmpcotrols As IWMPControls3 = CType(Me.AxWindowsMediaPlayer1.Ctlcontrols, IWMPControls3)
         Try
             With Me.AxWindowsMediaPlayer1
@@ -112,7 +112,7 @@ Partial Public Class frmgarvirio
             AppSettings.ErrMsg(ex.Message.ToString, "ReadWord")
         End Try
     End Sub
-    Private Sub PlayNext(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub PlayNext(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripButtonTen.Click, MenuItemN.Click
         Dim objwmpcotrols As IWMPControls3 = CType(Me.AxWindowsMediaPlayer1.Ctlcontrols, IWMPControls3)
         Try
             With Me.AxWindowsMediaPlayer1
@@ -127,7 +127,7 @@ Partial Public Class frmgarvirio
             AppSettings.ErrMsg(ex.Message.ToString, "ReadWord")
         End Try
     End Sub
-    Private Sub FastForward(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub FastForward(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripButtonEleven.Click
         Dim objwmpcotrols As IWMPControls3 = CType(Me.AxWindowsMediaPlayer1.Ctlcontrols, IWMPControls3)
         Try
             With Me.AxWindowsMediaPlayer1
@@ -139,11 +139,11 @@ Partial Public Class frmgarvirio
                             objwmpcotrols.fastForward()
                             Me.ToolStripButtonEleven.BackColor = Color.Aqua
                             Me.ToolStripButtonEight.BackColor = Color.White
-                            Me.btPlay.BackColor = Color.White
+                            Me.ToolStripButtonSeven.BackColor = Color.White
                         Case WMPLib.WMPPlayState.wmppsScanForward
                             Me.ToolStripButtonEleven.BackColor = Color.White
                             objwmpcotrols.play()
-                            Me.btPlay.BackColor = Color.LightGreen
+                            Me.ToolStripButtonSeven.BackColor = Color.LightGreen
                     End Select
                 Else
                     Select Case .playState
@@ -155,7 +155,7 @@ Partial Public Class frmgarvirio
                                 objwmpcotrols.currentPosition = objwmpcotrols.currentPosition + 10
                                 Me.ToolStripButtonEleven.BackColor = Color.Aqua
                                 Me.ToolStripButtonEight.BackColor = Color.White
-                                Me.btPlay.BackColor = Color.White
+                                Me.ToolStripButtonSeven.BackColor = Color.White
                             End If
                     End Select
                 End If
@@ -164,7 +164,7 @@ Partial Public Class frmgarvirio
             AppSettings.ErrMsg(ex.Message.ToString, "ReadWord")
         End Try
     End Sub
-    Private Sub ToggleFirstMode(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ToggleFirstMode(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripButtonTwelve.Click
         Dim objwmpsettings As IWMPSettings = Me.AxWindowsMediaPlayer1.settings
         Try
             ' The button's back colour is the only record of the loop state. Loop is turned off
@@ -181,7 +181,7 @@ Partial Public Class frmgarvirio
             AppSettings.ErrMsg(ex.Message.ToString, "setloop")
         End Try
     End Sub
-    Private Sub ToggleSecondMode(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ToggleSecondMode(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripButtonThirteen.Click
         Dim objwmpsettings As IWMPSettings = Me.AxWindowsMediaPlayer1.settings
         Try
             ' Shuffle state is read from the back colour, the same way as loop, and is treated as
@@ -197,7 +197,7 @@ Partial Public Class frmgarvirio
             AppSettings.ErrMsg(ex.Message.ToString, "setShuffle")
         End Try
     End Sub
-    Private Sub ToggleThirdMode(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ToggleThirdMode(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripButtonFourteen.Click
         Dim objwmpsettings As IWMPSettings = Me.AxWindowsMediaPlayer1.settings
         Try
             ' Auto-start state is read from the back colour and is treated as on only when the
@@ -213,7 +213,7 @@ Partial Public Class frmgarvirio
             AppSettings.ErrMsg(ex.Message.ToString, "setShuffle")
         End Try
     End Sub
-    Private Sub ToggleMute(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ToggleMute(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripButtonFifteen.Click, MenuItemT.Click
         Dim objwmpsettings As IWMPSettings = Me.AxWindowsMediaPlayer1.settings
         Try
             ' Image 11 marks muted and image 12 marks unmuted. The image index is the only record
@@ -229,20 +229,20 @@ Partial Public Class frmgarvirio
             AppSettings.ErrMsg(ex.Message.ToString, "setloop")
         End Try
     End Sub
-    Private Sub ShowOptionsDialog3(ByVal sender As Object, ByVal e As EventArgs)
-        AppServices.Forms.PlaySettings.ShowDialog()
+    Private Sub ShowOptionsDialog3(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripButtonSixteen.Click
+        My.Forms.frmsettings.ShowDialog()
     End Sub
-    Private Sub ReadTrackValue(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ReadTrackValue(ByVal sender As Object, ByVal e As EventArgs) Handles SeekBar.Click
         Dim imousey As Double = CDbl(sender.Value)
     End Sub
-    Private Sub SeekOnTrackClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub SeekOnTrackClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles SeekBar.MouseClick
         ' Maps the click's X pixel onto the bar's range. For example, with Maximum 100, Width 200
         ' and X 50, the value is 100 / 200 * 50 = 25. "/" divides as Double and CInt rounds to the
         ' nearest whole number.
         Me.SeekBar.Value = CInt((Me.SeekBar.Maximum / Me.SeekBar.Width) * e.X)
         AppSettings.movemusicto(Me.SeekBar.Value)
     End Sub
-    Private Sub RestoreTrackValue(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub RestoreTrackValue(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles SeekBar.MouseUp
         Dim a As Integer
         a = CInt((Me.SeekBar.Maximum / Me.SeekBar.Width) * e.X)
         ' The mapped position is only a range check here. When it lies within Minimum..Maximum,
@@ -251,7 +251,7 @@ Partial Public Class frmgarvirio
             Me.SeekBar.Value = CInt(_flags)
         End If
     End Sub
-    Private Sub SeekOnLeftButton(ByVal sender As Object, ByVal e As MouseEventArgs)
+    Private Sub SeekOnLeftButton(ByVal sender As Object, ByVal e As MouseEventArgs) Handles SeekBar.MouseMove
         If e.Button = Windows.Forms.MouseButtons.Left Then
             Dim a As Integer
             a = CInt((Me.SeekBar.Maximum / Me.SeekBar.Width) * e.X)
@@ -262,13 +262,13 @@ Partial Public Class frmgarvirio
             End If
         End If
     End Sub
-    Private Sub SetVolumeOnClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub SetVolumeOnClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles VolumeBar.MouseClick
         ' Maps the click onto the volume range. For example, with Maximum 100, Width 150 and X 75,
         ' the volume is 50. The bar value is then passed on to the player volume.
         Me.VolumeBar.Value = CInt((Me.VolumeBar.Maximum / Me.VolumeBar.Width) * e.X)
         AppSettings.voiccontrol(Me.VolumeBar.Value)
     End Sub
-    Private Sub PreviewVolume(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub PreviewVolume(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles VolumeBar.MouseMove
         Dim a As Integer
         ' Only moves the bar, and only within Minimum..Maximum. The player volume is not changed
         ' until a click.
@@ -277,16 +277,16 @@ Partial Public Class frmgarvirio
             Me.VolumeBar.Value = a
         End If
     End Sub
-    Private Sub UpdateStatusFromPlayer(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub UpdateStatusFromPlayer(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetWebBrowser.StatusTextChanged
         Me.MenuItemOne.Text = Me.SetWebBrowser.StatusText()
     End Sub
-    Private Sub ShowEncryptionLevel2(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ShowEncryptionLevel2(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles WebBrowserPane.EncryptionLevelChanged
         encryptbrowser(Me.WebBrowserPane.EncryptionLevel, Me.WebBrowserPane.EncryptionLevel.ToString)
     End Sub
-    Private Sub OnWebProgressChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.WebBrowserProgressChangedEventArgs)
+    Private Sub OnWebProgressChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.WebBrowserProgressChangedEventArgs) Handles WebBrowserPane.ProgressChanged
         Me.MenuItemOne.Text = Me.WebBrowserPane.StatusText()
     End Sub
-    Private Sub UpdateStatusText(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub UpdateStatusText(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles WebBrowserPane.StatusTextChanged
         Me.MenuItemOne.Text = Me.WebBrowserPane.StatusText()
     End Sub
     Public Sub Webbrowser_Progchages(ByVal sender As System.Windows.Forms.WebBrowser, ByVal e As EventArgs)
@@ -349,16 +349,16 @@ Partial Public Class frmgarvirio
             AppSettings.ErrMsg(ex.Message.ToString, "Movefiles")
         End Try
     End Sub
-    Private Sub RefreshCdRomFiles(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RefreshCdRomFiles(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItemC.Click
         Get_CDRomFiles()
     End Sub
-    Private Sub OpenHelpLink(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OpenHelpLink(ByVal sender As Object, ByVal e As EventArgs) Handles MenuItemEighteen.Click
         Process.Start("https://www.studio.example/")
     End Sub
-    Private Sub CheckAllItems(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckAllItems(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenFileButton.Click
         Try
-            For i As Integer = 0 To mnuburnfilesview.Items.Count - 1
-                mnuburnfilesview.Items(i).Checked = True
+            For i As Integer = 0 To FileList.Items.Count - 1
+                FileList.Items(i).Checked = True
             Next
             ' Recounts after checking so the displayed amount matches the checked items.
             burnfilesamountdisplay()
@@ -366,33 +366,33 @@ Partial Public Class frmgarvirio
             AppSettings.ErrMsg(ex.Message.ToString, "Deselect")
         End Try
     End Sub
-    Private Sub RemoveSelectedItems2(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RemoveSelectedItems2(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonTwentyFour.Click
         Dim litems As ListViewItem
         Try
-            For Each litems In mnuburnfilesview.SelectedItems
+            For Each litems In FileList.SelectedItems
                 litems.Remove()
             Next
-            mnuburnfilesview.Refresh()
+            FileList.Refresh()
             ' Recounts after removal so the displayed amount matches the remaining items.
             burnfilesamountdisplay()
         Catch ex As Exception
             AppSettings.ErrMsg(ex.Message.ToString, "Remove")
         End Try
     End Sub
-    Private Sub ClearItems(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ClearItems(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PauseButton.Click
         Try
-            mnuburnfilesview.Items.Clear()
-            mnuburnfilesview.Refresh()
+            FileList.Items.Clear()
+            FileList.Refresh()
             ' Clearing the list also resets the sample table display.
             AppSettings.ShowSampleTable(AppSettings.SampleTable, False)
         Catch ex As Exception
             AppSettings.ErrMsg(ex.Message.ToString, "Clear")
         End Try
     End Sub
-    Private Sub UpdateBurnAmount(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub UpdateBurnAmount(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FileList.SelectedIndexChanged
         burnfilesamountdisplay()
     End Sub
-    Private Sub ProcessBurnText(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ProcessBurnText(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VolumeComboBox.TextChanged
         Dim ayplaylistitem As New ArrayList
         Dim cdromdrivename As String = String.Empty
         Dim toatolfiles As New ArrayList
@@ -406,7 +406,7 @@ Partial Public Class frmgarvirio
             AppSettings.ErrMsg(ex.Message.ToString, "Additem")
         End Try
     End Sub
-    Private Sub LoadPlaylistToList(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LoadPlaylistToList(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItemTen.Click, SetHelpMenuItem.Click
         ' This runs before the Try, so an empty box text makes Remove throw out of the handler.
         ' The last character is dropped to form the drive specifier.
         Dim objCDromObject As IWMPCdrom = AxWindowsMediaPlayer1.cdromCollection.getByDriveSpecifier(CType(PlaylistComboBox, ToolStripControlHost).Text.Remove(CType(PlaylistComboBox, ToolStripControlHost).Text.Length - 1, 1))
@@ -432,7 +432,7 @@ Partial Public Class frmgarvirio
             AppSettings.ErrMsg(ex.Message.ToString, "Getfile")
         End Try
     End Sub
-    Private Sub LoadPlaylistToView(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LoadPlaylistToView(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NextButton.Click
         Dim objCDromObject As IWMPCdrom = AxWindowsMediaPlayer1.cdromCollection.getByDriveSpecifier(CType(PlaylistComboBox, ToolStripControlHost).Text.Remove(CType(PlaylistComboBox, ToolStripControlHost).Text.Length - 1, 1))
         Dim objwmpplaylist As IWMPPlaylist = Nothing
         Dim strtackfile As String = String.Empty
@@ -459,13 +459,13 @@ Partial Public Class frmgarvirio
             AppSettings.ErrMsg(ex.Message.ToString, "Gettiems")
         End Try
     End Sub
-    Private Sub CheckAllEntries(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckAllEntries(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PreviousButton.Click
         Dim litems As New ListViewItem
         For Each litems In Me.TrackList.Items
             litems.Checked = True
         Next
     End Sub
-    Private Sub UncheckAllEntries(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub UncheckAllEntries(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RepeatButton.Click
         Dim litems As New ListViewItem
         For Each litems In Me.TrackList.Items
             If litems.Checked Then
@@ -473,16 +473,13 @@ Partial Public Class frmgarvirio
             End If
         Next
     End Sub
-    Private Sub ClearListAndView(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ClearListAndView(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ShuffleButton.Click
         Me.TrackList.Items.Clear()
-        ' ListView.Clear removes the columns as well as the items, so the view is left with no
-        ' headers.
-        Me.TrackList.Clear()
     End Sub
-    Private Sub ReadProfileSetting(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ReadProfileSetting(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonFour.Click
         Me.StartCdRip(CStr(0))
     End Sub
-    Private Sub ConfirmStopRip(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ConfirmStopRip(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VolumeUpButton.Click, StopCommandButton.Click
         Dim controls As IWMPControls = Me.AxWindowsMediaPlayer1.Ctlcontrols
         Dim objwampcontrols As IWMPControls3 = CType(controls, IWMPControls3)
         ' Looks up the drive outside the Try, using the same last-character trim as the playlist
@@ -507,15 +504,15 @@ Partial Public Class frmgarvirio
     Private Sub OnEmptyClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
     End Sub
-    Private Sub ShowContextMenu(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ShowContextMenu(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonTwentyTwo.Click
         ' Hides the other panels first so the context menu is not drawn behind them.
-        cdromcontrol.Visible = False
-        cplaysetting.Visible = False
-        nbPagerset.Visible = False
+        MediaContextMenu.Visible = False
+        mnumediaplayer.Visible = False
+        ContextMenuB.Visible = False
         Me.SetListContextMenu.Show(Me.SetListContextMenu, Me.SetListContextMenu.Location.X, Me.SetListContextMenu.Location.Y)
         Me.SetListContextMenu.BringToFront()
     End Sub
-    Private Sub AddTextEntry(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub AddTextEntry(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VolumeComboBox.DropDown
         Dim ayplaylistitem As New ArrayList
         If Not CType(VolumeComboBox, ToolStripControlHost).Text.Contains("base") Then
             ayplaylistitem = AppSettings.GetPlaylistItems(4, CType(VolumeComboBox, ToolStripControlHost).Text.Remove(CType(VolumeComboBox, ToolStripControlHost).Text.Length - 1, 1))

@@ -174,45 +174,11 @@ Partial Public Class frmgarvirio
 
 #Region " Variables "
 
-    Private _playbackState As PlaybackState
+    Private _playbackState As WMPLib.WMPPlayState
     Private _currentTrack As Integer
     Private _lastIndex As Integer
     Private _flags As UInteger
 #End Region
 
-
-#Region " INI File APIs"
-
-    ''' <summary>
-    ''' Returns False on failure. Because SetLastError is set, Marshal.GetLastWin32Error read
-    ''' straight after the call gives the reason. Passing Nothing for vl deletes the key, and
-    ''' passing Nothing for key deletes the whole app section with all its keys. A _file without a
-    ''' directory is resolved against the Windows directory rather than the working directory, so a
-    ''' full path keeps the settings next to where they are expected. Strings go through the ANSI
-    ''' entry point, as with the read call.
-    ''' </summary>
-    <DllImport("kernel32.dll", EntryPoint:="WritePrivateProfileString", SetLastError:=True)>
-    Private Shared Function WritePrivateProfileString(ByVal app As String, ByVal key As String, ByVal vl As String, ByVal _file As String) As Boolean
-    End Function
-
-
-    ''' <summary>
-    ''' Returns the number of characters copied into keyValue, not counting the terminating null.
-    ''' When the value does not fit, it is cut to keyValueMaxLength minus one characters and that
-    ''' count is returned, so a result of keyValueMaxLength - 1 may mean the text was truncated.
-    ''' keyValueMaxLength must not exceed the StringBuilder's capacity, because the native side
-    ''' writes up to that many characters into a buffer sized from the capacity. When the section or
-    ''' key is missing, defaultValueIfNotFound is copied instead, so a missing key and a stored
-    ''' value equal to the default read back the same. Passing Nothing as sectionName returns every
-    ''' section name separated by nulls, and the StringBuilder then shows only the first of them. No
-    ''' CharSet is given, so the ANSI entry point is bound and text outside the current code page
-    ''' does not survive the round trip.
-    ''' </summary>
-    <DllImport("kernel32.dll", EntryPoint:="GetPrivateProfileString", SetLastError:=True)>
-    Private Shared Function GetPrivateProfileString(ByVal sectionName As String, ByVal keyName As String, ByVal defaultValueIfNotFound As String,
-    ByVal keyValue As StringBuilder, ByVal keyValueMaxLength As Integer, ByVal fileName As String) As Integer
-    End Function
-
-#End Region
 
 End Class

@@ -5,7 +5,7 @@ Public Class frmiedialogfavs
         ' An empty name keeps the dialog open. The form closes only after the save call
         ' returns.
         If Me.DisplayNameTextBox.Text <> String.Empty Then
-            My.Forms.frmgarvirio.SaveIEFavourite(sender.name)
+            My.Forms.frmgarvirio.SaveIEFavourite(Me.DisplayNameTextBox.Text)
             Me.Close()
         Else
             MsgBox("Name is empty please type in a name")

@@ -6,7 +6,7 @@ Public Class frminfo
         Dim plstitem As New ArrayList
         infoListView.View = View.Details
 
-        lv = frmMain.ListView1
+        lv = frmgarvirio.SetMusicList
         ' With no selection, the dialog shows a message and closes itself.
         If lv.SelectedItems.Count > 0 Then
             For j As Integer = 0 To lv.SelectedItems.Count - 1

@@ -8,12 +8,12 @@ Public Class frmplaylistname
         Try
             ' A blank or all-space name saves nothing, but the dialog still closes.
             If txtmusiclstname.Text.Trim.Length > 0 Then
-                If chkaddfiles.Checked AndAlso frmmain.MusicListView.SelectedItems.Count > 0 Then
-                    For i = 0 To frmmain.MusicListView.SelectedItems.Count - 1
-                        filename = frmmain.MusicListView.SelectedItems(i).Text
+                If chkaddfiles.Checked AndAlso frmgarvirio.SetMusicList.SelectedItems.Count > 0 Then
+                    For i = 0 To frmgarvirio.SetMusicList.SelectedItems.Count - 1
+                        filename = frmgarvirio.SetMusicList.SelectedItems(i).Text
                         ' Sub-item 3 of the main list holds the folder; each path is folder,
                         ' backslash, then item text.
-                        dirname = frmmain.MusicListView.SelectedItems(i).SubItems(3).Text
+                        dirname = frmgarvirio.SetMusicList.SelectedItems(i).SubItems(3).Text
                         sSongList.Add(dirname & "\" & filename)
                     Next
                 End If

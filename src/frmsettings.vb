@@ -58,7 +58,7 @@ Public Class frmsettings
 
             ' TopMost is cleared while this form is open. Only OK sets it again from the check
             ' box, so after CANCEL it stays off even when stayontop is 1.
-            frmmusicplayer.TopMost = False
+            frmgarvirio.TopMost = False
             'Display all filetypes list i wanted 
             FileTypesList.Items.Clear()
             FileTypesList.Refresh()
@@ -180,8 +180,7 @@ Public Class frmsettings
                 tmp = lconvertstring.Substring(0, lconvertstring.Length - 1)
                 regkey.SetValue(AppSettings.filetypevariblekey, tmp)
                 'filetypes
-                ReDim AppSettings.filetypes(-1)
-                AppSettings.filetypes = tmp.Split("|"c)
+                AppSettings.setfiletypes(tmp)
             End If
 
             ''filltouchplaynow
@@ -231,10 +230,10 @@ Public Class frmsettings
             'staytotop
             If OnTopCheckBox.Checked = True Then
                 ' Applied to the main window at once, as well as stored.
-                frmmusicplayer.TopMost = True
+                frmgarvirio.TopMost = True
                 AppSettings.stayontop = 1
             Else
-                frmmusicplayer.TopMost = False
+                frmgarvirio.TopMost = False
                 AppSettings.stayontop = 0
             End If
             regkey.SetValue(AppSettings.stayontoprgsetttingname, AppSettings.stayontop)
@@ -244,10 +243,10 @@ Public Class frmsettings
                 AppSettings.autoplayvalue = 1
                 ' Autoplay also goes straight to the player control; the other flags are only
                 ' stored.
-                frmmusicplayer.AxWindowsMediaPlayer1.settings.autoStart = True
+                frmgarvirio.AxWindowsMediaPlayer1.settings.autoStart = True
             Else
                 AppSettings.autoplayvalue = 0
-                frmmusicplayer.AxWindowsMediaPlayer1.settings.autoStart = False
+                frmgarvirio.AxWindowsMediaPlayer1.settings.autoStart = False
             End If
             regkey.SetValue(AppSettings.autoplaysettingvar, AppSettings.autoplayvalue)
 

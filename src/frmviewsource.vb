@@ -7,16 +7,16 @@ Public Class frmviewsource
     Private Sub ToolStripbtnsave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripbtnsave.Click
         Dim strfilename As String
         With frmgarvirio
-            .SaveFileDialog1.DefaultExt = "rtf"
-            .SaveFileDialog1.OverwritePrompt = True
-            .SaveFileDialog1.Filter = "Text (*.rtf)|*.rtf|Plain Text (*.txt)|*.txt"
-            If .SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
-                strfilename = .SaveFileDialog1.FileName
+            .SetSaveFileDialog.DefaultExt = "rtf"
+            .SetSaveFileDialog.OverwritePrompt = True
+            .SetSaveFileDialog.Filter = "Text (*.rtf)|*.rtf|Plain Text (*.txt)|*.txt"
+            If .SetSaveFileDialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
+                strfilename = .SetSaveFileDialog.FileName
                 ' FilterIndex is one-based and follows the order of the Filter string: 1 saves as
                 ' RTF with formatting, 2 saves as plain text.
-                If .SaveFileDialog1.FilterIndex = 1 Then
+                If .SetSaveFileDialog.FilterIndex = 1 Then
                     txtrichbox.SaveFile(strfilename, RichTextBoxStreamType.RichText)
-                ElseIf .SaveFileDialog1.FilterIndex = 2 Then
+                ElseIf .SetSaveFileDialog.FilterIndex = 2 Then
                     txtrichbox.SaveFile(strfilename, RichTextBoxStreamType.PlainText)
                 End If
             End If

@@ -1,0 +1,125 @@
+' Stand-in for the Windows INI functions GetPrivateProfileString / WritePrivateProfileString (kernel32): reads and writes real INI files.
+Imports System.Text
+
+Namespace IniFiles
+
+    Public Module PrivateProfile
+
+        ''' <summary>
+        ''' Copies the value of key in section (or defaultValue when either is missing) into result,
+        ''' cut to size - 1 characters, and returns the number of characters copied. A missing file
+        ''' reads as empty. Section and key names are case-insensitive.
+        ''' </summary>
+        Public Function GetPrivateProfileString(ByVal section As String, ByVal key As String, ByVal defaultValue As String, ByVal result As StringBuilder, ByVal size As Integer, ByVal fileName As String) As Integer
+            Dim value As String = If(defaultValue, "")
+            Dim lines As List(Of String) = ReadLines(fileName)
+            Dim header As Integer = FindSection(lines, section)
+            If header >= 0 Then
+                Dim i As Integer = FindKey(lines, header, key)
+                If i >= 0 Then value = ValueOf(lines(i))
+            End If
+            If size <= 0 Then
+                value = ""
+            ElseIf value.Length > size - 1 Then
+                value = value.Substring(0, size - 1)
+            End If
+            If result IsNot Nothing Then
+                result.Length = 0
+                result.Append(value)
+            End If
+            Return value.Length
+        End Function
+
+        ''' <summary>
+        ''' Adds or replaces key=value in section (the section is added at the end when missing).
+        ''' value Nothing deletes the key; key Nothing deletes the whole section. Other lines keep
+        ''' their order. Returns False when the file cannot be written (e.g. its folder is missing).
+        ''' </summary>
+        Public Function WritePrivateProfileString(ByVal section As String, ByVal key As String, ByVal value As String, ByVal fileName As String) As Boolean
+            Try
+                If section Is Nothing OrElse String.IsNullOrEmpty(fileName) Then Return False
+                Dim lines As List(Of String) = ReadLines(fileName)
+                Dim header As Integer = FindSection(lines, section)
+                If key Is Nothing Then
+                    If header < 0 Then Return True
+                    lines.RemoveRange(header, SectionEnd(lines, header) - header)
+                ElseIf value Is Nothing Then
+                    Dim i As Integer = If(header < 0, -1, FindKey(lines, header, key))
+                    If i < 0 Then Return True
+                    lines.RemoveAt(i)
+                ElseIf header < 0 Then
+                    lines.Add("[" & section & "]")
+                    lines.Add(key & "=" & value)
+                Else
+                    Dim i As Integer = FindKey(lines, header, key)
+                    If i >= 0 Then
+                        lines(i) = lines(i).Substring(0, lines(i).IndexOf("="c)).TrimEnd() & "=" & value ' keeps the key as written
+                    Else
+                        ' After the section's last non-blank line.
+                        Dim e As Integer = SectionEnd(lines, header)
+                        Do While e - 1 > header AndAlso lines(e - 1).Trim().Length = 0
+                            e -= 1
+                        Loop
+                        lines.Insert(e, key & "=" & value)
+                    End If
+                End If
+                File.WriteAllLines(fileName, lines.ToArray())
+                Return True
+            Catch ex As Exception
+                Return False
+            End Try
+        End Function
+
+        Private Function ReadLines(ByVal fileName As String) As List(Of String)
+            Try
+                If Not String.IsNullOrEmpty(fileName) AndAlso File.Exists(fileName) Then Return New List(Of String)(File.ReadAllLines(fileName))
+            Catch ex As Exception
+            End Try
+            Return New List(Of String)
+        End Function
+
+        ' The name in a "[Name]" line, or Nothing when the line is not a section header.
+        Private Function SectionName(ByVal line As String) As String
+            Dim t As String = line.Trim()
+            Dim close As Integer = t.IndexOf("]"c)
+            If t.StartsWith("[") AndAlso close > 0 Then Return t.Substring(1, close - 1).Trim()
+            Return Nothing
+        End Function
+
+        Private Function FindSection(ByVal lines As List(Of String), ByVal section As String) As Integer
+            If section Is Nothing Then Return -1
+            For i As Integer = 0 To lines.Count - 1
+                If String.Equals(SectionName(lines(i)), section.Trim(), StringComparison.OrdinalIgnoreCase) Then Return i
+            Next
+            Return -1
+        End Function
+
+        ' The index of the next section header after header, or the line count.
+        Private Function SectionEnd(ByVal lines As List(Of String), ByVal header As Integer) As Integer
+            Dim i As Integer = header + 1
+            Do While i < lines.Count AndAlso SectionName(lines(i)) Is Nothing
+                i += 1
+            Loop
+            Return i
+        End Function
+
+        Private Function FindKey(ByVal lines As List(Of String), ByVal header As Integer, ByVal key As String) As Integer
+            If key Is Nothing Then Return -1
+            For i As Integer = header + 1 To SectionEnd(lines, header) - 1
+                Dim t As String = lines(i).Trim()
+                Dim eq As Integer = t.IndexOf("="c)
+                If eq >= 0 AndAlso Not t.StartsWith(";") AndAlso String.Equals(t.Substring(0, eq).Trim(), key.Trim(), StringComparison.OrdinalIgnoreCase) Then Return i
+            Next
+            Return -1
+        End Function
+
+        ' The text after "=", trimmed, without one pair of surrounding quotes.
+        Private Function ValueOf(ByVal line As String) As String
+            Dim v As String = line.Substring(line.IndexOf("="c) + 1).Trim()
+            If v.Length >= 2 AndAlso (v(0) = """"c OrElse v(0) = "'"c) AndAlso v(v.Length - 1) = v(0) Then v = v.Substring(1, v.Length - 2)
+            Return v
+        End Function
+
+    End Module
+
+End Namespace
