@@ -52,14 +52,14 @@ Partial Public Class frmgarvirio
                                 End If
                                 encryptbrowser(carrweb.EncryptionLevel, carrweb.EncryptionLevel.ToString)
                                 MenuItemOne.Text = carrweb.StatusText
-                                SetMainTabs.SelectedTab.ToolTipText = carrweb.Url.AbsoluteUri.ToString
+                                SetMainTabs.SelectedTab.ToolTipText = carrweb.Url?.AbsoluteUri
                                 ' Recent addresses are appended under the first root node of
                                 ' WebViewTree, so that node must exist. iCounTer1 is compared
                                 ' against that node's child count.
                                 If WebViewTree.Nodes.Item(0).Nodes.Count < AppSettings.iCounTer1 Then
                                     CType(WebViewTree.Nodes.Item(0), TreeNode).Nodes.Add(newwebvalue.ToString)
                                 Else
-                                    WebViewTree.Nodes.Item(0).Nodes.RemoveAt(AppSettings.iCounTer1)
+                                    WebViewTree.Nodes.Item(0).Nodes.RemoveAt(0)
                                     CType(WebViewTree.Nodes.Item(0), TreeNode).Nodes.Add(newwebvalue.ToString)
                                 End If
                             Else
