@@ -1,5 +1,5 @@
 Public Class frmviewsource
-    Private Sub frmviewsource_KeyDown(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frmviewsource_KeyDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.KeyDown
         Me.Close()
     End Sub
 
@@ -35,6 +35,7 @@ Public Class frmviewsource
             If e.KeyCode = Keys.Enter Then
                 'Find the first occurrence
                 Found = txtrichbox.Find(ToolStripTxtfind.Text, 0, txtrichbox.Text.Length, RichTextBoxFinds.None)
+                txtrichbox.Select(Found, ToolStripTxtfind.Text.Length)
 
                 'Color the first occurrence
                 txtrichbox.SelectionFont = New Font("Tahoma", 12, FontStyle.Bold)
@@ -46,6 +47,7 @@ Public Class frmviewsource
                         ' Find selects each match, so the font and colour on the next two lines
                         ' apply to that match.
                         Found = txtrichbox.Find(ToolStripTxtfind.Text, i, txtrichbox.Text.Length, RichTextBoxFinds.None)
+                        txtrichbox.Select(Found, ToolStripTxtfind.Text.Length)
                         txtrichbox.SelectionFont = New Font("Tahoma", 12, FontStyle.Bold)
                         txtrichbox.SelectionColor = Color.Red
                         ' Next adds 1, so the next search starts one character after this match's
