@@ -39,7 +39,7 @@ Public Module AppSettings
     Public autoaddtolist As Integer = 1
     Public stayontop As Integer = 0
     Public hidepanel As Integer = 1
-    Public expandtree As Integer = 1
+    Public expandtree As Integer = 0
     Public showtooltip As Integer = 1
     Public allowmultipleinstance As Integer = 1
     Public historyrecentvisit As Integer = 10
