@@ -28,7 +28,18 @@ Public Module AppSettings
 
 #Region " Settings "
     Public musiclistsettingarray As String() = {"auto", "manual"}
-    Public musicsetting As String = "auto"
+    ''' <summary>
+    ''' The music-list setting as stored under the key, "auto" when none is stored. OK writes it
+    ''' only to the key, so it is read from there each time.
+    ''' </summary>
+    Public ReadOnly Property musicsetting As String
+        Get
+            Using regkey As RegistryKey = Registry.LocalMachine.OpenSubKey(prodvrotopkey)
+                If regkey Is Nothing Then Return musiclistsettingarray(0)
+                Return CStr(regkey.GetValue(musicsettingvar, musiclistsettingarray(0)))
+            End Using
+        End Get
+    End Property
     ''' <summary>Every known media type, each ending in its check flag: 1 in use, 0 not.</summary>
     Public filetypes As String() = {"mp31", "wma1", "wav1", "mid1", "ogg1", "flac1", "m4a1", "aac1", "avi1", "wmv1", "mpg1", "mp41", "mov1", "asf1", "jpg0", "gif0", "png0", "bmp0", "htm0", "html0"}
     Public autoplayvalue As Integer = 1
@@ -153,7 +164,7 @@ Public Module AppSettings
             For Each value As String In filetypes
                 If value.EndsWith("1") Then checkedtypes.Add(value.Substring(0, value.Length - 1))
             Next
-            regkey.SetValue(musicsettingvar, musicsetting)
+            regkey.SetValue(musicsettingvar, musiclistsettingarray(0))
             regkey.SetValue(filetypevariblekey, String.Join(spracterstringseperator, checkedtypes.ToArray))
             regkey.SetValue(touchplaynowsettingvar, fillfromnowplay)
             regkey.SetValue(menuhidesettingvar, menuautohide)
@@ -171,7 +182,6 @@ Public Module AppSettings
             regkey.SetValue(customhome, homepageotherain)
             regkey.SetValue("refresh", refreshicon)
         End If
-        musicsetting = CStr(regkey.GetValue(musicsettingvar, musicsetting))
         setfiletypes(CStr(regkey.GetValue(filetypevariblekey, String.Empty)))
         fillfromnowplay = CInt(regkey.GetValue(touchplaynowsettingvar, fillfromnowplay))
         menuautohide = CInt(regkey.GetValue(menuhidesettingvar, menuautohide))
