@@ -12,6 +12,7 @@ Public Class frmsettings
                 AutoPlayCheckBox.Checked = False
             End If
             'Display the music list settings to the combo box 
+            MusicListComboBox.Items.Clear()
             For Each value As String In AppSettings.musiclistsettingarray
                 MusicListComboBox.Items.Add(value)
                 ' Selects the entry equal to the stored setting; if none matches, nothing is
