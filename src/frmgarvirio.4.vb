@@ -442,6 +442,7 @@ End Sub
                         Next
 
                         sender.BeginUpdate()
+                        sender.EndUpdate()
 
                     Catch ex As UnauthorizedAccessException
 
