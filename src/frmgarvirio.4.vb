@@ -352,7 +352,7 @@ End Sub
                 End If
 
 
-                direct = direct.Replace("root", String.Empty)
+                direct = If(direct = "root", String.Empty, direct)
 
                 If System.IO.Directory.Exists(direct) Then
                     Try
@@ -409,7 +409,7 @@ End Sub
                         Else
                             directoryLast = e.Node.Name
                         End If
-                        directoryLast = directoryLast.Replace("root", String.Empty)
+                        directoryLast = If(directoryLast = "root", String.Empty, directoryLast)
 
                         For Each FilesName As String In System.IO.Directory.GetFiles(directoryLast)
 
@@ -540,7 +540,7 @@ End Sub
                 Else
                     direct = e.Node.Name
                 End If
-                direct = direct.Replace("root", String.Empty)
+                direct = If(direct = "root", String.Empty, direct)
                 If System.IO.Directory.Exists(direct) Then
                     Try
                         For Each directoryName As String In System.IO.Directory.GetDirectories(direct)
@@ -587,7 +587,7 @@ End Sub
                         Else
                             direct = e.Node.Name
                         End If
-                        direct = direct.Replace("root", String.Empty)
+                        direct = If(direct = "root", String.Empty, direct)
 
                         For Each FilesName As String In System.IO.Directory.GetFiles(direct)
                             directSplit = FilesName.Split("\"c, "/"c)
