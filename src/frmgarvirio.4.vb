@@ -212,7 +212,7 @@ Partial Public Class frmgarvirio
 
             ' A dragged TreeNode is ignored here as well.
             If e.Data.GetDataPresent("System.Windows.Forms.TreeNode", False) Then
-            ElseIf e.Data.GetDataPresent("System.String[]") Then
+            ElseIf e.Data.GetDataPresent(DataFormats.FileDrop) Then
                 Dim treevw As TreeView = CType(sender, TreeView)
                 Dim screenPoint As Point = New Point(e.X, e.Y)
                 Dim location As Point = treevw.PointToClient(screenPoint)
@@ -226,7 +226,7 @@ Partial Public Class frmgarvirio
 
                 End If
 
-                Dim infoArray As String() = CType(e.Data.GetData("System.String[]", False), String())
+                Dim infoArray As String() = CType(e.Data.GetData(DataFormats.FileDrop, False), String())
                 For u As Integer = 0 To infoArray.Length - 1
 
                     ' Dropped files are added as they are; only files found inside dropped folders
