@@ -297,9 +297,19 @@ Public Module AppSettings
 #End Region
 
 #Region " Music list and playlists "
-    Public OpensubFoldersloaded As New ArrayList
-    Public ListeDefichiers As New ArrayList
-    Public g_Strtreeviewstartstruct As New ArrayList
+    ''' <summary>The files getfileslist collects; the music list's collectors read it under their own names.</summary>
+    Public ReadOnly g_Strtreeviewstartstruct As New ArrayList
+    Public ReadOnly Property OpensubFoldersloaded As ArrayList
+        Get
+            Return g_Strtreeviewstartstruct
+        End Get
+    End Property
+    Public ReadOnly Property ListeDefichiers As ArrayList
+        Get
+            Return g_Strtreeviewstartstruct
+        End Get
+    End Property
+
     Public _filetoplayNext As New ArrayList
     Public strbrowsefiletypes As New ArrayList
 
