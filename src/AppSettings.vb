@@ -310,7 +310,22 @@ Public Module AppSettings
         End Get
     End Property
 
-    Public _filetoplayNext As New ArrayList
+    ''' <summary>The files queued to play next, each also handed to the player as its next item.</summary>
+    Public ReadOnly _filetoplayNext As New PlayNextList
+    Public Class PlayNextList
+        Inherits ArrayList
+        ''' <summary>Appends the file to the player's current playlist; with none open, opens it.</summary>
+        Public Overrides Function Add(ByVal value As Object) As Integer
+            With frmgarvirio.AxWindowsMediaPlayer1
+                If .currentPlaylist.count = 0 Then
+                    .URL = CStr(value)
+                Else
+                    .currentPlaylist.appendItem(.newMedia(CStr(value)))
+                End If
+            End With
+            Return MyBase.Add(value)
+        End Function
+    End Class
     Public strbrowsefiletypes As New ArrayList
 
     ''' <summary>Adds a row for each media file: name, duration, type and, in sub-item 3, its folder.</summary>
