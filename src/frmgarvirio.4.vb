@@ -449,7 +449,7 @@ End Sub
                     End Try
                 Else
 
-                    lastBackSlash = direct.LastIndexOf("")
+                    lastBackSlash = direct.LastIndexOf("\")
 
                     fullPath = direct.Substring(lastBackSlash + 1, direct.Length - (lastBackSlash + 1))
                     filterdArray = Isfiles(direct)
