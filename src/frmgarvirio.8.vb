@@ -583,7 +583,7 @@ Partial Public Class frmgarvirio
     Private Sub GoForwardClick(ByVal e As Object, ByVal fr As EventArgs) Handles MenuItemO.Click
         ExecuteBrowserCommand(2)
     End Sub
-    Private Sub NavigateToNodeClick(ByVal e As Object, ByVal fr As EventArgs) Handles MenuItemTwenty.Click, SetNetworkTree.DoubleClick
+    Private Sub NavigateToNodeClick(ByVal e As Object, ByVal fr As EventArgs) Handles MenuItemTwenty.Click
         Dim targetUri As Uri = Nothing
         Dim validfname As String = String.Empty
         Try
