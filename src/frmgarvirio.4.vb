@@ -20,15 +20,15 @@ Partial Public Class frmgarvirio
     Private Sub UpdateDropEffectForFiles(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles SetMusicList.DragEnter
         Try
 
-            ' FileDrop allows every effect and a dragged TreeNode only Copy. Anything else gets
-            ' None, so no drop happens.
+            ' FileDrop allows every effect and a dragged TreeNode only Move, the one effect the
+            ' trees' drags allow. Anything else gets None, so no drop happens.
             If e.Data.GetDataPresent(DataFormats.FileDrop) Then
 
                 e.Effect = DragDropEffects.All
 
             ElseIf (e.Data.GetDataPresent("System.Windows.Forms.TreeNode", False)) Then
 
-                e.Effect = DragDropEffects.Copy
+                e.Effect = DragDropEffects.Move
             Else
                 e.Effect = DragDropEffects.None
             End If
@@ -755,7 +755,7 @@ End Sub
     Private Sub UpdateDropEffectAll(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles AxWindowsMediaPlayer1.DragEnter
         Try
             ' Here a dragged TreeNode gets every effect, unlike the tree handler, which allows
-            ' only Copy.
+            ' only Move.
             If e.Data.GetDataPresent(DataFormats.FileDrop) Then
                 e.Effect = DragDropEffects.All
             ElseIf e.Data.GetDataPresent("System.Windows.Forms.TreeNode", False) Then
