@@ -120,8 +120,9 @@ Partial Public Class frmgarvirio
         End Try
     End Sub
     Sub treenetwork_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles SetNetworkTree.DragEnter
-        ' Every drag over the network tree shows Move, whatever the data.
-        e.Effect = DragDropEffects.Move
+        ' Every drag over the network tree may move or copy, whatever the data (a file
+        ' manager's drag on X11 offers Copy only).
+        e.Effect = DragDropEffects.Move Or DragDropEffects.Copy
     End Sub
 
     Sub Treewebview_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles WebViewTree.DragDrop
