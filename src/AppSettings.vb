@@ -307,10 +307,35 @@ Public Module AppSettings
 #End Region
 
 #Region " Music list and playlists "
-    Public OpensubFoldersloaded As New ArrayList
-    Public ListeDefichiers As New ArrayList
-    Public g_Strtreeviewstartstruct As New ArrayList
-    Public _filetoplayNext As New ArrayList
+    ''' <summary>The files getfileslist collects; the music list's collectors read it under their own names.</summary>
+    Public ReadOnly g_Strtreeviewstartstruct As New ArrayList
+    Public ReadOnly Property OpensubFoldersloaded As ArrayList
+        Get
+            Return g_Strtreeviewstartstruct
+        End Get
+    End Property
+    Public ReadOnly Property ListeDefichiers As ArrayList
+        Get
+            Return g_Strtreeviewstartstruct
+        End Get
+    End Property
+
+    ''' <summary>The files queued to play next, each also handed to the player as its next item.</summary>
+    Public ReadOnly _filetoplayNext As New PlayNextList
+    Public Class PlayNextList
+        Inherits ArrayList
+        ''' <summary>Appends the file to the player's current playlist; with none open, opens it.</summary>
+        Public Overrides Function Add(ByVal value As Object) As Integer
+            With frmgarvirio.AxWindowsMediaPlayer1
+                If .currentPlaylist.count = 0 Then
+                    .URL = CStr(value)
+                Else
+                    .currentPlaylist.appendItem(.newMedia(CStr(value)))
+                End If
+            End With
+            Return MyBase.Add(value)
+        End Function
+    End Class
     Public strbrowsefiletypes As New ArrayList
 
     ''' <summary>Adds a row for each media file: name, duration, type and, in sub-item 3, its folder.</summary>

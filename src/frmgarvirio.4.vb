@@ -20,15 +20,15 @@ Partial Public Class frmgarvirio
     Private Sub UpdateDropEffectForFiles(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles SetMusicList.DragEnter
         Try
 
-            ' FileDrop allows every effect and a dragged TreeNode only Copy. Anything else gets
-            ' None, so no drop happens.
+            ' FileDrop allows every effect and a dragged TreeNode only Move, the one effect the
+            ' trees' drags allow. Anything else gets None, so no drop happens.
             If e.Data.GetDataPresent(DataFormats.FileDrop) Then
 
                 e.Effect = DragDropEffects.All
 
             ElseIf (e.Data.GetDataPresent("System.Windows.Forms.TreeNode", False)) Then
 
-                e.Effect = DragDropEffects.Copy
+                e.Effect = DragDropEffects.Move
             Else
                 e.Effect = DragDropEffects.None
             End If
@@ -120,8 +120,9 @@ Partial Public Class frmgarvirio
         End Try
     End Sub
     Sub treenetwork_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles SetNetworkTree.DragEnter
-        ' Every drag over the network tree shows Move, whatever the data.
-        e.Effect = DragDropEffects.Move
+        ' Every drag over the network tree may move or copy, whatever the data (a file
+        ' manager's drag on X11 offers Copy only).
+        e.Effect = DragDropEffects.Move Or DragDropEffects.Copy
     End Sub
 
     Sub Treewebview_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles WebViewTree.DragDrop
@@ -212,7 +213,7 @@ Partial Public Class frmgarvirio
 
             ' A dragged TreeNode is ignored here as well.
             If e.Data.GetDataPresent("System.Windows.Forms.TreeNode", False) Then
-            ElseIf e.Data.GetDataPresent("System.String[]") Then
+            ElseIf e.Data.GetDataPresent(DataFormats.FileDrop) Then
                 Dim treevw As TreeView = CType(sender, TreeView)
                 Dim screenPoint As Point = New Point(e.X, e.Y)
                 Dim location As Point = treevw.PointToClient(screenPoint)
@@ -226,7 +227,7 @@ Partial Public Class frmgarvirio
 
                 End If
 
-                Dim infoArray As String() = CType(e.Data.GetData("System.String[]", False), String())
+                Dim infoArray As String() = CType(e.Data.GetData(DataFormats.FileDrop, False), String())
                 For u As Integer = 0 To infoArray.Length - 1
 
                     ' Dropped files are added as they are; only files found inside dropped folders
@@ -352,7 +353,7 @@ End Sub
                 End If
 
 
-                direct = direct.Replace("root", String.Empty)
+                direct = If(direct = "root", String.Empty, direct)
 
                 If System.IO.Directory.Exists(direct) Then
                     Try
@@ -409,7 +410,7 @@ End Sub
                         Else
                             directoryLast = e.Node.Name
                         End If
-                        directoryLast = directoryLast.Replace("root", String.Empty)
+                        directoryLast = If(directoryLast = "root", String.Empty, directoryLast)
 
                         For Each FilesName As String In System.IO.Directory.GetFiles(directoryLast)
 
@@ -442,13 +443,14 @@ End Sub
                         Next
 
                         sender.BeginUpdate()
+                        sender.EndUpdate()
 
                     Catch ex As UnauthorizedAccessException
 
                     End Try
                 Else
 
-                    lastBackSlash = direct.LastIndexOf("")
+                    lastBackSlash = direct.LastIndexOf("\")
 
                     fullPath = direct.Substring(lastBackSlash + 1, direct.Length - (lastBackSlash + 1))
                     filterdArray = Isfiles(direct)
@@ -539,7 +541,7 @@ End Sub
                 Else
                     direct = e.Node.Name
                 End If
-                direct = direct.Replace("root", String.Empty)
+                direct = If(direct = "root", String.Empty, direct)
                 If System.IO.Directory.Exists(direct) Then
                     Try
                         For Each directoryName As String In System.IO.Directory.GetDirectories(direct)
@@ -586,7 +588,7 @@ End Sub
                         Else
                             direct = e.Node.Name
                         End If
-                        direct = direct.Replace("root", String.Empty)
+                        direct = If(direct = "root", String.Empty, direct)
 
                         For Each FilesName As String In System.IO.Directory.GetFiles(direct)
                             directSplit = FilesName.Split("\"c, "/"c)
@@ -754,7 +756,7 @@ End Sub
     Private Sub UpdateDropEffectAll(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles AxWindowsMediaPlayer1.DragEnter
         Try
             ' Here a dragged TreeNode gets every effect, unlike the tree handler, which allows
-            ' only Copy.
+            ' only Move.
             If e.Data.GetDataPresent(DataFormats.FileDrop) Then
                 e.Effect = DragDropEffects.All
             ElseIf e.Data.GetDataPresent("System.Windows.Forms.TreeNode", False) Then
