@@ -324,14 +324,10 @@ Public Module AppSettings
     Public ReadOnly _filetoplayNext As New PlayNextList
     Public Class PlayNextList
         Inherits ArrayList
-        ''' <summary>Appends the file to the player's current playlist; with none open, opens it.</summary>
+        ''' <summary>Appends the file to the end of the player's current playlist.</summary>
         Public Overrides Function Add(ByVal value As Object) As Integer
             With frmgarvirio.AxWindowsMediaPlayer1
-                If .currentPlaylist.count = 0 Then
-                    .URL = CStr(value)
-                Else
-                    .currentPlaylist.appendItem(.newMedia(CStr(value)))
-                End If
+                .currentPlaylist.appendItem(.newMedia(CStr(value)))
             End With
             Return MyBase.Add(value)
         End Function
