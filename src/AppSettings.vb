@@ -195,6 +195,7 @@ Public Module AppSettings
     Public Sub startup()
         loadsettings()
         restartTreeView()
+        loadsourcetree()
         loadtree(frmgarvirio.WebViewTree)
         frmgarvirio.cmdmlists.Items.AddRange(playlists.ToArray)
         loadcdromdrives()
@@ -493,6 +494,16 @@ Public Module AppSettings
             Next
             tree.Nodes.Add("SEARCH BY ART ARTIST,GENRES,ALBUMS", "SEARCH BY ART ARTIST,GENRES,ALBUMS")
         End If
+    End Sub
+    ''' <summary>
+    ''' The burn tab's source tree starts with the computer's drives, each with the placeholder child
+    ''' (the key its expand handlers look for) that gives it an expand arrow.
+    ''' </summary>
+    Private Sub loadsourcetree()
+        frmgarvirio.FolderTree.Nodes.Clear()
+        For Each drive As String In Directory.GetLogicalDrives()
+            If Directory.Exists(drive) Then frmgarvirio.FolderTree.Nodes.Add(drive, drive).Nodes.Add(ResourceStrings2.cl(1477239899), String.Empty)
+        Next
     End Sub
     Public Sub restartTreeView()
         loadtree(frmgarvirio.SetNetworkTree)
