@@ -302,7 +302,12 @@ Public Module AppSettings
     Public ListeDefichiers As New ArrayList
     Public g_Strtreeviewstartstruct As New ArrayList
     Public _filetoplayNext As New ArrayList
-    Public strbrowsefiletypes As New ArrayList
+    ''' <summary>The burn drop's list: the same list getfileslist fills, so a dropped folder's files reach the burn list.</summary>
+    Public ReadOnly Property strbrowsefiletypes As ArrayList
+        Get
+            Return g_Strtreeviewstartstruct
+        End Get
+    End Property
 
     ''' <summary>Adds a row for each media file: name, duration, type and, in sub-item 3, its folder.</summary>
     Public Sub opensubfolders(ByVal files As ArrayList)
