@@ -530,12 +530,16 @@ Public Module AppSettings
         End Get
     End Property
 
-    ''' <summary>Lists every drive as "D:\" in the rip and burn drive boxes, or "No drive".</summary>
+    ''' <summary>
+    ''' Lists every drive as "D:\" in the drive boxes, or "No drive". The burn box, whose code reads
+    ''' "Empty" as no disc, lists a drive without tracks as "D:\ Empty".
+    ''' </summary>
     Public Sub loadcdromdrives()
-        For Each combo As ToolStripComboBox In New ToolStripComboBox() {frmgarvirio.PlaylistComboBox, frmgarvirio.VolumeComboBox}
+        For Each combo As ComboBox In New ComboBox() {frmgarvirio.PlaylistComboBox.ComboBox, frmgarvirio.VolumeComboBox.ComboBox, frmgarvirio.DeviceComboBox}
             combo.Items.Clear()
             For i As Integer = 0 To CdRomTotal - 1
-                combo.Items.Add(frmgarvirio.AxWindowsMediaPlayer1.cdromCollection.Item(i).driveSpecifier & "\")
+                Dim drive As WMPLib.IWMPCdrom = frmgarvirio.AxWindowsMediaPlayer1.cdromCollection.Item(i)
+                combo.Items.Add(drive.driveSpecifier & "\" & If(combo Is frmgarvirio.VolumeComboBox.ComboBox AndAlso drive.Playlist.count = 0, " Empty", String.Empty))
             Next
             If combo.Items.Count = 0 Then combo.Items.Add("No drive")
             combo.SelectedIndex = 0
@@ -564,7 +568,7 @@ Public Module AppSettings
     ''' <summary>Field n (0 name ... 5 year, as LoadPlaylistToList joins them) of each track of the drive.</summary>
     Public Function GetPlaylistItems(ByVal field As Integer, ByVal drive As String) As ArrayList
         Dim result As New ArrayList
-        Dim list As WMPLib.IWMPPlaylist = frmgarvirio.AxWindowsMediaPlayer1.cdromCollection.getByDriveSpecifier(drive).Playlist
+        Dim list As WMPLib.IWMPPlaylist = playlistofdrive(drive)
         Dim names As String() = {"name", "durationString", "Genre", "Author", "Albumn", "Year"}
         For i As Integer = 0 To list.count - 1
             result.Add(If(field < 2, CallByName(list.Item(i), names(field), CallType.Get), list.Item(i).getItemInfo(names(field))))
@@ -574,7 +578,7 @@ Public Module AppSettings
 
     ''' <summary>The disc in the drive: folder name, total time, seconds listened to, files burned.</summary>
     Public Function getriparrayforcurrentcd(ByVal mode As Integer, ByVal drive As String) As ArrayList
-        Dim list As WMPLib.IWMPPlaylist = frmgarvirio.AxWindowsMediaPlayer1.cdromCollection.getByDriveSpecifier(drive).Playlist
+        Dim list As WMPLib.IWMPPlaylist = playlistofdrive(drive)
         Dim total As Double = 0
         Dim folder As String = String.Empty
         For i As Integer = 0 To list.count - 1
@@ -582,6 +586,13 @@ Public Module AppSettings
             folder = Path.GetFileName(Path.GetDirectoryName(list.Item(i).sourceURL))
         Next
         Return New ArrayList From {folder, TimeSpan.FromSeconds(Math.Round(total)).ToString, String.Empty, pubBrowseData(strtotalburnfiles).Count}
+    End Function
+
+    ''' <summary>The drive's tracks; an unknown drive (the box shows "No drive") has none.</summary>
+    Private Function playlistofdrive(ByVal drive As String) As WMPLib.IWMPPlaylist
+        Dim cdrom As WMPLib.IWMPCdrom = frmgarvirio.AxWindowsMediaPlayer1.cdromCollection.getByDriveSpecifier(drive)
+        If cdrom Is Nothing Then Return New WMPLib.MediaPlaylist()
+        Return cdrom.Playlist
     End Function
 
     Public Sub fontriptoname()
