@@ -363,11 +363,19 @@ Namespace WMPLib
             t.Start()
         End Sub
 
+        ''' <summary>The time the drive takes to read one track while ripping.</summary>
+        Private Const TrackReadMilliseconds As Integer = 500
+
         Private Sub RipTracks(ByVal tracks As List(Of String), ByVal run As Integer)
             Try
                 Dim dest As String = RipFolder
                 Directory.CreateDirectory(dest)
                 For i As Integer = 0 To tracks.Count - 1
+                    ' A drive takes a while to read a track, so the rip can be watched and stopped.
+                    For waited As Integer = 0 To TrackReadMilliseconds - 1 Step 50
+                        If run <> _ripRun Then Return
+                        Thread.Sleep(50)
+                    Next
                     If run <> _ripRun Then Return
                     File.Copy(tracks(i), Path.Combine(dest, Path.GetFileName(tracks(i))), True)
                     If run <> _ripRun Then Return
