@@ -50,7 +50,7 @@ Public Class Issue8_BurnTests
         End Try
     End Sub
 
-    Private Shared Sub Raise(ByVal target As Control, ByVal method As String, ByVal e As EventArgs)
+    Private Shared Sub Raise(ByVal target As Object, ByVal method As String, ByVal e As EventArgs)
         target.GetType.GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {e.GetType}, Nothing).Invoke(target, {e})
     End Sub
 
@@ -130,11 +130,13 @@ Public Class Issue8_BurnTests
         Dim row As ListViewItem = M.FileList.FindItemWithText("a.wav")
         Assert.That(row.SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(s) s.Text), [Is].EqualTo({"a.wav", "2044", "2 KB", Source}))
         Dim extra As String = Harness.Wav(Harness.Data, "extra.wav", 1)
-        Dim enter As New DragEventArgs(New DataObject(DataFormats.FileDrop, {extra}), 0, 0, 0, DragDropEffects.All, DragDropEffects.None)
+        Dim node As New DataObject(New TreeNode("extra.wav") With {.Name = extra})
+        ' The list's DragEnter accepts shell files and a hidden format, so it refuses a dragged
+        ' node; its drop handler, reached with one, adds the node's file.
+        Dim enter As New DragEventArgs(node, 0, 0, 0, DragDropEffects.All, DragDropEffects.None)
         Raise(M.FileList, "OnDragEnter", enter)
-        Assert.That(enter.Effect, [Is].EqualTo(DragDropEffects.All))
-        ' A file node dragged from a tree carries its path in Name.
-        Drop(New DataObject(New TreeNode("extra.wav") With {.Name = extra}))
+        Assert.That(enter.Effect, [Is].EqualTo(DragDropEffects.None))
+        Drop(node)
         Assert.That(Names(M.FileList), [Is].EqualTo({"a.wav", "b.wav", "extra.wav", "notes.txt"}))
     End Sub
 
@@ -175,6 +177,7 @@ Public Class Issue8_BurnTests
             StartWithDrives(Environment.GetEnvironmentVariable("GARVIRIO_CDROMS"))
             Assert.That(M.VolumeComboBox.Items.Cast(Of Object).Select(Function(o) o.ToString), [Is].EqualTo({"D:\", "E:\ Empty"}))
             M.VolumeComboBox.SelectedIndex = 1
+            Raise(M.VolumeComboBox, "OnDropDown", EventArgs.Empty)
             Assert.That({M.LabelE.Text, M.LabelD.Text, M.LabelH.Text, M.LabelG.Text}, [Is].EqualTo({"Folder name: -- -- --", "Total: -- -- --", "(Listened to: --:--:--", "Burned: --:--:--)"}))
             M.VolumeComboBox.SelectedIndex = 0
             Assert.That({M.LabelE.Text, M.LabelD.Text, M.LabelG.Text}, [Is].EqualTo({"Folder name: disc1", "Total: 00:00:08", "Burned: 0"}))
@@ -273,8 +276,12 @@ Public Class Issue8_BurnTests
     Public Sub DropFromOutsideReadsAHiddenDataFormat()
         ShowBurnTab()
         Dim extra As String = Harness.Wav(Harness.Data, "extra.wav", 1)
+        Dim files As New DataObject(DataFormats.FileDrop, {extra})
+        Dim enter As New DragEventArgs(files, 0, 0, 0, DragDropEffects.All, DragDropEffects.None)
+        Raise(M.FileList, "OnDragEnter", enter)
+        Assert.That(enter.Effect, [Is].EqualTo(DragDropEffects.All))
         Dim failure As List(Of String) = Reply(DialogResult.OK)
-        Drop(New DataObject(DataFormats.FileDrop, {extra}))
+        Drop(files)
         Assert.That(failure.Single, [Does].StartWith("res:1477221804: "))
         Assert.That(M.FileList.Items.Count, [Is].EqualTo(0))
     End Sub
