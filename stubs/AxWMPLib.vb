@@ -155,7 +155,6 @@ Namespace AxWMPLib
         Private _currentIndex As Integer
         Private _position As Double
         Private _playState As WMPPlayState = WMPPlayState.wmppsUndefined
-        Private _openState As WMPOpenState = WMPOpenState.wmposUndefined
         Private _drives As CdromCollection
         Private _drivesSetting As String
         Private _lastButton As Short = 1
@@ -211,12 +210,6 @@ Namespace AxWMPLib
             End Get
         End Property
 
-        Public ReadOnly Property openState As WMPOpenState
-            Get
-                Return _openState
-            End Get
-        End Property
-
         Public ReadOnly Property Ctlcontrols As IWMPControls
             Get
                 Return _controls
@@ -269,7 +262,6 @@ Namespace AxWMPLib
         End Sub
 
         Private Sub SetOpenState(ByVal state As WMPOpenState)
-            _openState = state
             RaiseEvent OpenStateChange(Me, New _WMPOCXEvents_OpenStateChangeEvent(state))
         End Sub
 
@@ -416,10 +408,6 @@ Namespace AxWMPLib
 
         ' ---- RaiseOnXxx, as the ActiveX importer's wrappers have them ----
 
-        Public Sub RaiseOnPlayStateChange(ByVal sender As Object, ByVal e As _WMPOCXEvents_PlayStateChangeEvent)
-            RaiseEvent PlayStateChange(sender, e)
-        End Sub
-
         Public Sub RaiseOnOpenStateChange(ByVal sender As Object, ByVal e As _WMPOCXEvents_OpenStateChangeEvent)
             RaiseEvent OpenStateChange(sender, e)
         End Sub
@@ -428,10 +416,6 @@ Namespace AxWMPLib
         Public Sub RaiseOnCdromBurnStateChange(ByVal sender As Object, ByVal e As _WMPOCXEvents_CdromBurnStateChangeEvent)
             If TypeOf e.pCdromBurn Is CdromDrive Then DirectCast(e.pCdromBurn, CdromDrive).SetBurnState(e.wmpbs)
             RaiseEvent CdromBurnStateChange(sender, e)
-        End Sub
-
-        Public Sub RaiseOnCdromBurnError(ByVal sender As Object, ByVal e As _WMPOCXEvents_CdromBurnErrorEvent)
-            RaiseEvent CdromBurnError(sender, e)
         End Sub
 
         Public Sub RaiseOnCdromMediaChange(ByVal sender As Object, ByVal e As _WMPOCXEvents_CdromMediaChangeEvent)
@@ -446,33 +430,14 @@ Namespace AxWMPLib
             RaiseEvent MouseDownEvent(sender, e)
         End Sub
 
-        Public Sub RaiseOnMouseMoveEvent(ByVal sender As Object, ByVal e As _WMPOCXEvents_MouseMoveEvent)
-            RaiseEvent MouseMoveEvent(sender, e)
-        End Sub
-
-        Public Sub RaiseOnMouseUpEvent(ByVal sender As Object, ByVal e As _WMPOCXEvents_MouseUpEvent)
-            RaiseEvent MouseUpEvent(sender, e)
-        End Sub
-
         Public Sub RaiseOnModeChange(ByVal sender As Object, ByVal e As _WMPOCXEvents_ModeChangeEvent)
             RaiseEvent ModeChange(sender, e)
         End Sub
 
-        Public Sub RaiseOnMediaChange(ByVal sender As Object, ByVal e As _WMPOCXEvents_MediaChangeEvent)
-            RaiseEvent MediaChange(sender, e)
+        Public Sub RaiseOnMouseMoveEvent(ByVal sender As Object, ByVal e As _WMPOCXEvents_MouseMoveEvent)
+            RaiseEvent MouseMoveEvent(sender, e)
         End Sub
 
-        Public Sub RaiseOnMediaError(ByVal sender As Object, ByVal e As _WMPOCXEvents_MediaErrorEvent)
-            RaiseEvent MediaError(sender, e)
-        End Sub
-
-        Public Sub RaiseOnDeviceSyncError(ByVal sender As Object, ByVal e As _WMPOCXEvents_DeviceSyncErrorEvent)
-            RaiseEvent DeviceSyncError(sender, e)
-        End Sub
-
-        Public Sub RaiseOnErrorEvent(ByVal sender As Object, ByVal e As EventArgs)
-            RaiseEvent ErrorEvent(sender, e)
-        End Sub
     End Class
 
     ''' <summary>The player's Ctlcontrols: hands each call to the player.</summary>

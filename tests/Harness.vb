@@ -31,6 +31,7 @@ Public Class Harness
     Public Sub Finish()
         Watch.Stop()
         Main.Hide()
+        Directory.Delete(Data, True)
     End Sub
 
     ''' <summary>The next modal dialog is handed to this action, which must close it.</summary>
