@@ -77,6 +77,23 @@ Public Class Harness
         Return file
     End Function
 
+    ''' <summary>Calls the control's protected OnXxx, which raises the event its Handles-joined handlers serve.</summary>
+    Public Shared Sub Raise(ByVal target As Object, ByVal method As String, ByVal e As EventArgs)
+        target.GetType().GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public, Nothing, New Type() {e.GetType()}, Nothing).Invoke(target, New Object() {e})
+        Pump()
+    End Sub
+
+    ''' <summary>Answers the next dialog and keeps its title and message.</summary>
+    Public Shared Function Reply(ByVal result As DialogResult) As List(Of String)
+        Dim seen As New List(Of String)
+        OnDialog(Sub(d)
+                     Dim text As FieldInfo = d.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                     seen.Add(d.Text & ": " & If(text Is Nothing, String.Empty, CStr(text.GetValue(d))))
+                     d.DialogResult = result
+                 End Sub)
+        Return seen
+    End Function
+
     Public Shared Sub Pump()
         For i As Integer = 1 To 5
             Application.DoEvents()

@@ -28,10 +28,6 @@ Public Class Issue3_PlayerTests
     End Sub
 
     ' Calls a protected On<Event> method, so the control raises the event to its joined handler.
-    Private Shared Sub Raise(target As Object, method As String, e As EventArgs)
-        target.GetType().GetMethod(method, Hidden).Invoke(target, New Object() {e})
-    End Sub
-
     Private Shared Function Mouse(x As Integer, Optional button As MouseButtons = MouseButtons.Left) As MouseEventArgs
         Return New MouseEventArgs(button, 1, x, 5, 0)
     End Function

@@ -14,13 +14,6 @@ Public Class Issue4_MusicListTests
         Return dir
     End Function
 
-    ''' <summary>Calls the control's protected OnXxx, which raises the event its Handles-joined handlers serve.</summary>
-    Private Shared Sub Raise(ByVal target As Object, ByVal method As String, ByVal e As EventArgs)
-        Dim m As MethodInfo = target.GetType().GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public, Nothing, New Type() {e.GetType()}, Nothing)
-        m.Invoke(target, New Object() {e})
-        Harness.Pump()
-    End Sub
-
     Private Shared Function Drag(ByVal data As DataObject) As DragEventArgs
         Return New DragEventArgs(data, 0, 0, 0, DragDropEffects.All, DragDropEffects.None)
     End Function

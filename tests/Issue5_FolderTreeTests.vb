@@ -49,12 +49,6 @@ Public Class Issue5_FolderTreeTests
         Return node
     End Function
 
-    Private Shared Sub Raise(ByVal target As Object, ByVal method As String, ByVal e As EventArgs)
-        Dim m As MethodInfo = target.GetType().GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public, Nothing, New Type() {e.GetType()}, Nothing)
-        m.Invoke(target, New Object() {e})
-        Harness.Pump()
-    End Sub
-
     Private Function Texts(ByVal nodes As TreeNodeCollection) As String()
         Return nodes.Cast(Of TreeNode).Select(Function(n) n.Text).ToArray
     End Function

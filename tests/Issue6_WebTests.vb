@@ -18,9 +18,6 @@ Public Class Issue6_WebTests
     Private Function Dialogs() As List(Of String)
         Return Harness.Shown.Skip(seen).ToList
     End Function
-    Private Shared Sub Raise(target As Object, name As String, e As EventArgs)
-        target.GetType().GetMethod(name, Hidden, Nothing, {e.GetType()}, Nothing).Invoke(target, {e})
-    End Sub
     ' Opens the about tab (OnShowAbout) and returns its browser.
     Private Function OpenTab() As WebBrowser
         M.MenuItemJ.PerformClick()

@@ -37,21 +37,6 @@ Public Class Issue7_RipTests
         Run("UpdateRipProgress")
     End Sub
 
-    Private Shared Sub Raise(ByVal target As Control, ByVal method As String, ByVal e As EventArgs)
-        target.GetType.GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {e.GetType}, Nothing).Invoke(target, {e})
-    End Sub
-
-    ''' <summary>Answers the next dialog and keeps its title and message.</summary>
-    Private Shared Function Reply(ByVal result As DialogResult) As List(Of String)
-        Dim seen As New List(Of String)
-        Harness.OnDialog(Sub(d)
-                             Dim text As FieldInfo = d.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-                             seen.Add(d.Text & ": " & If(text Is Nothing, String.Empty, CStr(text.GetValue(d))))
-                             d.DialogResult = result
-                         End Sub)
-        Return seen
-    End Function
-
     Private Shared Function Items(ByVal combo As ComboBox) As String()
         Return combo.Items.Cast(Of Object).Select(Function(o) o.ToString).ToArray
     End Function

@@ -50,24 +50,9 @@ Public Class Issue8_BurnTests
         End Try
     End Sub
 
-    Private Shared Sub Raise(ByVal target As Object, ByVal method As String, ByVal e As EventArgs)
-        target.GetType.GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {e.GetType}, Nothing).Invoke(target, {e})
-    End Sub
-
     Private Shared Sub Drop(ByVal data As DataObject)
         Raise(M.FileList, "OnDragDrop", New DragEventArgs(data, 0, 0, 0, DragDropEffects.All, DragDropEffects.Move))
     End Sub
-
-    ''' <summary>Answers the next dialog and keeps its title and message.</summary>
-    Private Shared Function Reply(ByVal result As DialogResult) As List(Of String)
-        Dim seen As New List(Of String)
-        Harness.OnDialog(Sub(d)
-                             Dim text As FieldInfo = d.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-                             seen.Add(d.Text & ": " & If(text Is Nothing, String.Empty, CStr(text.GetValue(d))))
-                             d.DialogResult = result
-                         End Sub)
-        Return seen
-    End Function
 
     Private Shared Function Names(ByVal list As ListView) As String()
         Return list.Items.Cast(Of ListViewItem).Select(Function(r) r.Text).OrderBy(Function(t) t).ToArray
