@@ -524,9 +524,7 @@ Public Module AppSettings
         If tree.Nodes.Count = 0 AndAlso tree Is frmgarvirio.WebViewTree Then
             tree.Nodes.Add("MyComputer", "Recent addresses")
         ElseIf tree.Nodes.Count = 0 Then
-            For Each drive As String In Directory.GetLogicalDrives()
-                If Directory.Exists(drive) Then tree.Nodes.Add(drive, drive).Nodes.Add("grandChildNode", String.Empty)
-            Next
+            adddriveroots(tree, "grandChildNode")
             tree.Nodes.Add("SEARCH BY ART ARTIST,GENRES,ALBUMS", "SEARCH BY ART ARTIST,GENRES,ALBUMS")
         End If
     End Sub
@@ -536,8 +534,12 @@ Public Module AppSettings
     ''' </summary>
     Private Sub loadsourcetree()
         frmgarvirio.FolderTree.Nodes.Clear()
+        adddriveroots(frmgarvirio.FolderTree, ResourceStrings2.cl(1477239899))
+    End Sub
+    ''' <summary>Adds a root per drive of this machine, each with the placeholder child keyed as the tree's expand handlers look for.</summary>
+    Private Sub adddriveroots(ByVal tree As TreeView, ByVal placeholder As String)
         For Each drive As String In Directory.GetLogicalDrives()
-            If Directory.Exists(drive) Then frmgarvirio.FolderTree.Nodes.Add(drive, drive).Nodes.Add(ResourceStrings2.cl(1477239899), String.Empty)
+            If Directory.Exists(drive) Then tree.Nodes.Add(drive, drive).Nodes.Add(placeholder, String.Empty)
         Next
     End Sub
     Public Sub restartTreeView()
