@@ -108,11 +108,12 @@ Partial Public Class frmgarvirio
     Sub Treewebview_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles WebViewTree.DragEnter
 
         Try
-            ' Text is copied; everything else, files included, is shown as Move.
+            ' Text is copied; everything else may move or copy (a file manager's drag on X11
+            ' offers Copy only).
             If e.Data.GetDataPresent(DataFormats.Text) Then
                 e.Effect = DragDropEffects.Copy
             Else
-                e.Effect = DragDropEffects.Move
+                e.Effect = DragDropEffects.Move Or DragDropEffects.Copy
             End If
         Catch ex As System.Exception
             Error_handler(ex.Message.ToString, "frmgarvirio.vb , sub Treewebview_DragEnter")
@@ -136,7 +137,7 @@ Partial Public Class frmgarvirio
             ' A dragged TreeNode is matched first and ignored, so it never reaches the string
             ' branches.
             If e.Data.GetDataPresent("System.Windows.Forms.TreeNode", False) Then
-            ElseIf e.Data.GetDataPresent("System.String[]") Then
+            ElseIf e.Data.GetDataPresent(DataFormats.FileDrop) Then
                 Dim treevw As TreeView = CType(sender, TreeView)
                 Dim screenPoint As Point = New Point(e.X, e.Y)
                 Dim location As Point = treevw.PointToClient(screenPoint)
@@ -150,7 +151,7 @@ Partial Public Class frmgarvirio
                     dragToNode = WebViewTree.Nodes.Add("root", "Webview")
                 End If
 
-                Dim infoArray As String() = CType(e.Data.GetData("System.String[]", False), String())
+                Dim infoArray As String() = CType(e.Data.GetData(DataFormats.FileDrop, False), String())
                 For u As Integer = 0 To infoArray.Length - 1
 
                     'add them to root dragtotree
@@ -428,9 +429,9 @@ End Sub
 
                             fullPath = eachFilesLast.Substring(thirdBackSlash + 1, eachFilesLast.Length - (thirdBackSlash + 1))
                             filterdArray = Isfiles(eachFilesLast)
-                            ' In the Isfiles result, entry 0 decides whether the file is added and
-                            ' entry 2 chooses image 5 or 8.
-                            If filterdArray(0) Then
+                            ' In the Isfiles result, entry 0 decides whether the file is added (once:
+                            ' a file already listed by its key is skipped) and entry 2 chooses image 5 or 8.
+                            If filterdArray(0) And e.Node.Nodes.Find(eachFilesFirst, False).Length = 0 Then
                                 Dim newfileNameNode As TreeNode
                                 newfileNameNode = e.Node.Nodes.Add(eachFilesFirst, eachFilesLast)
                                 If filterdArray(2) Then
@@ -606,10 +607,10 @@ End Sub
 
 
                             ' A file is added only when lastSubstring equals an entry of
-                            ' extensionList. Exit For keeps a repeated entry from adding the file
-                            ' twice.
+                            ' extensionList and it is not listed by its key yet. Exit For keeps a
+                            ' repeated entry from adding the file twice.
                             For i As Integer = 0 To extensionList.Count - 1
-                                If lastSubstring = extensionList(i) Then
+                                If lastSubstring = extensionList(i) And e.Node.Nodes.Find(direct, False).Length = 0 Then
 
 
                                     Dim newfileNameNode As TreeNode

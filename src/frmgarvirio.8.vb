@@ -31,10 +31,9 @@ Partial Public Class frmgarvirio
                     wscriptn = SetMainTabs.SelectedTab.Controls.Find("webcontrol", True)
                 End If
                 If wscriptn.Length <= 0 Then
-                    ' Fallback for browsers whose name carries a numeric suffix. Tabs from
-                    ' OpenUrlInNewTab get "webcontrol" plus the tab's TabIndex, while this lookup
-                    ' appends SelectedIndex.
-                    wscriptn = SetMainTabs.SelectedTab.Controls.Find("webcontrol" + SetMainTabs.SelectedIndex.ToString, True)
+                    ' Fallback for browsers whose name carries a numeric suffix: tabs from
+                    ' OpenUrlInNewTab get "webcontrol" plus the tab's TabIndex.
+                    wscriptn = SetMainTabs.SelectedTab.Controls.Find("webcontrol" + SetMainTabs.SelectedTab.TabIndex.ToString, True)
                 End If
                 ' The command runs only when exactly one browser matched. With no match or several
                 ' matches it is silently ignored.
@@ -539,9 +538,8 @@ Partial Public Class frmgarvirio
                 If .ShowDialog() = DialogResult.OK Then
                     Try
                         For Each fname In .FileNames
-                            ' Element 0 of the result decides whether a file is kept. After the
-                            ' loop, mimetype holds the result for the last file selected, and that
-                            ' is what mimetype(2) tests below.
+                            ' Element 0 of the result decides whether a file is kept. The branches
+                            ' below test element 2 of the first kept file's own result.
                             mimetype = AppSettings.imageuriannn(fname)
                             If CType(mimetype(0), Boolean) Then
                                 lmimetype.Add(fname)
@@ -549,20 +547,18 @@ Partial Public Class frmgarvirio
                         Next
                         If AppSettings.isuriallow = 1 Then
                             If lmimetype.Count > 1 Then
-                                ' And does not short-circuit, so mimetype(2) is evaluated even
+                                ' And does not short-circuit, so element 2 is evaluated even
                                 ' when TryCreate fails.
-                                If Uri.TryCreate(CType(lmimetype(0), String), UriKind.RelativeOrAbsolute, valid) And mimetype(2) Then
+                                If Uri.TryCreate(CType(lmimetype(0), String), UriKind.RelativeOrAbsolute, valid) And AppSettings.imageuriannn(lmimetype(0))(2) Then
                                     SetNetworkTree.Nodes.Add(valid.ToString, valid.ToString)
                                 Else
                                     AppSettings.refresh_RecentIEFavourites(lmimetype)
                                 End If
                             ElseIf lmimetype.Count = 1 Then
-                                If Uri.TryCreate(CType(lmimetype(0), String), UriKind.RelativeOrAbsolute, valid) And mimetype(2) Then
+                                If Uri.TryCreate(CType(lmimetype(0), String), UriKind.RelativeOrAbsolute, valid) And AppSettings.imageuriannn(lmimetype(0))(2) Then
                                     WebBrowserPane.Navigate(valid)
                                 Else
-                                    ' fname is the last file in FileNames after the loop, which
-                                    ' need not be the single file kept in lmimetype.
-                                    Me.AxWindowsMediaPlayer1.URL = fname
+                                    Me.AxWindowsMediaPlayer1.URL = lmimetype(0)
                                 End If
                             End If
                         End If

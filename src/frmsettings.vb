@@ -57,8 +57,8 @@ Public Class frmsettings
                 OnTopCheckBox.Checked = False
             End If
 
-            ' TopMost is cleared while this form is open. Only OK sets it again from the check
-            ' box, so after CANCEL it stays off even when stayontop is 1.
+            ' TopMost is cleared while this form is open. OK sets it again from the check box,
+            ' CANCEL from the stored setting.
             frmgarvirio.TopMost = False
             'Display all filetypes list i wanted 
             FileTypesList.Items.Clear()
@@ -317,6 +317,7 @@ Public Class frmsettings
 
     End Sub
     Private Sub NOsettings() Handles CancelButton.Click
+        frmgarvirio.TopMost = (AppSettings.stayontop = 1)
         Me.Close()
     End Sub
 

@@ -80,6 +80,20 @@ Public Class Issue3_PlayerTests
     End Sub
 
     <Test>
+    Public Sub OpenFilesButtonPlaysTheKeptFileBesideATextOrPicture()
+        Dim a As String = Wav("a.wav", 30)
+        dialogs = 2
+        For Each other As String In {"notes.txt", "shot.png"}
+            other = Path.Combine(Path.GetDirectoryName(a), other)
+            File.WriteAllText(other, "x")
+            P.URL = ""
+            Choose(a, other)
+            M.ToolStripButtonOne.PerformClick()
+            Assert.AreEqual(a, P.URL, other)
+        Next
+    End Sub
+
+    <Test>
     Public Sub AddFilesButtonListsChosenFiles()
         Dim b As String = Wav("b.wav", 45)
         Choose(Wav("a.wav", 30), b)

@@ -101,6 +101,20 @@ Public Class Issue5_FolderTreeTests
     End Sub
 
     <Test>
+    Public Sub SelectingAndExpandingALoadedFolderAgainListsEachFileOnce()
+        Dim dir As String = Folder()
+        Dim node As TreeNode = ExpandTo(Path.GetDirectoryName(dir)).Nodes(dir)
+        For i As Integer = 1 To 3
+            Tree.SelectedNode = Nothing
+            Tree.SelectedNode = node
+        Next
+        Tree.SelectedNode = Nothing
+        node.Collapse()
+        node.Expand()
+        Assert.That(Texts(node.Nodes), [Is].EquivalentTo({"sub", "a.wav", "b.wav"}))
+    End Sub
+
+    <Test>
     Public Sub CheckingAFolderChecksItsLoadedChildren()
         Dim node As TreeNode = ExpandTo(Folder())
         node.Checked = True

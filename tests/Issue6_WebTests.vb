@@ -107,6 +107,21 @@ Public Class Issue6_WebTests
     End Sub
 
     <Test>
+    Public Sub CommandsReachTheLastTabAfterAMiddleTabIsClosed()
+        OpenTab()
+        OpenTab()
+        Dim middle = Tabs.SelectedTab
+        Dim last = OpenTab()
+        Tabs.SelectedTab = middle
+        MouseUpOnTab(2)
+        Tabs.SelectedTab = CType(last.Parent, TabPage)
+        M.SearchTextBox.Text = "last.example"
+        M.MenuItemB.PerformClick()
+        Assert.That(Tabs.TabPages.Contains(middle), [Is].False)
+        Assert.That(Recent.LastNode?.Text, [Is].EqualTo("last.example"))
+    End Sub
+
+    <Test>
     Public Sub BrowserEventsAndTabChangesShowStatusAndEncryption()
         Dim tab = OpenTab()
         For Each web As WebBrowser In {M.SetWebBrowser, M.WebBrowserPane, tab}
@@ -231,7 +246,10 @@ Public Class Issue6_WebTests
         Raise(Tree, "OnDragDrop", New DragEventArgs(text, 0, at.X, at.Y, DragDropEffects.All, DragDropEffects.Copy))
         Assert.That(Texts(entry.Nodes), [Is].EqualTo({"http://dropped.example/"}))
         Dim empty = Tree.PointToScreen(New Point(5, Tree.Height - 5))
-        Raise(Tree, "OnDragDrop", New DragEventArgs(New DataObject(New String() {"/m/a.mp3", "/m/b.mp3"}), 0, empty.X, empty.Y, DragDropEffects.All, DragDropEffects.Move))
+        Dim files As New DragEventArgs(New DataObject(DataFormats.FileDrop, New String() {"/m/a.mp3", "/m/b.mp3"}), 0, empty.X, empty.Y, DragDropEffects.Copy, DragDropEffects.None)
+        Raise(Tree, "OnDragEnter", files)
+        Assert.That(files.Effect And files.AllowedEffect, [Is].EqualTo(DragDropEffects.Copy), "a file manager's Copy drag is accepted")
+        Raise(Tree, "OnDragDrop", files)
         Assert.That(Tree.Nodes("root").Text, [Is].EqualTo("Webview"))
         Assert.That(Texts(Tree.Nodes("root").Nodes), [Is].EqualTo({"/m/a.mp3", "/m/b.mp3"}))
     End Sub

@@ -127,6 +127,14 @@ Public Class Issue9_SettingsTests
     End Sub
 
     <Test>
+    Public Sub CancelLeavesTheWindowOnTopAsStored()
+        AppSettings.stayontop = 1
+        Harness.Main.TopMost = True
+        OpenSettings(Harness.Main.ToolStripButtonFive, Sub(s) s.CancelButton.PerformClick())
+        Assert.That(Harness.Main.TopMost, [Is].True)
+    End Sub
+
+    <Test>
     Public Sub WhatOkSavedIsWhatTheNextStartReads()
         Dim f = Harness.Main
         OpenSettings(f.MenuItemE2, Sub(s)
