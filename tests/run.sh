@@ -7,7 +7,7 @@ runner="${NUGET_PACKAGES:-$HOME/.nuget/packages}/nunit.consolerunner/3.16.3/tool
 home=$(mktemp -d)
 out=$(mktemp)
 HOME="$home" XDG_CONFIG_HOME="$home/.config" MONO_IOMAP=all xvfb-run -a -s "-screen 0 1280x900x24" \
-  mono "$runner" tests/bin/Debug/net48/garvirio.Tests.dll --noresult --noheader 2>&1 | tee "$out"
+  mono "$runner" tests/bin/Debug/net48/garvirio.Tests.dll --noresult --noheader --inprocess 2>&1 | tee "$out"
 status=${PIPESTATUS[0]}
 counts=$(grep -m1 "Test Count:" "$out")
 passed=$(sed -E 's/.*Passed: ([0-9]+).*/\1/' <<<"$counts")
