@@ -15,14 +15,14 @@ Partial Public Class frmgarvirio
     Private Sub OnPathSegmentEightSelected(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripLabelD.Click
         Dim arrlistnames As New ArrayList
         If VolumeComboBox.Text.Contains("Empty") <> True Then
-            arrlistnames = getriparrayforcurrentcd(8, VolumeComboBox.Text.Remove(VolumeComboBox.Text.Length - 1, 1))
+            arrlistnames = getriparrayforcurrentcd(8, VolumeComboBox.Text.TrimEnd("\"c))
         End If
     End Sub
 
     Private Sub OnPathSegmentZeroSelected(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VolumeComboBox.DropDownClosed
         Dim arrlistnames As New ArrayList
         If VolumeComboBox.Text.Contains("Empty") <> True Then
-            arrlistnames = getriparrayforcurrentcd(0, VolumeComboBox.Text.Remove(VolumeComboBox.Text.Length - 1, 1))
+            arrlistnames = getriparrayforcurrentcd(0, VolumeComboBox.Text.TrimEnd("\"c))
         End If
     End Sub
 

@@ -58,10 +58,10 @@ Partial Public Class frmgarvirio
                 Exit Sub
             End If
             e.Node.EndEdit(False)
+            ' A key that only repeated the text follows the new label; a path or the MyComputer
+            ' key is kept.
+            If e.Node.Name = e.Node.Text Then e.Node.Name = e.Label
             e.Node.Text = e.Label
-            ' PopulateDirectoryNode and LoadDirectoryChildren read Name as a path, so after a
-            ' rename it holds the label, not the path.
-            e.Node.Name = e.Label
             WebViewTree.Refresh()
             CheckUncheckAll(WebViewTree)
 
@@ -251,16 +251,20 @@ Partial Public Class frmgarvirio
 
                             ' Only the folder and its direct subfolders are scanned; deeper levels
                             ' are left out.
+                            ' A subfolder that can't be read is passed over; the others are still
+                            ' scanned.
                             For Each s As String In Directory.GetDirectories(infoArray(u))
-                                For Each fileName As String In System.IO.Directory.GetFiles(s)
-                                    filterdArray = Isfiles(fileName)
-                                    If filterdArray(0) Then
+                                Try
+                                    For Each fileName As String In System.IO.Directory.GetFiles(s)
+                                        filterdArray = Isfiles(fileName)
+                                        If filterdArray(0) Then
 
-                                        dragToNode.Nodes.Add(fileName, fileName)
+                                            dragToNode.Nodes.Add(fileName, fileName)
 
-                                    End If
-                                Next fileName
-
+                                        End If
+                                    Next fileName
+                                Catch ex As UnauthorizedAccessException
+                                End Try
                             Next
 
                         Catch ex As UnauthorizedAccessException
@@ -668,10 +672,9 @@ End Sub
     Private Sub ConfirmCloseWhileBusy(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
         Dim Common As WMPLib.IWMPCdrom
-        ' The drive is looked up by the combo text minus its last character, e.g. "E:\" gives
-        ' "E:". The text must not be empty: Remove(-1, 1) throws, and this handler has no Try to
-        ' catch it.
-        Common = AxWindowsMediaPlayer1.cdromCollection.getByDriveSpecifier(PlaylistComboBox.Text.Remove(PlaylistComboBox.Text.Length - 1, 1))
+        ' The drive is looked up by the combo text without its trailing backslash, e.g. "E:\"
+        ' gives "E:". An empty text finds no drive.
+        Common = AxWindowsMediaPlayer1.cdromCollection.getByDriveSpecifier(PlaylistComboBox.Text.TrimEnd("\"c))
         Dim cdromB As WMPLib.IWMPCdromBurn = Nothing
         Dim cdromR As WMPLib.IWMPCdromRip
         ' The conversion to IWMPCdromRip happens at run time on the drive object returned above,
@@ -682,13 +685,13 @@ End Sub
 
         If Not VolumeComboBox.Text.Contains("No drive") Then
 
-            cdromB = AxWindowsMediaPlayer1.cdromCollection.getByDriveSpecifier(VolumeComboBox.Text.Remove(VolumeComboBox.Text.Length - 1, 1))
+            cdromB = AxWindowsMediaPlayer1.cdromCollection.getByDriveSpecifier(VolumeComboBox.Text.TrimEnd("\"c))
 
         End If
 
 
-        ' Rip is checked before burn. When both prompts appear, the burn answer is set last and
-        ' decides e.Cancel.
+        ' Rip is checked before burn. When both prompts appear, a No to either keeps the window
+        ' open.
         If Not IsNothing(cdromR) AndAlso cdromR.ripState = WMPLib.WMPRipState.wmprsRipping Then
 
             result = MsgBox("Ripping is in process. Do you want to stop it?", MsgBoxStyle.YesNo)
@@ -717,7 +720,6 @@ End Sub
                 If result = vbYes Then
 
                     cdromB.stopBurn()
-                    e.Cancel = False
                 ElseIf result = vbNo Then
 
                     e.Cancel = True

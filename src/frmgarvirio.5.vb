@@ -34,10 +34,10 @@ Partial Public Class frmgarvirio
                 Else
                     Dim tnsubstr As System.Windows.Forms.TreeNode
                     For Each tnsubstr In _FolderOrFileInTree.Nodes
-                        If File.Exists(tnsubstr.Text) Then
-                            OpensubFoldersloaded.Add(tnsubstr.Text)
-                        ElseIf Directory.Exists(tnsubstr.Text) Then
-                            getfileslist(tnsubstr.Text, True)
+                        If File.Exists(tnsubstr.Name) Then
+                            OpensubFoldersloaded.Add(tnsubstr.Name)
+                        ElseIf Directory.Exists(tnsubstr.Name) Then
+                            getfileslist(tnsubstr.Name, True)
                         End If
                         Dim tnsubstr2 As System.Windows.Forms.TreeNode
                         For Each tnsubstr2 In tnsubstr.Nodes
@@ -284,9 +284,6 @@ Partial Public Class frmgarvirio
                     ' before Remove().
                     strMusicName = SetMusicList.SelectedItems(0).Text
                     strMusicPath = SetMusicList.SelectedItems(0).SubItems(3).Text
-                    ' Each removed item is also appended to _filetoplayNext, so removing from the
-                    ' list queues it there.
-                    _filetoplayNext.Add(strMusicPath + "\" + strMusicName)
                     SetMusicList.SelectedItems(0).Remove()
 
                 Next
@@ -304,8 +301,8 @@ Partial Public Class frmgarvirio
         Try
             If SetMusicList.SelectedItems.Count > 0 Then
                 For intMusic = 0 To SetMusicList.SelectedItems.Count - 1
-                    ' Same pattern as RemoveSelectedItems: read index 0, queue it in
-                    ' _filetoplayNext, then remove it so the next selection shifts down.
+                    ' Same pattern as RemoveSelectedItems: read index 0, and queue it in
+                    ' _filetoplayNext before removing it so the next selection shifts down.
                     strMusicName = SetMusicList.SelectedItems(0).Text
                     strMusicPath = SetMusicList.SelectedItems(0).SubItems(3).Text
                     _filetoplayNext.Add(strMusicPath + "\" + strMusicName)

@@ -142,8 +142,8 @@ Partial Public Class frmgarvirio
                             foldernameonly = foldername1.Substring(positionindex + 1, foldername1.Length - (positionindex + 1))
                             treefolderlist = AppSettings.mediumplayerinfo(foldername1)
                             ' A file gets a node only when the first entry of the list from
-                            ' mediumplayerinfo converts to True.
-                            If treefolderlist.Item(0) Then
+                            ' mediumplayerinfo converts to True and no node has its key yet.
+                            If treefolderlist.Item(0) AndAlso e.Node.Nodes.Find(foldernamewithpath, False).Length = 0 Then
                                 uiNode = e.Node.Nodes.Add(foldernamewithpath, foldername1)
                                 uiNode.ImageIndex = 31
                                 uiNode.Expand()
@@ -244,10 +244,10 @@ Partial Public Class frmgarvirio
                             End If
                             positionindex = foldername.LastIndexOf(ResourceStrings2.cl(1477239913))
                             foldernameonly = foldername.Substring(positionindex + 1, foldername.Length - (positionindex + 1))
-                            ' Exit For stops at the first matching type, so a file is added once
-                            ' even if strmediumtypes lists its type twice.
+                            ' A file already listed by its key is skipped, and Exit For stops at the
+                            ' first matching type, so a file is added once.
                             For i As Integer = 0 To (AppSettings.strmediumtypes.Count - 1)
-                                If foldernameonly = AppSettings.strmediumtypes(i) Then
+                                If foldernameonly = AppSettings.strmediumtypes(i) AndAlso e.Node.Nodes.Find(foldernamewithpath, False).Length = 0 Then
                                     uiNode = e.Node.Nodes.Add(foldernamewithpath, foldername)
                                     uiNode.ImageIndex = 31
                                     Exit For
@@ -344,11 +344,11 @@ Partial Public Class frmgarvirio
                         AppSettings.strbrowsefiletypes.Add(autoexpandnode)
                     Else
                         For Each folderfilenode In foldertreenode.Nodes
-                            If System.IO.File.Exists(folderfilenode.Text) Then
-                                AppSettings.strbrowsefiletypes.Add(folderfilenode.Text)
-                            ElseIf System.IO.Directory.Exists(folderfilenode.Text) Then
+                            If System.IO.File.Exists(folderfilenode.Name) Then
+                                AppSettings.strbrowsefiletypes.Add(folderfilenode.Name)
+                            ElseIf System.IO.Directory.Exists(folderfilenode.Name) Then
 
-                                getfileslist(folderfilenode.Text, False)
+                                getfileslist(folderfilenode.Name, False)
                             End If
                             For Each subfolderfilenode In folderfilenode.Nodes
                             Next
@@ -523,14 +523,16 @@ Partial Public Class frmgarvirio
                 burnfilesamountlabel = selectedItem.SubItems.Item(1).Text
                 burnfilesincluded.Add(burnfilesamountlabel + ResourceStrings2.cl(1477240129) + enumeratestrfilebytes)
             Next
-            ' With nothing checked, the stored totals are left as they were and an empty list is
-            ' returned.
+            ' With nothing checked, the stored totals are cleared as ClearBurnList does and an
+            ' empty list is returned.
             If burnfilesincluded.Count > 0 Then
                 ' The False call comes before the new list is stored, the same step ClearBurnList
                 ' uses.
                 AppSettings.pubBrowseData(AppSettings.strtotalburnfiles, False)
                 AppSettings.pubBrowseData(AppSettings.strtotalburnfiles, burnfilesincluded)
                 burnbreifinfo = AppSettings.pubBrowseData(AppSettings.strtotalburnfiles)
+            Else
+                AppSettings.pubBrowseData(AppSettings.strtotalburnfiles, False)
             End If
             Return burnbreifinfo
         Catch ex As Exception
@@ -596,7 +598,7 @@ Partial Public Class frmgarvirio
     Private Sub RestoreSelection(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles SetSearchComboBox.MouseUp
         Try
             If _currentTrack > Me.SetSearchComboBox.SelectionLength Then
-                Me.SetSearchComboBox.Select(Me.SetSearchComboBox.SelectionLength, _currentTrack)
+                Me.SetSearchComboBox.Select(_currentTrack, Me.SetSearchComboBox.SelectionLength)
             Else
                 Me.SetSearchComboBox.Select(_currentTrack, Me.SetSearchComboBox.SelectionLength)
             End If

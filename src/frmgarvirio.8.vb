@@ -47,7 +47,7 @@ Partial Public Class frmgarvirio
                                 If newwebvalue.ToString.StartsWith("https://") Or newwebvalue.ToString.StartsWith("http://") Or newwebvalue.ToString.Contains(".") Or newwebvalue.ToString.StartsWith("about:") Then
                                     carrweb.Navigate(SearchTextBox.Text)
                                 Else
-                                    carrweb.Navigate("http://cse.google.com/cse?cx=YOUR_SEARCH_ENGINE_ID&q=" + SearchTextBox.Text)
+                                    carrweb.Navigate("http://cse.google.com/cse?cx=YOUR_SEARCH_ENGINE_ID&q=" + Uri.EscapeDataString(SearchTextBox.Text))
                                 End If
                                 encryptbrowser(carrweb.EncryptionLevel, carrweb.EncryptionLevel.ToString)
                                 MenuItemOne.Text = carrweb.StatusText
@@ -144,10 +144,10 @@ Partial Public Class frmgarvirio
                 End If
             End If
         Catch ex As Exception
-            ' The exception message must equal the literal text "COMException" to trigger
-            ' GoSearch; every other message is reported. If the failure came before the lookup,
-            ' carrweb is still the fresh WebBrowser created above.
-            If ex.Message.ToString = "COMException" Then
+            ' A COMException from the browser triggers GoSearch; every other exception is
+            ' reported. If the failure came before the lookup, carrweb is still the fresh
+            ' WebBrowser created above.
+            If TypeOf ex Is COMException Then
                 carrweb.GoSearch()
             Else
                 AppSettings.ShowError(ex.Message.ToString, "ExecuteBrowserCommand")
@@ -223,11 +223,11 @@ Partial Public Class frmgarvirio
                     tnode = New TreeNode
                     tnode.Text = _iniBuffer.ToString
                     If iotree Is Nothing Then
-                        ' Both branches add under WebViewTree.SelectedNode, which must be set or
-                        ' the loop stops at the first shortcut.
+                        ' Without a target node the shortcut goes under WebViewTree.SelectedNode,
+                        ' which must be set or the loop stops at the first shortcut.
                         WebViewTree.SelectedNode.Nodes.Add(tnode)
                     Else
-                        WebViewTree.SelectedNode.Nodes.Add(tnode)
+                        iotree.Nodes.Add(tnode)
                     End If
                 End If
             Next
@@ -291,6 +291,8 @@ Partial Public Class frmgarvirio
         Dim carrtab As TabPage
         Dim carrbrowser As WebBrowser
         Try
+            ' A string that isn't an absolute URI throws here, before any tab is added.
+            Dim target As New Uri(strcarr)
             ' The "..." title is the marker that TabCloseMouseUp and TabCloseMouseMove look for
             ' before offering the close area.
             carrtab = New TabPage("...")
@@ -299,15 +301,15 @@ Partial Public Class frmgarvirio
             carrtab.Controls.Add(carrbrowser)
             carrbrowser.Name = "webcontrol" + carrtab.TabIndex.ToString
             carrbrowser.Dock = DockStyle.Fill
-            ' The tab is already added at this point, so a string that isn't an absolute URI
-            ' throws here and leaves an empty tab behind.
-            carrbrowser.Navigate(New Uri(strcarr))
+            carrbrowser.Navigate(target)
             carrtab.Show()
             carrtab.Focus()
             SetMainTabs.SelectedTab = carrtab
             ' The width of "..." in the tab font sets the close hit zone at the right edge of
             ' every tab header.
-            TabTarget = Me.CreateGraphics.MeasureString("...", SetMainTabs.Font)
+            Using tabgraphics As Graphics = Me.CreateGraphics
+                TabTarget = tabgraphics.MeasureString("...", SetMainTabs.Font)
+            End Using
             AddHandler carrbrowser.EncryptionLevelChanged, AddressOf Webbrowser_Encrchanges
             AddHandler carrbrowser.ProgressChanged, AddressOf Webbrowser_Progchages
             AddHandler carrbrowser.StatusTextChanged, AddressOf Webbrowser_Statchanges
@@ -563,6 +565,7 @@ Partial Public Class frmgarvirio
                             End If
                         End If
                     Catch ex As Exception
+                        AppSettings.ShowError(ex.Message.ToString, "OpenFilesClick")
                     End Try
                 End If
             End With
@@ -586,16 +589,16 @@ Partial Public Class frmgarvirio
             If IsNothing(SetNetworkTree.SelectedNode) = False Then
                 Me.AxWindowsMediaPlayer1.Visible = False
                 WebBrowserPane.Visible = True
-                ' The node's Name (key) is used, not its Text. Nodes added with a key hold the URL
-                ' there, while nodes added by text alone have an empty Name and so produce an
-                ' empty search.
+                ' The node's Name (key) is used. Nodes added with a key hold the URL there, while
+                ' nodes added by text alone have an empty Name and hold it in their Text.
                 validfname = SetNetworkTree.SelectedNode.Name
+                If validfname = String.Empty Then validfname = SetNetworkTree.SelectedNode.Text
                 ' Unlike command 0, there is no dot test, so "example.com" is sent as a search
                 ' query.
                 If validfname.StartsWith("https://") Or validfname.StartsWith("http://") Or validfname.StartsWith("about:") Then
                     WebBrowserPane.Navigate(validfname)
                 Else
-                    WebBrowserPane.Navigate("http://cse.google.com/cse?cx=YOUR_SEARCH_ENGINE_ID&q=" + validfname)
+                    WebBrowserPane.Navigate("http://cse.google.com/cse?cx=YOUR_SEARCH_ENGINE_ID&q=" + Uri.EscapeDataString(validfname))
                 End If
             End If
         Catch ex As Exception

@@ -398,18 +398,18 @@ Partial Public Class frmgarvirio
         Dim toatolfiles As New ArrayList
         Try
             If Not CType(VolumeComboBox, ToolStripControlHost).Text.Contains("base") Then
-                ' Box text containing "base" is skipped. Otherwise the last character is dropped
+                ' Box text containing "base" is skipped. Otherwise a trailing backslash is dropped
                 ' before lookup, so "E:\" becomes "E:".
-                toatolfiles = AppSettings.GetPlaylistItems(3, CType(VolumeComboBox, ToolStripControlHost).Text.Remove(CType(VolumeComboBox, ToolStripControlHost).Text.Length - 1, 1))
+                toatolfiles = AppSettings.GetPlaylistItems(3, CType(VolumeComboBox, ToolStripControlHost).Text.TrimEnd("\"c))
             End If
         Catch ex As Exception
             AppSettings.ErrMsg(ex.Message.ToString, "Additem")
         End Try
     End Sub
     Private Sub LoadPlaylistToList(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItemTen.Click, SetHelpMenuItem.Click
-        ' This runs before the Try, so an empty box text makes Remove throw out of the handler.
-        ' The last character is dropped to form the drive specifier.
-        Dim objCDromObject As IWMPCdrom = AxWindowsMediaPlayer1.cdromCollection.getByDriveSpecifier(CType(PlaylistComboBox, ToolStripControlHost).Text.Remove(CType(PlaylistComboBox, ToolStripControlHost).Text.Length - 1, 1))
+        ' The trailing backslash is dropped to form the drive specifier. An empty box text finds
+        ' no drive, which the Try below reports.
+        Dim objCDromObject As IWMPCdrom = AxWindowsMediaPlayer1.cdromCollection.getByDriveSpecifier(CType(PlaylistComboBox, ToolStripControlHost).Text.TrimEnd("\"c))
         Dim objwmpplaylist As IWMPPlaylist = Nothing
         Dim strtackfile As String = String.Empty
         Dim toatolfiles As New ArrayList
@@ -433,7 +433,7 @@ Partial Public Class frmgarvirio
         End Try
     End Sub
     Private Sub LoadPlaylistToView(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NextButton.Click
-        Dim objCDromObject As IWMPCdrom = AxWindowsMediaPlayer1.cdromCollection.getByDriveSpecifier(CType(PlaylistComboBox, ToolStripControlHost).Text.Remove(CType(PlaylistComboBox, ToolStripControlHost).Text.Length - 1, 1))
+        Dim objCDromObject As IWMPCdrom = AxWindowsMediaPlayer1.cdromCollection.getByDriveSpecifier(CType(PlaylistComboBox, ToolStripControlHost).Text.TrimEnd("\"c))
         Dim objwmpplaylist As IWMPPlaylist = Nothing
         Dim strtackfile As String = String.Empty
         Dim toatolfiles As New ArrayList
@@ -482,9 +482,9 @@ Partial Public Class frmgarvirio
     Private Sub ConfirmStopRip(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VolumeUpButton.Click, StopCommandButton.Click
         Dim controls As IWMPControls = Me.AxWindowsMediaPlayer1.Ctlcontrols
         Dim objwampcontrols As IWMPControls3 = CType(controls, IWMPControls3)
-        ' Looks up the drive outside the Try, using the same last-character trim as the playlist
+        ' Looks up the drive outside the Try, using the same backslash trim as the playlist
         ' loaders.
-        Dim objCDromObject As IWMPCdrom = AxWindowsMediaPlayer1.cdromCollection.getByDriveSpecifier(CType(PlaylistComboBox, ToolStripControlHost).Text.Remove(CType(PlaylistComboBox, ToolStripControlHost).Text.Length - 1, 1))
+        Dim objCDromObject As IWMPCdrom = AxWindowsMediaPlayer1.cdromCollection.getByDriveSpecifier(CType(PlaylistComboBox, ToolStripControlHost).Text.TrimEnd("\"c))
         Dim btPlay As Integer
         Dim objWMPRip As IWMPCdromRip = CType(objCDromObject, WMPLib.IWMPCdromRip)
         Try
@@ -515,7 +515,7 @@ Partial Public Class frmgarvirio
     Private Sub AddTextEntry(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VolumeComboBox.DropDown
         Dim ayplaylistitem As New ArrayList
         If Not CType(VolumeComboBox, ToolStripControlHost).Text.Contains("base") Then
-            ayplaylistitem = AppSettings.GetPlaylistItems(4, CType(VolumeComboBox, ToolStripControlHost).Text.Remove(CType(VolumeComboBox, ToolStripControlHost).Text.Length - 1, 1))
+            ayplaylistitem = AppSettings.GetPlaylistItems(4, CType(VolumeComboBox, ToolStripControlHost).Text.TrimEnd("\"c))
         End If
     End Sub
 End Class

@@ -299,7 +299,7 @@ Partial Class frmsettings
         Me.TabWeb.Name = "Tabweb"
         Me.TabWeb.Size = New System.Drawing.Size(781, 420)
         Me.TabWeb.TabIndex = 2
-        Me.TabWeb.Text = "Web & MIRC"
+        Me.TabWeb.Text = "Web && MIRC"
         Me.TabWeb.UseVisualStyleBackColor = True
         '
         'WebNodeDoubleClickCheckBox
@@ -469,7 +469,7 @@ Partial Class frmsettings
         Me.DragCheckBox.Name = "chkdrag"
         Me.DragCheckBox.Size = New System.Drawing.Size(164, 21)
         Me.DragCheckBox.TabIndex = 1
-        Me.DragCheckBox.Text = "Drag&Drop Enabled"
+        Me.DragCheckBox.Text = "Drag&&Drop Enabled"
         Me.DragCheckBox.UseVisualStyleBackColor = True
         '
         'SuppressCheckBox
@@ -638,7 +638,7 @@ Partial Class frmsettings
         Me.MenuColorButton.Name = "btnfontmenucolor"
         Me.MenuColorButton.Size = New System.Drawing.Size(148, 28)
         Me.MenuColorButton.TabIndex = 6
-        Me.MenuColorButton.Text = "Menu Font & Color"
+        Me.MenuColorButton.Text = "Menu Font && Color"
         Me.MenuColorButton.UseVisualStyleBackColor = True
         '
         'MusicViewRadio

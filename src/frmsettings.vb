@@ -163,8 +163,8 @@ Public Class frmsettings
             ' OpenSubKey returns Nothing when the key is missing, so the first SetValue throws and
             ' nothing is saved.
             regkey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey(keyname, True)
-            'Setting for music set auto/manual
-            regkey.SetValue(AppSettings.musicsettingvar, MusicListComboBox.SelectedItem.ToString)
+            'Setting for music set auto/manual; with no entry selected the stored one stays
+            If Not IsNothing(MusicListComboBox.SelectedItem) Then regkey.SetValue(AppSettings.musicsettingvar, MusicListComboBox.SelectedItem.ToString)
 
             ' With no type checked, the stored list and AppSettings.filetypes keep their previous
             ' values.
@@ -312,6 +312,8 @@ Public Class frmsettings
             Me.Close()
         Catch ex As Exception
             AppSettings.showerror(ex.Message.ToString, AppSettings.error008pram)
+        Finally
+            If Not IsNothing(regkey) Then regkey.Close()
         End Try
 
 

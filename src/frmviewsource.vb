@@ -35,14 +35,14 @@ Public Class frmviewsource
             If e.KeyCode = Keys.Enter Then
                 'Find the first occurrence
                 Found = txtrichbox.Find(ToolStripTxtfind.Text, 0, txtrichbox.Text.Length, RichTextBoxFinds.None)
-                txtrichbox.Select(Found, ToolStripTxtfind.Text.Length)
-
-                'Color the first occurrence
-                txtrichbox.SelectionFont = New Font("Tahoma", 12, FontStyle.Bold)
-                txtrichbox.SelectionColor = Color.Red
-
-                'Loop through the text until it finds no more matches (Found = -1)
                 If Found >= 0 Then
+                    txtrichbox.Select(Found, ToolStripTxtfind.Text.Length)
+
+                    'Color the first occurrence
+                    txtrichbox.SelectionFont = New Font("Tahoma", 12, FontStyle.Bold)
+                    txtrichbox.SelectionColor = Color.Red
+
+                    'Loop through the text until it finds no more matches (Found = -1)
                     For i = Found To txtrichbox.Text.Length
                         ' Find selects each match, so the font and colour on the next two lines
                         ' apply to that match.

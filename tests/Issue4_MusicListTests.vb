@@ -72,6 +72,13 @@ Public Class Issue4_MusicListTests
         Assert.That(e.Effect And e.AllowedEffect, [Is].Not.EqualTo(DragDropEffects.None), "the tree's Move drag is accepted")
         Raise(F.SetMusicList, "OnDragDrop", e)
         Assert.That(Names(), [Is].EquivalentTo({"a.wav", "b.wav"}))
+        ' A node that is no path itself brings its children, which keep the path in Name.
+        F.SetMusicList.Items.Clear()
+        Dim list As New TreeNode("my list")
+        list.Nodes.Add(Path.Combine(dir, "a.wav"), "a.wav")
+        list.Nodes.Add(dir, "treedrag")
+        Raise(F.SetMusicList, "OnDragDrop", New DragEventArgs(New DataObject(list), 0, 0, 0, DragDropEffects.Move, DragDropEffects.Move))
+        Assert.That(Names(), [Is].EquivalentTo({"a.wav", "a.wav", "b.wav"}))
     End Sub
 
     <Test>
@@ -109,9 +116,11 @@ Public Class Issue4_MusicListTests
         Dim dir As String = Folder("several")
         Dim c As String = Harness.Wav(dir, "c.wav", 1)
         Add(Path.Combine(dir, "a.wav"), Path.Combine(dir, "b.wav"), c)
+        F.AxWindowsMediaPlayer1.URL = Path.Combine(dir, "b.wav")
         SelectRows("a.wav", "c.wav")
         F.MenuItemR.PerformClick()
         Assert.That(Names(), [Is].EqualTo({"b.wav"}))
+        Assert.That(F.AxWindowsMediaPlayer1.currentPlaylist.count, [Is].EqualTo(1), "removed rows are not queued to play next")
     End Sub
 
     <Test>

@@ -253,4 +253,26 @@ Public Class Issue7_RipTests
         End Try
     End Sub
 
+    <Test>
+    Public Sub ClearedDriveBoxesGiveTheCommandsMessagesNotACrash()
+        Try
+            M.PlaylistComboBox.Text = String.Empty
+            Dim load As List(Of String) = Reply(DialogResult.OK)
+            M.MenuItemTen.PerformClick()
+            Dim view As List(Of String) = Reply(DialogResult.OK)
+            M.NextButton.PerformClick()
+            Dim stopping As List(Of String) = Reply(DialogResult.OK)
+            M.VolumeUpButton.PerformClick()
+            Assert.That({load.Single, view.Single, stopping.Single}.Select(Function(s) s.Split(":"c)(0)), [Is].EqualTo({"Getfile", "Gettiems", "Stopburn"}))
+            Dim shown As Integer = Harness.Shown.Count
+            M.VolumeComboBox.Text = String.Empty
+            Raise(M.VolumeComboBox, "OnDropDown", EventArgs.Empty)
+            Raise(M.VolumeComboBox, "OnDropDownClosed", EventArgs.Empty)
+            M.ToolStripLabelD.PerformClick()
+            Assert.That(Harness.Shown.Count, [Is].EqualTo(shown))
+        Finally
+            M.VolumeComboBox.SelectedIndex = 0
+        End Try
+    End Sub
+
 End Class

@@ -133,6 +133,12 @@ Public Class Issue8_BurnTests
         M.OpenFileButton.PerformClick()
         Assert.That(M.FileList.CheckedItems.Count, [Is].EqualTo(3))
         Assert.That(M.ToolStripLabelC.Text, [Is].EqualTo("5.95 KB"))
+        For Each row As ListViewItem In M.FileList.Items
+            row.Checked = False
+        Next
+        Assert.That(AppSettings.pubBrowseData(AppSettings.strtotalburnfiles).Count, [Is].EqualTo(0))
+        Assert.That(M.ToolStripLabelC.Text, [Is].EqualTo("0 bytes"))
+        M.OpenFileButton.PerformClick()
         M.FileList.FindItemWithText("a.wav").Selected = True
         M.ToolStripButtonTwentyFour.PerformClick()
         Assert.That(Names(M.FileList), [Is].EqualTo({"b.wav", "notes.txt"}))
@@ -250,6 +256,9 @@ Public Class Issue8_BurnTests
             StartWithDrives(String.Empty)
             Assert.That(M.VolumeComboBox.Text, [Is].EqualTo("No drive"))
             Assert.That(M.PlaylistComboBox.Text, [Is].EqualTo("No drive"))
+            Assert.That(Closing().Cancel, [Is].False)
+            M.PlaylistComboBox.Text = String.Empty
+            M.VolumeComboBox.Text = String.Empty
             Assert.That(Closing().Cancel, [Is].False)
             Assert.That(Harness.Shown.Count, [Is].EqualTo(shown))
         Finally
