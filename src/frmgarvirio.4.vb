@@ -250,9 +250,7 @@ Partial Public Class frmgarvirio
                             Next fileName
 
                             ' Only the folder and its direct subfolders are scanned; deeper levels
-                            ' are left out.
-                            ' A subfolder that can't be read is passed over; the others are still
-                            ' scanned.
+                            ' are left out, and a subfolder that can't be read is passed over.
                             For Each s As String In Directory.GetDirectories(infoArray(u))
                                 Try
                                     For Each fileName As String In System.IO.Directory.GetFiles(s)

@@ -523,16 +523,12 @@ Partial Public Class frmgarvirio
                 burnfilesamountlabel = selectedItem.SubItems.Item(1).Text
                 burnfilesincluded.Add(burnfilesamountlabel + ResourceStrings2.cl(1477240129) + enumeratestrfilebytes)
             Next
-            ' With nothing checked, the stored totals are cleared as ClearBurnList does and an
-            ' empty list is returned.
+            ' The stored totals are cleared first, the same step ClearBurnList uses. With nothing
+            ' checked they stay cleared and an empty list is returned.
+            AppSettings.pubBrowseData(AppSettings.strtotalburnfiles, False)
             If burnfilesincluded.Count > 0 Then
-                ' The False call comes before the new list is stored, the same step ClearBurnList
-                ' uses.
-                AppSettings.pubBrowseData(AppSettings.strtotalburnfiles, False)
                 AppSettings.pubBrowseData(AppSettings.strtotalburnfiles, burnfilesincluded)
                 burnbreifinfo = AppSettings.pubBrowseData(AppSettings.strtotalburnfiles)
-            Else
-                AppSettings.pubBrowseData(AppSettings.strtotalburnfiles, False)
             End If
             Return burnbreifinfo
         Catch ex As Exception
@@ -597,11 +593,7 @@ Partial Public Class frmgarvirio
     ''' </summary>
     Private Sub RestoreSelection(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles SetSearchComboBox.MouseUp
         Try
-            If _currentTrack > Me.SetSearchComboBox.SelectionLength Then
-                Me.SetSearchComboBox.Select(_currentTrack, Me.SetSearchComboBox.SelectionLength)
-            Else
-                Me.SetSearchComboBox.Select(_currentTrack, Me.SetSearchComboBox.SelectionLength)
-            End If
+            Me.SetSearchComboBox.Select(_currentTrack, Me.SetSearchComboBox.SelectionLength)
         Catch ex As Exception
             AppSettings.errmsgboxlog(ex.Message.ToString, ResourceStrings2.cl(1477222371))
         End Try
