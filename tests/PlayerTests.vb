@@ -5,7 +5,7 @@ Imports AxWMPLib
 Imports WMPLib
 Imports PS = WMPLib.WMPPlayState
 
-Public Class Issue3_PlayerTests
+Public Class PlayerTests
     Private Const Hidden As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
     Private seen, dialogs As Integer ' dialogs: how many modal dialogs the test expects (0: no error box)
 

@@ -2,7 +2,7 @@
 Imports System.Reflection
 Imports WMPLib
 
-Public Class Issue8_BurnTests
+Public Class BurnTests
 
     Private Shared ReadOnly Property M As frmgarvirio
         Get

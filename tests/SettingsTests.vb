@@ -3,7 +3,7 @@ Imports System.Drawing
 Imports System.Reflection
 Imports Microsoft.Win32
 
-Public Class Issue9_SettingsTests
+Public Class SettingsTests
 
     Private Shared ReadOnly Fields As String() = {"filetypes", "autoplayvalue", "fillfromnowplay", "menuautohide", "playnow",
         "playnowdoubleclick", "autoaddtolist", "stayontop", "hidepanel", "expandtree", "showtooltip", "allowmultipleinstance",

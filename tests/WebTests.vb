@@ -3,7 +3,7 @@
 Imports System.Drawing
 Imports System.Reflection
 
-Public Class Issue6_WebTests
+Public Class WebTests
     Private ReadOnly M As frmgarvirio = Harness.Main
     Private ReadOnly Tree As TreeView = Harness.Main.WebViewTree
     Private ReadOnly Tabs As TabControl = Harness.Main.SetMainTabs

@@ -1,7 +1,7 @@
 ' Issue 5: the folder ("network") tree, driven through its joined events and toolbar buttons.
 Imports System.Reflection
 
-Public Class Issue5_FolderTreeTests
+Public Class FolderTreeTests
 
     Private ReadOnly F As frmgarvirio = Harness.Main
     Private Const SearchNode As String = "SEARCH BY ART ARTIST,GENRES,ALBUMS"

@@ -1,7 +1,7 @@
 ' Issue 4: the music list and the named playlists, driven through the main window's joined handlers.
 Imports System.Reflection
 
-Public Class Issue4_MusicListTests
+Public Class MusicListTests
 
     Private ReadOnly F As frmgarvirio = Harness.Main
 

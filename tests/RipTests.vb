@@ -2,7 +2,7 @@
 Imports System.Reflection
 Imports WMPLib
 
-Public Class Issue7_RipTests
+Public Class RipTests
 
     Private Shared ReadOnly Property M As frmgarvirio
         Get
