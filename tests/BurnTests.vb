@@ -1,4 +1,4 @@
-' Issue 8: the burn tab (source tree, burn list, disc information, burn state) and the close confirmation.
+' The burn tab (source tree, burn list, disc information, burn state) and the close confirmation.
 Imports System.Reflection
 Imports WMPLib
 

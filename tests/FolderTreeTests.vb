@@ -1,4 +1,4 @@
-' Issue 5: the folder ("network") tree, driven through its joined events and toolbar buttons.
+' The folder ("network") tree, driven through its joined events and toolbar buttons.
 Imports System.Reflection
 
 Public Class FolderTreeTests

@@ -1,4 +1,4 @@
-' Issue 4: the music list and the named playlists, driven through the main window's joined handlers.
+' The music list and the named playlists, driven through the main window's joined handlers.
 Imports System.Reflection
 
 Public Class MusicListTests

@@ -1,4 +1,4 @@
-' Issue 3: opening, playing and controlling media through the player pane and its stand-in.
+' Opening, playing and controlling media through the player pane and its stand-in.
 Imports System.Drawing
 Imports System.Reflection
 Imports AxWMPLib
@@ -18,7 +18,7 @@ Public Class PlayerTests
     End Function
 
     Private Shared Function Wav(name As String, seconds As Integer) As String
-        Return Harness.Wav(Path.Combine(Harness.Data, "issue3"), name, seconds)
+        Return Harness.Wav(Path.Combine(Harness.Data, "player"), name, seconds)
     End Function
 
     ' Opens a (30 s) and b (45 s) as one player list, as OpenFilesClick does.

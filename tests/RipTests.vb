@@ -1,4 +1,4 @@
-' Issue 7: the CD rip tab (drive box, track list, rip folder, rip progress), tried behind the registration check.
+' The CD rip tab (drive box, track list, rip folder, rip progress), tried behind the registration check.
 Imports System.Reflection
 Imports WMPLib
 

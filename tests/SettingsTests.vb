@@ -1,4 +1,4 @@
-' Issue 9: settings dialog, display colours and font, about dialog, help link, display handlers.
+' Settings dialog, display colours and font, about dialog, help link, display handlers.
 Imports System.Drawing
 Imports System.Reflection
 Imports Microsoft.Win32

@@ -1,4 +1,4 @@
-' Issue 6: web tabs, favourites tree, internet shortcuts, view source. Mono's WebBrowser has no engine:
+' Web tabs, favourites tree, internet shortcuts, view source. Mono's WebBrowser has no engine:
 ' Navigate is silent, Url/Document/StatusText stay Nothing, DocumentText "", print/save throw.
 Imports System.Drawing
 Imports System.Reflection
