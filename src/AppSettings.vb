@@ -3,27 +3,27 @@ Imports Microsoft.Win32
 
 ''' <summary>
 ''' The program's global settings, lists and helpers. Settings are read from the registry key
-''' prodvrotopkey at start (the key is created with the defaults when it is missing); playlists,
+''' settingskeypath at start (the key is created with the defaults when it is missing); playlists,
 ''' the saved trees and the error log live in the user's application data folder.
 ''' </summary>
 Public Module AppSettings
 
 #Region " Registry key and value names "
-    Public Const prodvrotopkey As String = "SOFTWARE\garvirio"
+    Public Const settingskeypath As String = "SOFTWARE\garvirio"
     Public Const musicsettingvar As String = "musicsetting"
-    Public Const filetypevariblekey As String = "filetypes"
+    Public Const filetypesettingvar As String = "filetypes"
     Public Const touchplaynowsettingvar As String = "filltouchplaynow"
     Public Const menuhidesettingvar As String = "menuautohide"
-    Public Const playnowsettingvariblekey As String = "playonclick"
+    Public Const playnowsettingvar As String = "playonclick"
     Public Const doubleplaynowsettingvar As String = "playondoubleclick"
-    Public Const autoaddsettingvariblekey As String = "autoaddtolist"
-    Public Const stayontoprgsetttingname As String = "staytotop"
+    Public Const autoaddsettingvar As String = "autoaddtolist"
+    Public Const stayontopsettingvar As String = "staytotop"
     Public Const autoplaysettingvar As String = "autoplay"
-    Public Const livepanelhiderg As String = "hidepanel"
-    Public Const numhistoryrgkname As String = "recentvisits"
+    Public Const hidepanelsettingvar As String = "hidepanel"
+    Public Const recentvisitssettingvar As String = "recentvisits"
     Public Const cachewebsettingvar As String = "cache"
-    Public Const customhome As String = "homepage"
-    Public Const spracterstringseperator As String = "|"
+    Public Const homepagesettingvar As String = "homepage"
+    Public Const filetypeseparator As String = "|"
 #End Region
 
 #Region " Settings "
@@ -34,7 +34,7 @@ Public Module AppSettings
     ''' </summary>
     Public ReadOnly Property musicsetting As String
         Get
-            Using regkey As RegistryKey = Registry.LocalMachine.OpenSubKey(prodvrotopkey)
+            Using regkey As RegistryKey = Registry.LocalMachine.OpenSubKey(settingskeypath)
                 If regkey Is Nothing Then Return musiclistsettingarray(0)
                 Return CStr(regkey.GetValue(musicsettingvar, musiclistsettingarray(0)))
             End Using
@@ -157,46 +157,46 @@ Public Module AppSettings
 
     ''' <summary>Creates the key with the defaults when it is missing, then reads every value from it.</summary>
     Public Sub loadsettings()
-        Dim regkey As RegistryKey = Registry.LocalMachine.OpenSubKey(prodvrotopkey, True)
+        Dim regkey As RegistryKey = Registry.LocalMachine.OpenSubKey(settingskeypath, True)
         If regkey Is Nothing Then
-            regkey = Registry.LocalMachine.CreateSubKey(prodvrotopkey)
+            regkey = Registry.LocalMachine.CreateSubKey(settingskeypath)
             Dim checkedtypes As New List(Of String)
             For Each value As String In filetypes
                 If value.EndsWith("1") Then checkedtypes.Add(value.Substring(0, value.Length - 1))
             Next
             regkey.SetValue(musicsettingvar, musiclistsettingarray(0))
-            regkey.SetValue(filetypevariblekey, String.Join(spracterstringseperator, checkedtypes.ToArray))
+            regkey.SetValue(filetypesettingvar, String.Join(filetypeseparator, checkedtypes.ToArray))
             regkey.SetValue(touchplaynowsettingvar, fillfromnowplay)
             regkey.SetValue(menuhidesettingvar, menuautohide)
-            regkey.SetValue(playnowsettingvariblekey, playnow)
+            regkey.SetValue(playnowsettingvar, playnow)
             regkey.SetValue(doubleplaynowsettingvar, playnowdoubleclick)
-            regkey.SetValue(autoaddsettingvariblekey, autoaddtolist)
-            regkey.SetValue(stayontoprgsetttingname, stayontop)
+            regkey.SetValue(autoaddsettingvar, autoaddtolist)
+            regkey.SetValue(stayontopsettingvar, stayontop)
             regkey.SetValue(autoplaysettingvar, autoplayvalue)
-            regkey.SetValue(livepanelhiderg, hidepanel)
+            regkey.SetValue(hidepanelsettingvar, hidepanel)
             regkey.SetValue("chkdrag", expandtree)
             regkey.SetValue("chksearch", showtooltip)
             regkey.SetValue("chkshortcut", allowmultipleinstance)
-            regkey.SetValue(numhistoryrgkname, historyrecentvisit)
+            regkey.SetValue(recentvisitssettingvar, historyrecentvisit)
             regkey.SetValue(cachewebsettingvar, cachewebsettings)
-            regkey.SetValue(customhome, homepageotherain)
+            regkey.SetValue(homepagesettingvar, homepageotherain)
             regkey.SetValue("refresh", refreshicon)
         End If
-        setfiletypes(CStr(regkey.GetValue(filetypevariblekey, String.Empty)))
+        setfiletypes(CStr(regkey.GetValue(filetypesettingvar, String.Empty)))
         fillfromnowplay = CInt(regkey.GetValue(touchplaynowsettingvar, fillfromnowplay))
         menuautohide = CInt(regkey.GetValue(menuhidesettingvar, menuautohide))
-        playnow = CInt(regkey.GetValue(playnowsettingvariblekey, playnow))
+        playnow = CInt(regkey.GetValue(playnowsettingvar, playnow))
         playnowdoubleclick = CInt(regkey.GetValue(doubleplaynowsettingvar, playnowdoubleclick))
-        autoaddtolist = CInt(regkey.GetValue(autoaddsettingvariblekey, autoaddtolist))
-        stayontop = CInt(regkey.GetValue(stayontoprgsetttingname, stayontop))
+        autoaddtolist = CInt(regkey.GetValue(autoaddsettingvar, autoaddtolist))
+        stayontop = CInt(regkey.GetValue(stayontopsettingvar, stayontop))
         autoplayvalue = CInt(regkey.GetValue(autoplaysettingvar, autoplayvalue))
-        hidepanel = CInt(regkey.GetValue(livepanelhiderg, hidepanel))
+        hidepanel = CInt(regkey.GetValue(hidepanelsettingvar, hidepanel))
         expandtree = CInt(regkey.GetValue("chkdrag", expandtree))
         showtooltip = CInt(regkey.GetValue("chksearch", showtooltip))
         allowmultipleinstance = CInt(regkey.GetValue("chkshortcut", allowmultipleinstance))
-        historyrecentvisit = CInt(regkey.GetValue(numhistoryrgkname, historyrecentvisit))
+        historyrecentvisit = CInt(regkey.GetValue(recentvisitssettingvar, historyrecentvisit))
         cachewebsettings = CInt(regkey.GetValue(cachewebsettingvar, cachewebsettings))
-        homepageotherain = CStr(regkey.GetValue(customhome, homepageotherain))
+        homepageotherain = CStr(regkey.GetValue(homepagesettingvar, homepageotherain))
         refreshicon = CInt(regkey.GetValue("refresh", refreshicon))
         regkey.Close()
     End Sub

@@ -159,7 +159,7 @@ Public Class frmsettings
         Dim tmp As String
         Try
 
-            keyname = AppSettings.prodvrotopkey
+            keyname = AppSettings.settingskeypath
             ' OpenSubKey returns Nothing when the key is missing, so the first SetValue throws and
             ' nothing is saved.
             regkey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey(keyname, True)
@@ -173,13 +173,13 @@ Public Class frmsettings
                 Dim lconvertstring As String = String.Empty
                 For inttickitem = 0 To FileTypesList.CheckedItems.Count - 1
                     listsizeitem = FileTypesList.CheckedItems(inttickitem).Text
-                    lconvertstring = lconvertstring & listsizeitem & AppSettings.spracterstringseperator
+                    lconvertstring = lconvertstring & listsizeitem & AppSettings.filetypeseparator
                 Next
                 lconvertstring = lconvertstring.Trim
                 ' Drops one trailing character, the separator added after the last checked type.
                 ' For example, "mp3|wma|" becomes "mp3|wma".
                 tmp = lconvertstring.Substring(0, lconvertstring.Length - 1)
-                regkey.SetValue(AppSettings.filetypevariblekey, tmp)
+                regkey.SetValue(AppSettings.filetypesettingvar, tmp)
                 'filetypes
                 AppSettings.setfiletypes(tmp)
             End If
@@ -207,7 +207,7 @@ Public Class frmsettings
             Else
                 AppSettings.playnow = 0
             End If
-            regkey.SetValue(AppSettings.playnowsettingvariblekey, AppSettings.playnow)
+            regkey.SetValue(AppSettings.playnowsettingvar, AppSettings.playnow)
 
 
             ''playondoubleclick
@@ -225,7 +225,7 @@ Public Class frmsettings
             Else
                 AppSettings.autoaddtolist = 0
             End If
-            regkey.SetValue(AppSettings.autoaddsettingvariblekey, AppSettings.autoaddtolist)
+            regkey.SetValue(AppSettings.autoaddsettingvar, AppSettings.autoaddtolist)
 
 
             'staytotop
@@ -237,7 +237,7 @@ Public Class frmsettings
                 frmgarvirio.TopMost = False
                 AppSettings.stayontop = 0
             End If
-            regkey.SetValue(AppSettings.stayontoprgsetttingname, AppSettings.stayontop)
+            regkey.SetValue(AppSettings.stayontopsettingvar, AppSettings.stayontop)
 
             'autoplayvar
             If AutoPlayCheckBox.Checked = True Then
@@ -256,7 +256,7 @@ Public Class frmsettings
             Else
                 AppSettings.hidepanel = 0
             End If
-            regkey.SetValue(AppSettings.livepanelhiderg, AppSettings.hidepanel)
+            regkey.SetValue(AppSettings.hidepanelsettingvar, AppSettings.hidepanel)
 
             If DragCheckBox.Checked = True Then
                 AppSettings.expandtree = 1
@@ -281,7 +281,7 @@ Public Class frmsettings
 
             ' Value is a Decimal, not an Integer, so SetValue stores it as a string rather than a
             ' DWORD.
-            regkey.SetValue(AppSettings.numhistoryrgkname, RecentVisitsNumeric.Value)
+            regkey.SetValue(AppSettings.recentvisitssettingvar, RecentVisitsNumeric.Value)
             AppSettings.historyrecentvisit = CInt(RecentVisitsNumeric.Value)
 
             ' If no radio is checked, cachewebsettings keeps the value it had on load.
@@ -298,7 +298,7 @@ Public Class frmsettings
 
             ' An empty box leaves the stored home page as it was.
             If Not HomePageTextBox.Text = String.Empty Then
-                regkey.SetValue(AppSettings.customhome, HomePageTextBox.Text)
+                regkey.SetValue(AppSettings.homepagesettingvar, HomePageTextBox.Text)
                 AppSettings.homepageotherain = HomePageTextBox.Text
             End If
 

@@ -13,7 +13,7 @@ Public Class Harness
     Public Sub Start()
         Data = Path.Combine(Path.GetTempPath(), "garvirio-tests-" & Guid.NewGuid.ToString("N"))
         Directory.CreateDirectory(Data)
-        Microsoft.Win32.Registry.LocalMachine.DeleteSubKeyTree(AppSettings.prodvrotopkey, False)
+        Microsoft.Win32.Registry.LocalMachine.DeleteSubKeyTree(AppSettings.settingskeypath, False)
         Directory.CreateDirectory(Path.Combine(Data, "disc1"))
         Directory.CreateDirectory(Path.Combine(Data, "disc2"))
         Environment.SetEnvironmentVariable("GARVIRIO_RIPS", Path.Combine(Data, "rips"))

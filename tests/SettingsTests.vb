@@ -21,7 +21,7 @@ Public Class SettingsTests
     <TearDown>
     Public Sub PutSettingsBack()
         PutBack()
-        Registry.LocalMachine.DeleteSubKeyTree(AppSettings.prodvrotopkey, False)
+        Registry.LocalMachine.DeleteSubKeyTree(AppSettings.settingskeypath, False)
         AppSettings.loadsettings()
         Harness.Main.TopMost = False
         Harness.Main.AxWindowsMediaPlayer1.settings.autoStart = (AppSettings.autoplayvalue = 1)
@@ -116,7 +116,7 @@ Public Class SettingsTests
             s.HomePageTextBox.Text = "http://home.test/"
             s.SaveButton.PerformClick()
         End Sub)
-        Using key = Registry.LocalMachine.OpenSubKey(AppSettings.prodvrotopkey)
+        Using key = Registry.LocalMachine.OpenSubKey(AppSettings.settingskeypath)
             Assert.That({"musicsetting", "filltouchplaynow", "staytotop", "autoplay", "hidepanel", "recentvisits", "cache", "homepage"}.Select(Function(n) CStr(key.GetValue(n))),
                         [Is].EqualTo({"manual", "1", "1", "0", "0", "25", "2", "http://home.test/"}))
         End Using
@@ -156,11 +156,11 @@ Public Class SettingsTests
 
     <Test>
     Public Sub FirstStartCreatesTheKeyWithTheDefaults()
-        Registry.LocalMachine.DeleteSubKeyTree(AppSettings.prodvrotopkey, False)
+        Registry.LocalMachine.DeleteSubKeyTree(AppSettings.settingskeypath, False)
         AppSettings.loadsettings()
         Dim names As String() = {"autoplay", "filltouchplaynow", "menuautohide", "playonclick", "playondoubleclick", "autoaddtolist", "staytotop",
             "hidepanel", "chkdrag", "chksearch", "chkshortcut", "recentvisits", "cache", "homepage", "refresh"}
-        Using key = Registry.LocalMachine.OpenSubKey(AppSettings.prodvrotopkey)
+        Using key = Registry.LocalMachine.OpenSubKey(AppSettings.settingskeypath)
             Assert.That(key.GetValue("musicsetting"), [Is].EqualTo("auto"))
             Assert.That(key.GetValue("filetypes"), [Is].EqualTo("mp3|wma|wav|mid|ogg|flac|m4a|aac|avi|wmv|mpg|mp4|mov|asf"))
             Assert.That(names.Select(Function(n) CStr(key.GetValue(n))), [Is].EqualTo(Fields.Skip(1).Select(Function(n) CStr(Saved(n)))))
@@ -255,7 +255,7 @@ Public Class SettingsTests
 
     <Test>
     Public Sub OkWithTheKeyMissingReportsTheSaveErrorAndKeepsTheDialogOpen()
-        Registry.LocalMachine.DeleteSubKeyTree(AppSettings.prodvrotopkey, False)
+        Registry.LocalMachine.DeleteSubKeyTree(AppSettings.settingskeypath, False)
         Dim open As Boolean
         Dim said = ""
         OpenSettings(Harness.Main.ToolStripButtonFive, Sub(s)
