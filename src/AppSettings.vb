@@ -55,7 +55,7 @@ Public Module AppSettings
     Public allowmultipleinstance As Integer = 1
     Public historyrecentvisit As Integer = 10
     Public cachewebsettings As Integer = 0
-    Public homepageotherain As String = "about:blank"
+    Public homepage As String = "about:blank"
     Public refreshicon As Integer = 0
     Public isuriallow As Integer = 1
     Public screennumber As Integer = 0
@@ -65,10 +65,10 @@ Public Module AppSettings
     Public g_Boolburning As Boolean = False
     Public g_Longhourlisteneddif As Long = 0
     Public g_Longstreeviewtottl As Long = 0
-    Public gblloadedtype01 As String = String.Empty
+    Public loadedplaylist As String = String.Empty
     ''' <summary>The registration check for the rip and burn tabs; nothing in the program sets it.</summary>
     Public ReadOnly GrantAccess As Boolean = False
-    Public Const pictdsgn As String = "about:blank"
+    Public Const blankpage As String = "about:blank"
     Public Const strtotalburnfiles As String = "totalburnfiles"
 
     Public ReadOnly Property gblautocancel As Integer
@@ -76,14 +76,14 @@ Public Module AppSettings
             Return menuautohide
         End Get
     End Property
-    Public ReadOnly Property iCounTer1 As Integer
+    Public ReadOnly Property recentvisitlimit As Integer
         Get
             Return historyrecentvisit
         End Get
     End Property
     Public ReadOnly Property g_Strdefaultpath As String
         Get
-            Return homepageotherain
+            Return homepage
         End Get
     End Property
     Public ReadOnly Property g_Intdisplayfiles As Integer
@@ -91,12 +91,12 @@ Public Module AppSettings
             Return playnow
         End Get
     End Property
-    Public ReadOnly Property dowmloadfunction As Integer
+    Public ReadOnly Property playonclick As Integer
         Get
             Return playnow
         End Get
     End Property
-    Public ReadOnly Property uploadfunction As Integer
+    Public ReadOnly Property playondoubleclick As Integer
         Get
             Return playnowdoubleclick
         End Get
@@ -106,12 +106,12 @@ Public Module AppSettings
             Return autoaddtolist
         End Get
     End Property
-    Public ReadOnly Property IeJava As Integer
+    Public ReadOnly Property suppressscripterrors As Integer
         Get
             Return hidepanel
         End Get
     End Property
-    Public ReadOnly Property IeContext As Integer
+    Public ReadOnly Property browsercontextmenu As Integer
         Get
             Return allowmultipleinstance
         End Get
@@ -121,7 +121,7 @@ Public Module AppSettings
             Return cachewebsettings
         End Get
     End Property
-    Public Function GetPlayerVolumeStyle() As Integer
+    Public Function allowdrag() As Integer
         Return expandtree
     End Function
     Public ReadOnly Property SampleTable As String
@@ -179,7 +179,7 @@ Public Module AppSettings
             regkey.SetValue("chkshortcut", allowmultipleinstance)
             regkey.SetValue(recentvisitssettingvar, historyrecentvisit)
             regkey.SetValue(cachewebsettingvar, cachewebsettings)
-            regkey.SetValue(homepagesettingvar, homepageotherain)
+            regkey.SetValue(homepagesettingvar, homepage)
             regkey.SetValue("refresh", refreshicon)
         End If
         setfiletypes(CStr(regkey.GetValue(filetypesettingvar, String.Empty)))
@@ -196,7 +196,7 @@ Public Module AppSettings
         allowmultipleinstance = CInt(regkey.GetValue("chkshortcut", allowmultipleinstance))
         historyrecentvisit = CInt(regkey.GetValue(recentvisitssettingvar, historyrecentvisit))
         cachewebsettings = CInt(regkey.GetValue(cachewebsettingvar, cachewebsettings))
-        homepageotherain = CStr(regkey.GetValue(homepagesettingvar, homepageotherain))
+        homepage = CStr(regkey.GetValue(homepagesettingvar, homepage))
         refreshicon = CInt(regkey.GetValue("refresh", refreshicon))
         regkey.Close()
     End Sub
@@ -388,23 +388,23 @@ Public Module AppSettings
     Public Sub loadplaylists(ByVal name As String)
         frmgarvirio.SetMusicList.Items.Clear()
         opensubfolders(ReadListFile(playlistfile(name)))
-        setloadedtype01(name, True)
+        setloadedplaylist(name, True)
     End Sub
 
     ''' <summary>Saves the files into the loaded playlist, or into one named in the save dialog.</summary>
     Public Sub setchemsfiles(ByVal files As ArrayList)
-        If gblloadedtype01 = String.Empty Then
+        If loadedplaylist = String.Empty Then
             With frmgarvirio.SetSaveFileDialog
                 .InitialDirectory = playlistfolder
                 .Filter = "Playlist (*.lst)|*.lst"
                 If .ShowDialog() <> DialogResult.OK Then Exit Sub
-                setloadedtype01(Path.GetFileNameWithoutExtension(.FileName), True)
+                setloadedplaylist(Path.GetFileNameWithoutExtension(.FileName), True)
             End With
         End If
-        SavePlaylist(gblloadedtype01, files)
+        SavePlaylist(loadedplaylist, files)
     End Sub
-    Public Sub setloadedtype01(ByVal name As String, ByVal loaded As Boolean)
-        gblloadedtype01 = If(loaded, name, String.Empty)
+    Public Sub setloadedplaylist(ByVal name As String, ByVal loaded As Boolean)
+        loadedplaylist = If(loaded, name, String.Empty)
     End Sub
 
     ''' <summary>Writes one line per playlist, "name^number of files", and returns the file's path.</summary>
@@ -454,7 +454,7 @@ Public Module AppSettings
             frmgarvirio.AxWindowsMediaPlayer1.Ctlcontrols.play()
         End If
     End Sub
-    Public Sub voiccontrol(ByVal volume As Integer)
+    Public Sub setvolume(ByVal volume As Integer)
         frmgarvirio.AxWindowsMediaPlayer1.settings.volume = volume
     End Sub
     ''' <summary>Moves playback to the given percentage of the current item.</summary>

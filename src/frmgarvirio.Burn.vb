@@ -577,9 +577,9 @@ Partial Public Class frmgarvirio
 
     Private Sub CompleteDragCopy(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles SetSearchComboBox.MouseMove
 
-        ' And evaluates both operands, so GetPlayerVolumeStyle is called even when no drag is
+        ' And evaluates both operands, so allowdrag is called even when no drag is
         ' pending.
-        If _dragPending And AppSettings.GetPlayerVolumeStyle = 1 Then
+        If _dragPending And AppSettings.allowdrag = 1 Then
             CallByName(sender, ResourceStrings2.cl(1477222367), CallType.Method, CallByName(sender, ResourceStrings2.cl(1477222376), CallType.Get), DragDropEffects.Copy)
         End If
 
@@ -636,7 +636,7 @@ Partial Public Class frmgarvirio
 
     Private Sub OnShowAbout(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItemJ.Click
 
-        OpenUrlInNewTab(AppSettings.pictdsgn)
+        OpenUrlInNewTab(AppSettings.blankpage)
 
     End Sub
 

@@ -490,7 +490,7 @@ Partial Public Class frmgarvirio
                 End Select
                 SetMusicList.Items.Clear()
                 SetMusicList.Refresh()
-                setloadedtype01(gblloadedtype01, False)
+                setloadedplaylist(loadedplaylist, False)
             End If
         Catch ex As Exception
             writelog(ex.Message.ToString, "clearplaylist()")

@@ -266,7 +266,7 @@ Partial Public Class frmgarvirio
         ' Maps the click onto the volume range. For example, with Maximum 100, Width 150 and X 75,
         ' the volume is 50. The bar value is then passed on to the player volume.
         Me.VolumeBar.Value = CInt((Me.VolumeBar.Maximum / Me.VolumeBar.Width) * e.X)
-        AppSettings.voiccontrol(Me.VolumeBar.Value)
+        AppSettings.setvolume(Me.VolumeBar.Value)
     End Sub
     Private Sub PreviewVolume(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles VolumeBar.MouseMove
         Dim a As Integer

@@ -462,9 +462,9 @@ End Sub
                         validdirectory = True
                     End If
 
-                    ' Playback happens only when Isfiles accepts the path and dowmloadfunction or
-                    ' uploadfunction equals 1.
-                    If validdirectory = True And (dowmloadfunction = 1 Or uploadfunction = 1) Then
+                    ' Playback happens only when Isfiles accepts the path and playonclick or
+                    ' playondoubleclick equals 1.
+                    If validdirectory = True And (playonclick = 1 Or playondoubleclick = 1) Then
 
                         ' And evaluates both sides, so TryCreate runs even when entry 2 is False.
                         ' When entry 2 is True the path goes to the browser pane and the player is

@@ -53,9 +53,9 @@ Partial Public Class frmgarvirio
                                 MenuItemOne.Text = carrweb.StatusText
                                 SetMainTabs.SelectedTab.ToolTipText = carrweb.Url?.AbsoluteUri
                                 ' Recent addresses are appended under the first root node of
-                                ' WebViewTree, so that node must exist. iCounTer1 is compared
+                                ' WebViewTree, so that node must exist. recentvisitlimit is compared
                                 ' against that node's child count.
-                                If WebViewTree.Nodes.Item(0).Nodes.Count < AppSettings.iCounTer1 Then
+                                If WebViewTree.Nodes.Item(0).Nodes.Count < AppSettings.recentvisitlimit Then
                                     CType(WebViewTree.Nodes.Item(0), TreeNode).Nodes.Add(newwebvalue.ToString)
                                 Else
                                     WebViewTree.Nodes.Item(0).Nodes.RemoveAt(0)
@@ -442,15 +442,15 @@ Partial Public Class frmgarvirio
     End Sub
     Public Sub setwebvalues(ByVal webcrlt As WebBrowser)
         Try
-            ' IeJava 1 suppresses script error dialogs, and IeContext 1 keeps the browser's own
+            ' suppressscripterrors 1 suppresses script error dialogs, and browsercontextmenu 1 keeps the browser's own
             ' context menu; any other value uses ContextMenuB. IeCache 0, 1 and 2 pick the refresh
             ' mode, and other values skip the refresh.
-            If AppSettings.IeJava = 1 Then
+            If AppSettings.suppressscripterrors = 1 Then
                 webcrlt.ScriptErrorsSuppressed = True
             Else
                 webcrlt.ScriptErrorsSuppressed = False
             End If
-            If AppSettings.IeContext = 1 Then
+            If AppSettings.browsercontextmenu = 1 Then
                 webcrlt.IsWebBrowserContextMenuEnabled = True
             Else
                 webcrlt.ContextMenuStrip = ContextMenuB

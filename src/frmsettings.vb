@@ -123,7 +123,7 @@ Public Class frmsettings
                     CacheRadio3.Checked = True
             End Select
             'homepage
-            HomePageTextBox.Text = AppSettings.homepageotherain
+            HomePageTextBox.Text = AppSettings.homepage
 
             'frmsettings display values:
             FontSizeValueLabel.Text = My.Settings.lbrip011.Size.ToString
@@ -299,7 +299,7 @@ Public Class frmsettings
             ' An empty box leaves the stored home page as it was.
             If Not HomePageTextBox.Text = String.Empty Then
                 regkey.SetValue(AppSettings.homepagesettingvar, HomePageTextBox.Text)
-                AppSettings.homepageotherain = HomePageTextBox.Text
+                AppSettings.homepage = HomePageTextBox.Text
             End If
 
             If WebNodeDoubleClickCheckBox.Checked = True Then

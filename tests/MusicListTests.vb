@@ -36,7 +36,7 @@ Public Class MusicListTests
     Public Sub Clean()
         F.SetMusicList.Sorting = SortOrder.None
         F.SetMusicList.Items.Clear()
-        AppSettings.setloadedtype01(String.Empty, False)
+        AppSettings.setloadedplaylist(String.Empty, False)
         F.AxWindowsMediaPlayer1.URL = String.Empty
     End Sub
 
@@ -212,7 +212,7 @@ Public Class MusicListTests
         AppSettings.loadplaylists(name)
         Assert.That(Names(), [Is].EqualTo({"b.wav", "a.wav"}))
         Assert.That(F.SetMusicList.Items(1).SubItems(3).Text, [Is].EqualTo(dir))
-        Assert.That(AppSettings.gblloadedtype01, [Is].EqualTo(name))
+        Assert.That(AppSettings.loadedplaylist, [Is].EqualTo(name))
     End Sub
 
     <Test>

@@ -7,7 +7,7 @@ Public Class SettingsTests
 
     Private Shared ReadOnly Fields As String() = {"filetypes", "autoplayvalue", "fillfromnowplay", "menuautohide", "playnow",
         "playnowdoubleclick", "autoaddtolist", "stayontop", "hidepanel", "expandtree", "showtooltip", "allowmultipleinstance",
-        "historyrecentvisit", "cachewebsettings", "homepageotherain", "refreshicon"}
+        "historyrecentvisit", "cachewebsettings", "homepage", "refreshicon"}
     Private ReadOnly Saved As New Dictionary(Of String, Object)
 
     <SetUp>
@@ -88,7 +88,7 @@ Public Class SettingsTests
     <Test>
     Public Sub EachSettingsCommandOpensTheDialogShowingTheStoredSettings()
         AppSettings.fillfromnowplay = 1 : AppSettings.playnow = 0 : AppSettings.historyrecentvisit = 42
-        AppSettings.cachewebsettings = 1 : AppSettings.homepageotherain = "http://stored.test/"
+        AppSettings.cachewebsettings = 1 : AppSettings.homepage = "http://stored.test/"
         AppSettings.setfiletypes("wav|jpg")
         Dim f = Harness.Main
         For Each opener As ToolStripItem In New ToolStripItem() {f.ToolStripButtonFive, f.MenuItemE2, f.MenuItemW, f.MenuItemSeventeen, f.ToolStripButtonSixteen}
@@ -105,7 +105,7 @@ Public Class SettingsTests
             s.OnTopCheckBox.Checked = True
             s.CancelButton.PerformClick()
         End Sub)
-        Assert.That({AppSettings.homepageotherain, CStr(AppSettings.stayontop)}, [Is].EqualTo({Saved("homepageotherain"), "0"}))
+        Assert.That({AppSettings.homepage, CStr(AppSettings.stayontop)}, [Is].EqualTo({Saved("homepage"), "0"}))
         OpenSettings(f.ToolStripButtonFive, Sub(s)
             s.MusicListComboBox.SelectedItem = "manual"
             s.FillPlayNowCheckBox.Checked = True : s.OnTopCheckBox.Checked = True
@@ -121,7 +121,7 @@ Public Class SettingsTests
                         [Is].EqualTo({"manual", "1", "1", "0", "0", "25", "2", "http://home.test/"}))
         End Using
         Assert.That({AppSettings.fillfromnowplay, AppSettings.stayontop, AppSettings.autoplayvalue, AppSettings.hidepanel, AppSettings.historyrecentvisit,
-                     AppSettings.cachewebsettings, AppSettings.homepageotherain}, [Is].EqualTo({1, 1, 0, 0, 25, 2, "http://home.test/"}))
+                     AppSettings.cachewebsettings, AppSettings.homepage}, [Is].EqualTo({1, 1, 0, 0, 25, 2, "http://home.test/"}))
         Assert.That({f.TopMost, f.AxWindowsMediaPlayer1.settings.autoStart}, [Is].EqualTo({True, False}))
         Assert.That(Shows(f.MenuItemW), Does.StartWith("auto,manual=manual fill=True click=True top=True types=wma,").And.Contain(",asf,jpg recent=25 cache3=True"))
     End Sub
@@ -149,7 +149,7 @@ Public Class SettingsTests
         ' The next start: AppSettings holds what it held before, then reads the key.
         PutBack()
         AppSettings.loadsettings()
-        Assert.That({AppSettings.playnow, AppSettings.historyrecentvisit, AppSettings.cachewebsettings, AppSettings.homepageotherain}, [Is].EqualTo({0, 7, 1, "http://next.test/"}))
+        Assert.That({AppSettings.playnow, AppSettings.historyrecentvisit, AppSettings.cachewebsettings, AppSettings.homepage}, [Is].EqualTo({0, 7, 1, "http://next.test/"}))
         Assert.That(AppSettings.filetypes, Has.Member("mp30").And.Member("gif1").And.Member("wav1"))
         Assert.That(AppSettings.musicsetting, [Is].EqualTo("manual"))
     End Sub
@@ -270,7 +270,7 @@ Public Class SettingsTests
     <Test>
     Public Sub StoredRecentVisitsOutsideTheRangeIsReportedAsALoadError()
         AppSettings.historyrecentvisit = 150
-        AppSettings.homepageotherain = "http://not-reached.test/"
+        AppSettings.homepage = "http://not-reached.test/"
         ' The message box opens while the dialog loads, and the dialog may already count as shown.
         Dim said = ""
         Harness.OnDialog(Sub(f)

@@ -80,12 +80,12 @@ Public Class WebTests
     <Test>
     Public Sub RecentAddressesKeepAtMostTheSetNumberDroppingTheOldest()
         OpenTab()
-        For i As Integer = 1 To AppSettings.iCounTer1
+        For i As Integer = 1 To AppSettings.recentvisitlimit
             Recent.Nodes.Add("old" & i)
         Next
         M.SearchTextBox.Text = "new.example"
         M.MenuItemB.PerformClick()
-        Assert.That(Recent.Nodes.Count, [Is].EqualTo(AppSettings.iCounTer1))
+        Assert.That(Recent.Nodes.Count, [Is].EqualTo(AppSettings.recentvisitlimit))
         Assert.That({Recent.FirstNode.Text, Recent.LastNode.Text}, [Is].EqualTo({"old2", "new.example"}))
         Assert.That(Dialogs, [Is].Empty)
     End Sub
