@@ -124,7 +124,7 @@ Public Module AppSettings
     Public Function allowdrag() As Integer
         Return expandtree
     End Function
-    Public ReadOnly Property SampleTable As String
+    Public ReadOnly Property burnfileskey As String
         Get
             Return strtotalburnfiles
         End Get
@@ -296,13 +296,13 @@ Public Module AppSettings
     Public Function VerifyInputMediafile(ByVal filename As String) As ArrayList
         Return Isfiles(filename)
     End Function
-    Public Function AllowedVideoCodecFound(ByVal filename As String) As ArrayList
+    Public Function mediafileinfo(ByVal filename As String) As ArrayList
         Return Isfiles(filename)
     End Function
     Public Function mediumplayerinfo(ByVal filename As String) As ArrayList
         Return Isfiles(filename)
     End Function
-    Public Function imageuriannn(ByVal filename As String) As ArrayList
+    Public Function filetypeinfo(ByVal filename As String) As ArrayList
         Return Isfiles(filename)
     End Function
 #End Region
@@ -392,7 +392,7 @@ Public Module AppSettings
     End Sub
 
     ''' <summary>Saves the files into the loaded playlist, or into one named in the save dialog.</summary>
-    Public Sub setchemsfiles(ByVal files As ArrayList)
+    Public Sub savetoplaylist(ByVal files As ArrayList)
         If loadedplaylist = String.Empty Then
             With frmgarvirio.SetSaveFileDialog
                 .InitialDirectory = playlistfolder
@@ -421,7 +421,7 @@ Public Module AppSettings
     End Property
 
     ''' <summary>Fills one row per file with what can be read plainly, and the total time.</summary>
-    Public Sub GetFoldersDetailsData3(ByVal files As ArrayList, ByVal view As ListView, ByVal totallabel As Label)
+    Public Sub fillfiledetails(ByVal files As ArrayList, ByVal view As ListView, ByVal totallabel As Label)
         Dim total As Double = 0
         For Each filename As String In files
             Dim info As New FileInfo(filename)
@@ -579,7 +579,7 @@ Public Module AppSettings
     End Sub
 
     ''' <summary>One track row per Chr(224)-separated entry: name, duration, genre, author, album, year.</summary>
-    Public Sub allbitems(ByVal tracks As ArrayList)
+    Public Sub filltracklist(ByVal tracks As ArrayList)
         frmgarvirio.TrackList.Items.Clear()
         For Each track As String In tracks
             Dim fields As String() = track.Split(Chr(224))
@@ -590,7 +590,7 @@ Public Module AppSettings
     End Sub
 
     ''' <summary>Shows every drive's tracks in the drives tree, one node per file.</summary>
-    Public Sub Loadingliststores(ByVal files As ArrayList)
+    Public Sub filldrivetree(ByVal files As ArrayList)
         frmgarvirio.DriveTree.Nodes.Clear()
         For Each filename As String In files
             frmgarvirio.DriveTree.Nodes.Add(filename, Path.GetFileName(filename))
@@ -641,7 +641,7 @@ Public Module AppSettings
     End Sub
 
     ''' <summary>Adds a burn row per file: name, size in bytes, size, folder.</summary>
-    Public Sub addburnfilesdatamain(ByVal files As ArrayList)
+    Public Sub addburnfiles(ByVal files As ArrayList)
         For Each filename As String In files
             Dim info As New FileInfo(filename)
             Dim row As ListViewItem = frmgarvirio.FileList.Items.Add(info.Name)
@@ -649,7 +649,7 @@ Public Module AppSettings
         Next
     End Sub
     Public Sub printout(ByVal files As ArrayList)
-        addburnfilesdatamain(files)
+        addburnfiles(files)
     End Sub
 
     Private ReadOnly browsedata As New Dictionary(Of String, ArrayList)
@@ -667,7 +667,7 @@ Public Module AppSettings
         Next
         frmgarvirio.ToolStripLabelC.Text = formatdiskspace(total)(0)
     End Sub
-    Public Sub ShowSampleTable(ByVal key As String, ByVal entries As Object)
+    Public Sub storebrowsedata(ByVal key As String, ByVal entries As Object)
         pubBrowseData(key, entries)
     End Sub
 

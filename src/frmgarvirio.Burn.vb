@@ -373,7 +373,7 @@ Partial Public Class frmgarvirio
             ' empty.
             If AppSettings.strbrowsefiletypes.Count > 0 Then
 
-                AppSettings.addburnfilesdatamain(AppSettings.strbrowsefiletypes)
+                AppSettings.addburnfiles(AppSettings.strbrowsefiletypes)
                 burnfilesamountdisplay()
                 AppSettings.strbrowsefiletypes.Clear()
             End If

@@ -27,7 +27,7 @@ Partial Public Class frmgarvirio
                 If Directory.Exists(_folderorfile) Then
                     getfileslist(_folderorfile, True)
                 ElseIf File.Exists(_folderorfile) Then
-                    _folderorfilename = AllowedVideoCodecFound(_folderorfile)
+                    _folderorfilename = mediafileinfo(_folderorfile)
                     ' The first entry of the returned list is used as a flag, and only then is the
                     ' file queued.
                     If _folderorfilename(0) Then OpensubFoldersloaded.Add(_folderorfile)
@@ -117,7 +117,7 @@ Partial Public Class frmgarvirio
                     _files.Add(_lvi.SubItems(3).Text + "\" + _lvi.Text)
                 Next
 
-                setchemsfiles(_files)
+                savetoplaylist(_files)
             End With
 
         Catch ex As Exception
@@ -138,7 +138,7 @@ Partial Public Class frmgarvirio
                     _files.Add(_songpath + "\" + _songname)
                 Next
 
-                setchemsfiles(_files)
+                savetoplaylist(_files)
             End If
         Catch ex As Exception
             writelog(ex.Message.ToString, "mnuselect_click()")

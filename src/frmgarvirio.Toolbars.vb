@@ -342,7 +342,7 @@ Partial Public Class frmgarvirio
                 End With
                 ' A drive with no tracks adds nothing and triggers no store call.
                 If toatolfiles.Count > 0 Then
-                    AppSettings.Loadingliststores(toatolfiles)
+                    AppSettings.filldrivetree(toatolfiles)
                 End If
             Next
         Catch ex As Exception
@@ -384,7 +384,7 @@ Partial Public Class frmgarvirio
             FileList.Items.Clear()
             FileList.Refresh()
             ' Clearing the list also resets the sample table display.
-            AppSettings.ShowSampleTable(AppSettings.SampleTable, False)
+            AppSettings.storebrowsedata(AppSettings.burnfileskey, False)
         Catch ex As Exception
             AppSettings.ErrMsg(ex.Message.ToString, "Clear")
         End Try
@@ -426,7 +426,7 @@ Partial Public Class frmgarvirio
                 Next
             End With
             If toatolfiles.Count > 0 Then
-                AppSettings.allbitems(toatolfiles)
+                AppSettings.filltracklist(toatolfiles)
             End If
         Catch ex As Exception
             AppSettings.ErrMsg(ex.Message.ToString, "Getfile")
@@ -453,7 +453,7 @@ Partial Public Class frmgarvirio
                 Next
             End With
             If toatolfiles.Count > 0 Then
-                AppSettings.allbitems(toatolfiles)
+                AppSettings.filltracklist(toatolfiles)
             End If
         Catch ex As Exception
             AppSettings.ErrMsg(ex.Message.ToString, "Gettiems")

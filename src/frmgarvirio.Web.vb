@@ -542,7 +542,7 @@ Partial Public Class frmgarvirio
                         For Each fname In .FileNames
                             ' Element 0 of the result decides whether a file is kept. The branches
                             ' below test element 2 of the first kept file's own result.
-                            mimetype = AppSettings.imageuriannn(fname)
+                            mimetype = AppSettings.filetypeinfo(fname)
                             If CType(mimetype(0), Boolean) Then
                                 lmimetype.Add(fname)
                             End If
@@ -551,13 +551,13 @@ Partial Public Class frmgarvirio
                             If lmimetype.Count > 1 Then
                                 ' And does not short-circuit, so element 2 is evaluated even
                                 ' when TryCreate fails.
-                                If Uri.TryCreate(CType(lmimetype(0), String), UriKind.RelativeOrAbsolute, valid) And AppSettings.imageuriannn(lmimetype(0))(2) Then
+                                If Uri.TryCreate(CType(lmimetype(0), String), UriKind.RelativeOrAbsolute, valid) And AppSettings.filetypeinfo(lmimetype(0))(2) Then
                                     SetNetworkTree.Nodes.Add(valid.ToString, valid.ToString)
                                 Else
                                     AppSettings.refresh_RecentIEFavourites(lmimetype)
                                 End If
                             ElseIf lmimetype.Count = 1 Then
-                                If Uri.TryCreate(CType(lmimetype(0), String), UriKind.RelativeOrAbsolute, valid) And AppSettings.imageuriannn(lmimetype(0))(2) Then
+                                If Uri.TryCreate(CType(lmimetype(0), String), UriKind.RelativeOrAbsolute, valid) And AppSettings.filetypeinfo(lmimetype(0))(2) Then
                                     WebBrowserPane.Navigate(valid)
                                 Else
                                     Me.AxWindowsMediaPlayer1.URL = lmimetype(0)

@@ -17,7 +17,7 @@ Public Class frminfo
                 wmpplaypath = lv.SelectedItems.Item(j).SubItems(3).Text
                 plstitem.Add(wmpplaypath & "\" & wmpplayname)
             Next
-            AppSettings.GetFoldersDetailsData3(plstitem, infoListView, labtotaltime)
+            AppSettings.fillfiledetails(plstitem, infoListView, labtotaltime)
         Else
             MsgBox("Select some file for getting properties", MsgBoxStyle.Information, Title:="information ")
             Me.Close()

@@ -86,7 +86,7 @@ Public Class MusicListTests
         Assert.That(AppSettings.Isfiles("/x/song.WAV")(0), [Is].True)
         Assert.That(AppSettings.VerifyInputMediafile("/x/notes.txt")(0), [Is].False)
         Assert.That(AppSettings.getextinarray("/x/noextension")(0), [Is].False)
-        Assert.That(AppSettings.AllowedVideoCodecFound("/x/page.html")(2), [Is].True)
+        Assert.That(AppSettings.mediafileinfo("/x/page.html")(2), [Is].True)
     End Sub
 
     <Test>
