@@ -271,12 +271,12 @@ Public Module AppSettings
     Public Sub logerror(ByVal message As String, ByVal where As String)
         ShowError(message, where)
     End Sub
-    Public Const error003pram As String = "Display colour"
-    Public Const error007pram As String = "Load settings"
-    Public Const error008pram As String = "Save settings"
-    Public Const error0013pram As String = "Default colours"
-    Public Const error0014pram As String = "Display font"
-    Public Const error0019pram As String = "Default font"
+    Public Const errordisplaycolour As String = "Display colour"
+    Public Const errorloadsettings As String = "Load settings"
+    Public Const errorsavesettings As String = "Save settings"
+    Public Const errordefaultcolours As String = "Default colours"
+    Public Const errordisplayfont As String = "Display font"
+    Public Const errordefaultfont As String = "Default font"
 #End Region
 
 #Region " Media types "

@@ -142,7 +142,7 @@ Public Class frmsettings
         Catch ex As Exception
             ' Any exception stops the remaining load steps, so later controls keep their designer
             ' defaults.
-            AppSettings.showerror(ex.Message.ToString, AppSettings.error007pram)
+            AppSettings.showerror(ex.Message, AppSettings.errorloadsettings)
         End Try
 
 
@@ -311,7 +311,7 @@ Public Class frmsettings
             ' Reached only when every value was written.
             Me.Close()
         Catch ex As Exception
-            AppSettings.showerror(ex.Message.ToString, AppSettings.error008pram)
+            AppSettings.showerror(ex.Message, AppSettings.errorsavesettings)
         Finally
             If Not IsNothing(regkey) Then regkey.Close()
         End Try
@@ -353,7 +353,7 @@ Public Class frmsettings
                 AppSettings.updatedisplaycolor()
             End If
         Catch ex As Exception
-            AppSettings.showerror(ex.Message.ToString, AppSettings.error003pram)
+            AppSettings.showerror(ex.Message, AppSettings.errordisplaycolour)
         End Try
 
     End Sub
@@ -381,7 +381,7 @@ Public Class frmsettings
                 AppSettings.updatedisplayfont()
             End If
         Catch ex As Exception
-            AppSettings.showerror(ex.Message.ToString, AppSettings.error0014pram)
+            AppSettings.showerror(ex.Message, AppSettings.errordisplayfont)
         End Try
 
     End Sub
@@ -395,7 +395,7 @@ Public Class frmsettings
             My.Settings.Save()
             AppSettings.updatedisplayfont()
         Catch ex As Exception
-            AppSettings.showerror(ex.Message.ToString, AppSettings.error0019pram)
+            AppSettings.showerror(ex.Message, AppSettings.errordefaultfont)
         End Try
 
 
@@ -416,7 +416,7 @@ Public Class frmsettings
             My.Settings.Save()
             AppSettings.updatedisplaycolor()
         Catch ex As Exception
-            AppSettings.showerror(ex.Message.ToString, AppSettings.error0013pram)
+            AppSettings.showerror(ex.Message, AppSettings.errordefaultcolours)
         End Try
     End Sub
 End Class
