@@ -3,7 +3,7 @@ Public Class frmsettings
     ''' Fills the controls from AppSettings and My.Settings. A flag shows as checked only when its
     ''' value is exactly 1.
     ''' </summary>
-    Private Sub settingsload() Handles MyBase.Load
+    Private Sub frmsettings_Load() Handles MyBase.Load
         Try
             FileTypesList.View = View.Details
             If AppSettings.autoplayvalue = 1 Then
@@ -109,7 +109,7 @@ Public Class frmsettings
 
             ' The control keeps its default range of 0 to 100, so a stored value outside it throws
             ' here.
-            RecentVisitsNumeric.Value = CInt(AppSettings.historyrecentvisit)
+            RecentVisitsNumeric.Value = AppSettings.historyrecentvisit
 
             'cache
             Select Case AppSettings.cachewebsettings
@@ -152,17 +152,15 @@ Public Class frmsettings
     ''' the values before it are already saved, the rest keep their old values, and the form stays
     ''' open.
     ''' </summary>
-    Private Sub OKsettings() Handles SaveButton.Click
+    Private Sub SaveButton_Click() Handles SaveButton.Click
         'Save settings 
-        Dim keyname As String
         Dim regkey As Microsoft.Win32.RegistryKey = Nothing
         Dim tmp As String
         Try
 
-            keyname = AppSettings.settingskeypath
             ' OpenSubKey returns Nothing when the key is missing, so the first SetValue throws and
             ' nothing is saved.
-            regkey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey(keyname, True)
+            regkey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey(AppSettings.settingskeypath, True)
             'Setting for music set auto/manual; with no entry selected the stored one stays
             If Not IsNothing(MusicListComboBox.SelectedItem) Then regkey.SetValue(AppSettings.musicsettingvar, MusicListComboBox.SelectedItem.ToString)
 
@@ -318,7 +316,7 @@ Public Class frmsettings
 
 
     End Sub
-    Private Sub NOsettings() Handles CancelButton.Click
+    Private Sub CancelButton_Click() Handles CancelButton.Click
         frmgarvirio.TopMost = (AppSettings.stayontop = 1)
         Me.Close()
     End Sub
