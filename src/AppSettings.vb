@@ -71,7 +71,7 @@ Public Module AppSettings
     Public Const blankpage As String = "about:blank"
     Public Const strtotalburnfiles As String = "totalburnfiles"
 
-    Public ReadOnly Property gblautocancel As Integer
+    Public ReadOnly Property autohidemenu As Integer
         Get
             Return menuautohide
         End Get
@@ -101,7 +101,7 @@ Public Module AppSettings
             Return playnowdoubleclick
         End Get
     End Property
-    Public ReadOnly Property LoadPlayListbutton As Integer
+    Public ReadOnly Property addtolistonplay As Integer
         Get
             Return autoaddtolist
         End Get

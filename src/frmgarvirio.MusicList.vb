@@ -329,9 +329,9 @@ Partial Public Class frmgarvirio
                         cleardisplayDetails()
                         SetProgressTimer.Start()
                         displayDetails(extractName(AxWindowsMediaPlayer1.Ctlcontrols.currentItem.sourceURL))
-                        ' timermenu runs only when gblautocancel is 1. OnPlayerMouseMove stops it
+                        ' timermenu runs only when autohidemenu is 1. OnPlayerMouseMove stops it
                         ' again and reshows the list.
-                        If gblautocancel = 1 Then timermenu.Start()
+                        If autohidemenu = 1 Then timermenu.Start()
                     End If
                 Case 9
                     SetProgressTimer.Stop()
@@ -402,7 +402,7 @@ Partial Public Class frmgarvirio
     Private Sub OnPlayerMouseMove(ByVal sender As Object, ByVal e As AxWMPLib._WMPOCXEvents_MouseMoveEvent) Handles AxWindowsMediaPlayer1.MouseMoveEvent
         ' Pairs with the timermenu.Start in OnPlayStateChanged. Moving the mouse over the player
         ' cancels the pending timer and shows the list.
-        If gblautocancel = 1 Then
+        If autohidemenu = 1 Then
             timermenu.Stop()
             SetMusicList.Show()
         End If

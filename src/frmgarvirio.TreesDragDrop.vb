@@ -483,8 +483,8 @@ End Sub
                         Else
                             AxWindowsMediaPlayer1.URL = direct
                             ' The player URL is set in every case. The title list and the switch
-                            ' back from the browser pane happen only when LoadPlayListbutton is 1.
-                            If LoadPlayListbutton = 1 Then
+                            ' back from the browser pane happen only when addtolistonplay is 1.
+                            If addtolistonplay = 1 Then
                                 errArray.Add(direct)
                                 DispTitle(errArray)
 
