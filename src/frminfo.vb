@@ -2,7 +2,7 @@ Public Class frminfo
     Private Sub frminfo_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         Dim wmpplayname As String = String.Empty
         Dim wmpplaypath As String = String.Empty
-        Dim lv As New ListView
+        Dim lv As ListView
         Dim plstitem As New ArrayList
         infoListView.View = View.Details
 

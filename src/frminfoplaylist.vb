@@ -1,7 +1,7 @@
 Public Class frminfoplaylist
 
     Private Sub frminfoplaylist_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim sArray As New ArrayList
+        Dim sArray As ArrayList
         playlistinfoListView.View = View.Details
         ' Each line adds a column after the six set in the designer, headed by the text before its
         ' first ^, or the whole line if it has none.

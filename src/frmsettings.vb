@@ -155,7 +155,7 @@ Public Class frmsettings
     Private Sub SaveButton_Click() Handles SaveButton.Click
         'Save settings 
         Dim regkey As Microsoft.Win32.RegistryKey = Nothing
-        Dim tmp As String
+        Dim checkedtypes As String
         Try
 
             ' OpenSubKey returns Nothing when the key is missing, so the first SetValue throws and
@@ -167,19 +167,19 @@ Public Class frmsettings
             ' With no type checked, the stored list and AppSettings.filetypes keep their previous
             ' values.
             If FileTypesList.CheckedItems.Count > 0 Then
-                Dim listsizeitem As String
+                Dim checkedtype As String
                 Dim lconvertstring As String = String.Empty
                 For inttickitem = 0 To FileTypesList.CheckedItems.Count - 1
-                    listsizeitem = FileTypesList.CheckedItems(inttickitem).Text
-                    lconvertstring = lconvertstring & listsizeitem & AppSettings.filetypeseparator
+                    checkedtype = FileTypesList.CheckedItems(inttickitem).Text
+                    lconvertstring = lconvertstring & checkedtype & AppSettings.filetypeseparator
                 Next
                 lconvertstring = lconvertstring.Trim
                 ' Drops one trailing character, the separator added after the last checked type.
                 ' For example, "mp3|wma|" becomes "mp3|wma".
-                tmp = lconvertstring.Substring(0, lconvertstring.Length - 1)
-                regkey.SetValue(AppSettings.filetypesettingvar, tmp)
+                checkedtypes = lconvertstring.Substring(0, lconvertstring.Length - 1)
+                regkey.SetValue(AppSettings.filetypesettingvar, checkedtypes)
                 'filetypes
-                AppSettings.setfiletypes(tmp)
+                AppSettings.setfiletypes(checkedtypes)
             End If
 
             ''filltouchplaynow
