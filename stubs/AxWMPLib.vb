@@ -372,16 +372,16 @@ Namespace AxWMPLib
 
         ' ---- mouse: the control's own mouse events raised as the player's ----
 
-        Private Shared Function ButtonCode(ByVal b As MouseButtons) As Short
-            If (b And MouseButtons.Right) <> 0 Then Return 2
-            If (b And MouseButtons.Middle) <> 0 Then Return 4
-            If (b And MouseButtons.Left) <> 0 Then Return 1
+        Private Shared Function ButtonCode(ByVal buttons As MouseButtons) As Short
+            If (buttons And MouseButtons.Right) <> 0 Then Return 2
+            If (buttons And MouseButtons.Middle) <> 0 Then Return 4
+            If (buttons And MouseButtons.Left) <> 0 Then Return 1
             Return 0
         End Function
 
         Private Shared Function ShiftCode() As Short
-            Dim k As Keys = Control.ModifierKeys
-            Return CShort(If((k And Keys.Shift) <> 0, 1, 0) Or If((k And Keys.Control) <> 0, 2, 0) Or If((k And Keys.Alt) <> 0, 4, 0))
+            Dim modifiers As Keys = Control.ModifierKeys
+            Return CShort(If((modifiers And Keys.Shift) <> 0, 1, 0) Or If((modifiers And Keys.Control) <> 0, 2, 0) Or If((modifiers And Keys.Alt) <> 0, 4, 0))
         End Function
 
         Protected Overrides Sub OnMouseDown(ByVal e As MouseEventArgs)
@@ -402,8 +402,8 @@ Namespace AxWMPLib
 
         Protected Overrides Sub OnClick(ByVal e As EventArgs)
             MyBase.OnClick(e)
-            Dim p As Point = PointToClient(Control.MousePosition)
-            RaiseEvent ClickEvent(Me, New _WMPOCXEvents_ClickEvent(_lastButton, ShiftCode(), p.X, p.Y))
+            Dim clickPoint As Point = PointToClient(Control.MousePosition)
+            RaiseEvent ClickEvent(Me, New _WMPOCXEvents_ClickEvent(_lastButton, ShiftCode(), clickPoint.X, clickPoint.Y))
         End Sub
 
         ' ---- RaiseOnXxx, as the ActiveX importer's wrappers have them ----

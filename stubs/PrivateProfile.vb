@@ -56,11 +56,11 @@ Namespace IniFiles
                         lines(i) = lines(i).Substring(0, lines(i).IndexOf("="c)).TrimEnd() & "=" & value ' keeps the key as written
                     Else
                         ' After the section's last non-blank line.
-                        Dim e As Integer = SectionEnd(lines, header)
-                        Do While e - 1 > header AndAlso lines(e - 1).Trim().Length = 0
-                            e -= 1
+                        Dim insertAt As Integer = SectionEnd(lines, header)
+                        Do While insertAt - 1 > header AndAlso lines(insertAt - 1).Trim().Length = 0
+                            insertAt -= 1
                         Loop
-                        lines.Insert(e, key & "=" & value)
+                        lines.Insert(insertAt, key & "=" & value)
                     End If
                 End If
                 File.WriteAllLines(fileName, lines.ToArray())
@@ -80,9 +80,9 @@ Namespace IniFiles
 
         ' The name in a "[Name]" line, or Nothing when the line is not a section header.
         Private Function SectionName(ByVal line As String) As String
-            Dim t As String = line.Trim()
-            Dim close As Integer = t.IndexOf("]"c)
-            If t.StartsWith("[") AndAlso close > 0 Then Return t.Substring(1, close - 1).Trim()
+            Dim trimmed As String = line.Trim()
+            Dim close As Integer = trimmed.IndexOf("]"c)
+            If trimmed.StartsWith("[") AndAlso close > 0 Then Return trimmed.Substring(1, close - 1).Trim()
             Return Nothing
         End Function
 
@@ -106,18 +106,18 @@ Namespace IniFiles
         Private Function FindKey(ByVal lines As List(Of String), ByVal header As Integer, ByVal key As String) As Integer
             If key Is Nothing Then Return -1
             For i As Integer = header + 1 To SectionEnd(lines, header) - 1
-                Dim t As String = lines(i).Trim()
-                Dim eq As Integer = t.IndexOf("="c)
-                If eq >= 0 AndAlso Not t.StartsWith(";") AndAlso String.Equals(t.Substring(0, eq).Trim(), key.Trim(), StringComparison.OrdinalIgnoreCase) Then Return i
+                Dim trimmed As String = lines(i).Trim()
+                Dim eq As Integer = trimmed.IndexOf("="c)
+                If eq >= 0 AndAlso Not trimmed.StartsWith(";") AndAlso String.Equals(trimmed.Substring(0, eq).Trim(), key.Trim(), StringComparison.OrdinalIgnoreCase) Then Return i
             Next
             Return -1
         End Function
 
         ' The text after "=", trimmed, without one pair of surrounding quotes.
         Private Function ValueOf(ByVal line As String) As String
-            Dim v As String = line.Substring(line.IndexOf("="c) + 1).Trim()
-            If v.Length >= 2 AndAlso (v(0) = """"c OrElse v(0) = "'"c) AndAlso v(v.Length - 1) = v(0) Then v = v.Substring(1, v.Length - 2)
-            Return v
+            Dim value As String = line.Substring(line.IndexOf("="c) + 1).Trim()
+            If value.Length >= 2 AndAlso (value(0) = """"c OrElse value(0) = "'"c) AndAlso value(value.Length - 1) = value(0) Then value = value.Substring(1, value.Length - 2)
+            Return value
         End Function
 
     End Module

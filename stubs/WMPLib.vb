@@ -142,8 +142,8 @@ Namespace WMPLib
     Friend Module TimeText
         ' Seconds as WMP shows them, e.g. 125.4 gives "02:05".
         Function FormatTime(ByVal seconds As Double) As String
-            Dim s As Long = CLng(Math.Floor(Math.Max(0, seconds) + 0.5))
-            Return (s \ 60).ToString("00") & ":" & (s Mod 60).ToString("00")
+            Dim rounded As Long = CLng(Math.Floor(Math.Max(0, seconds) + 0.5))
+            Return (rounded \ 60).ToString("00") & ":" & (rounded Mod 60).ToString("00")
         End Function
     End Module
 
@@ -203,24 +203,24 @@ Namespace WMPLib
             Try
                 If Not File.Exists(path) Then path = path.Replace("\"c, "/"c)
                 If Not File.Exists(path) Then Return 0
-                Using r As New BinaryReader(File.OpenRead(path))
-                    Dim length As Long = r.BaseStream.Length
-                    If length < 12 OrElse Tag(r) <> "RIFF" Then Return 0
-                    r.ReadUInt32()
-                    If Tag(r) <> "WAVE" Then Return 0
+                Using reader As New BinaryReader(File.OpenRead(path))
+                    Dim length As Long = reader.BaseStream.Length
+                    If length < 12 OrElse Tag(reader) <> "RIFF" Then Return 0
+                    reader.ReadUInt32()
+                    If Tag(reader) <> "WAVE" Then Return 0
                     Dim byteRate As Long = 0
-                    Do While r.BaseStream.Position + 8 <= length
-                        Dim id As String = Tag(r)
-                        Dim size As Long = r.ReadUInt32()
-                        Dim start As Long = r.BaseStream.Position
+                    Do While reader.BaseStream.Position + 8 <= length
+                        Dim id As String = Tag(reader)
+                        Dim size As Long = reader.ReadUInt32()
+                        Dim start As Long = reader.BaseStream.Position
                         If id = "fmt " AndAlso size >= 12 Then
-                            r.ReadBytes(8) ' format, channels, sample rate
-                            byteRate = r.ReadUInt32()
+                            reader.ReadBytes(8) ' format, channels, sample rate
+                            byteRate = reader.ReadUInt32()
                         ElseIf id = "data" Then
                             If byteRate <= 0 Then Return 0
                             Return Math.Min(size, length - start) / byteRate
                         End If
-                        r.BaseStream.Position = start + size + (size And 1)
+                        reader.BaseStream.Position = start + size + (size And 1)
                     Loop
                 End Using
             Catch ex As Exception
@@ -228,8 +228,8 @@ Namespace WMPLib
             Return 0
         End Function
 
-        Private Shared Function Tag(ByVal r As BinaryReader) As String
-            Return System.Text.Encoding.ASCII.GetString(r.ReadBytes(4))
+        Private Shared Function Tag(ByVal reader As BinaryReader) As String
+            Return System.Text.Encoding.ASCII.GetString(reader.ReadBytes(4))
         End Function
     End Class
 
@@ -292,8 +292,8 @@ Namespace WMPLib
         ''' <summary>GARVIRIO_RIPS, else a "rips" folder under My Music (or the temp folder).</summary>
         Public Shared ReadOnly Property RipFolder As String
             Get
-                Dim f As String = Environment.GetEnvironmentVariable("GARVIRIO_RIPS")
-                If Not String.IsNullOrEmpty(f) Then Return f
+                Dim setting As String = Environment.GetEnvironmentVariable("GARVIRIO_RIPS")
+                If Not String.IsNullOrEmpty(setting) Then Return setting
                 Dim music As String = Environment.GetFolderPath(Environment.SpecialFolder.MyMusic)
                 If String.IsNullOrEmpty(music) Then music = Path.GetTempPath()
                 Return Path.Combine(music, "rips")
@@ -358,9 +358,9 @@ Namespace WMPLib
             Dim run As Integer = _ripRun
             _ripProgress = 0
             _ripState = WMPRipState.wmprsRipping
-            Dim t As New Thread(Sub() RipTracks(tracks, run))
-            t.IsBackground = True
-            t.Start()
+            Dim ripThread As New Thread(Sub() RipTracks(tracks, run))
+            ripThread.IsBackground = True
+            ripThread.Start()
         End Sub
 
         ''' <summary>The time the drive takes to read one track while ripping.</summary>
