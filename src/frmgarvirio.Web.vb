@@ -155,14 +155,14 @@ Partial Public Class frmgarvirio
         End Try
     End Sub
     ''' <summary>
-    ''' fr is late-bound and must expose GetNodeAt. Otherwise the missing member is reported through
+    ''' sender is late-bound and must expose GetNodeAt. Otherwise the missing member is reported through
     ''' ShowError.
     ''' </summary>
-    Private Sub BeginTreeNodeEdit(ByVal fr As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles WebViewTree.MouseDoubleClick
+    Private Sub BeginTreeNodeEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles WebViewTree.MouseDoubleClick
         Try
-            If IsNothing(fr.GetNodeAt(e.X, e.Y)) = False Then
-                If fr.GetNodeAt(e.X, e.Y).Text <> String.Empty Then
-                    mySelectedNode = CType(fr.GetNodeAt(e.X, e.Y), TreeNode)
+            If IsNothing(sender.GetNodeAt(e.X, e.Y)) = False Then
+                If sender.GetNodeAt(e.X, e.Y).Text <> String.Empty Then
+                    mySelectedNode = CType(sender.GetNodeAt(e.X, e.Y), TreeNode)
                     If mySelectedNode.IsEditing = False Then
                         mySelectedNode.BeginEdit()
                     End If
@@ -173,12 +173,12 @@ Partial Public Class frmgarvirio
         End Try
 
     End Sub
-    Private Sub TreeMouseUpNoOp(ByVal fr As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub TreeMouseUpNoOp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
     End Sub
-    Private Sub AddFavoriteClick(ByVal e As Object, ByVal fr As System.EventArgs)
+    Private Sub AddFavoriteClick(ByVal sender As Object, ByVal e As System.EventArgs)
         ExecuteBrowserCommand(5)
     End Sub
-    Private Sub AddFolderClick(ByVal e As Object, ByVal fr As System.EventArgs) Handles MenuItemL2.Click
+    Private Sub AddFolderClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItemL2.Click
         Try
             WebViewTree.Nodes.Add("NewNodeName", "NewNodeName")
             AppSettings.refresh_RecentIEFavourites(WebViewTree)
@@ -186,7 +186,7 @@ Partial Public Class frmgarvirio
             AppSettings.ShowError(ex.Message.ToString, "AddFolderClick")
         End Try
     End Sub
-    Private Sub DeleteNodeClick(ByVal e As Object, ByVal fr As System.EventArgs) Handles MenuItemF.Click
+    Private Sub DeleteNodeClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItemF.Click
         Dim nodeselected As TreeNode = WebViewTree.SelectedNode
         Try
             ' Nodes named MYCOMPUTER, and any node whose path contains that text, are protected.
@@ -207,7 +207,7 @@ Partial Public Class frmgarvirio
             AppSettings.ShowError(ex.Message.ToString, "DeleteNodeClick")
         End Try
     End Sub
-    Private Sub LoadFavoritesClick(ByVal e As Object, ByVal fr As System.EventArgs) Handles MenuItemEleven.Click
+    Private Sub LoadFavoritesClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItemEleven.Click
         LoadFavoritesTree()
     End Sub
     Private Sub AddFilesToNode(ByVal dirf As IO.DirectoryInfo, ByVal iotree As TreeNode)
@@ -267,7 +267,7 @@ Partial Public Class frmgarvirio
             AppSettings.ShowError(ex.Message.ToString, "LoadFavoritesTree")
         End Try
     End Sub
-    Private Sub NavigateToSelectedFavorite(ByVal e As Object, ByVal fr As System.EventArgs) Handles LibraryMenuItem.Click
+    Private Sub NavigateToSelectedFavorite(ByVal sender As Object, ByVal e As System.EventArgs) Handles LibraryMenuItem.Click
         Try
             If Not IsNothing(WebViewTree.SelectedNode) Then
                 SearchTextBox.Text = WebViewTree.SelectedNode.Text
@@ -277,7 +277,7 @@ Partial Public Class frmgarvirio
             AppSettings.ShowError(ex.Message.ToString, "NavigateToSelectedFavorite")
         End Try
     End Sub
-    Private Sub OpenSelectedFavoriteTab(ByVal e As Object, ByVal fr As System.EventArgs) Handles MenuItemM.Click, MenuItemTwentyThree.Click
+    Private Sub OpenSelectedFavoriteTab(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItemM.Click, MenuItemTwentyThree.Click
         Try
             If Not IsNothing(WebViewTree.SelectedNode) Then
                 SearchTextBox.Text = WebViewTree.SelectedNode.Text
@@ -336,7 +336,7 @@ Partial Public Class frmgarvirio
     ''' Closes the selected tab when the mouse is released inside the rightmost TabTarget.Width
     ''' pixels of its header, and only while its title still ends with "...".
     ''' </summary>
-    Private Sub TabCloseMouseUp(ByVal e As Object, ByVal fr As System.Windows.Forms.MouseEventArgs) Handles SetMainTabs.MouseUp
+    Private Sub TabCloseMouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles SetMainTabs.MouseUp
         Dim tabctrl As TabControl
         Dim r As Rectangle
         Dim selidx As Integer
@@ -344,8 +344,8 @@ Partial Public Class frmgarvirio
             tabctrl = CType(SetMainTabs, TabControl)
             If tabctrl.SelectedTab.Text.EndsWith("...") = True Then
                 r = tabctrl.GetTabRect(tabctrl.SelectedIndex)
-                If r.Contains(fr.Location) Then
-                    If fr.Location.X > r.Right - (TabTarget.Width) Then
+                If r.Contains(e.Location) Then
+                    If e.Location.X > r.Right - (TabTarget.Width) Then
                         selidx = tabctrl.SelectedTab.TabIndex
                         SetMainTabs.TabPages.Remove(tabctrl.SelectedTab)
                         ' selidx comes from TabIndex, not from the tab's position. A value of 0
@@ -359,7 +359,7 @@ Partial Public Class frmgarvirio
             AppSettings.ShowError(ex.Message.ToString, "TabCloseMouseUp")
         End Try
     End Sub
-    Private Sub TabCloseMouseMove(ByVal e As Object, ByVal fr As System.Windows.Forms.MouseEventArgs) Handles SetMainTabs.MouseMove
+    Private Sub TabCloseMouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles SetMainTabs.MouseMove
         Dim tabctrl As TabControl
         Dim r As Rectangle
         Dim g As Graphics
@@ -367,8 +367,8 @@ Partial Public Class frmgarvirio
             tabctrl = CType(SetMainTabs, TabControl)
             If tabctrl.SelectedTab.Text.EndsWith("...") = True Then
                 r = tabctrl.GetTabRect(tabctrl.SelectedIndex)
-                If r.Contains(fr.Location) Then
-                    If fr.Location.X > r.Right - (TabTarget.Width) Then
+                If r.Contains(e.Location) Then
+                    If e.Location.X > r.Right - (TabTarget.Width) Then
                         g = SetMainTabs.CreateGraphics()
                         ' Drawn straight onto the control, so the next repaint of the tabs erases
                         ' the 11x11 square.
@@ -382,19 +382,19 @@ Partial Public Class frmgarvirio
             AppSettings.ShowError(ex.Message.ToString, "TabCloseMouseMove")
         End Try
     End Sub
-    Private Sub OpenStatusInNewTab(ByVal e As Object, ByVal fr As System.EventArgs) Handles MenuItemOne.Click
+    Private Sub OpenStatusInNewTab(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItemOne.Click
         ExecuteBrowserCommand(18)
     End Sub
-    Private Sub AddCurrentPageClick(ByVal Sender As Object, ByVal e As System.EventArgs) Handles MenuItemK.Click
+    Private Sub AddCurrentPageClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItemK.Click
         ExecuteBrowserCommand(5)
     End Sub
-    Private Sub PrintPageClick(ByVal Sender As Object, ByVal e As System.EventArgs) Handles MenuItemTwo.Click
+    Private Sub PrintPageClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItemTwo.Click
         ExecuteBrowserCommand(6)
     End Sub
-    Private Sub PrintPreviewClick(ByVal Sender As Object, ByVal e As System.EventArgs) Handles MenuItemR2.Click
+    Private Sub PrintPreviewClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItemR2.Click
         ExecuteBrowserCommand(7)
     End Sub
-    Private Sub SaveAsClick(ByVal Sender As Object, ByVal e As System.EventArgs) Handles ViewMenuItem.Click
+    Private Sub SaveAsClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ViewMenuItem.Click
         ExecuteBrowserCommand(9)
     End Sub
     Private Sub ShowEncryptionLevel(ByVal sender As Object, ByVal e As System.EventArgs) Handles SetWebBrowser.EncryptionLevelChanged
@@ -407,36 +407,36 @@ Partial Public Class frmgarvirio
     Private Sub OnBrowserProgressChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.WebBrowserProgressChangedEventArgs) Handles SetWebBrowser.ProgressChanged
         MenuItemOne.Text = SetWebBrowser.StatusText
     End Sub
-    Private Sub ViewSourceClick(ByVal e As Object, ByVal fr As System.EventArgs) Handles MenuItemSeven.Click
+    Private Sub ViewSourceClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItemSeven.Click
         ExecuteBrowserCommand(10)
     End Sub
-    Private Sub ViewNoOp(ByVal e As Object, ByVal fr As System.EventArgs)
+    Private Sub ViewNoOp(ByVal sender As Object, ByVal e As System.EventArgs)
 
     End Sub
-    Private Sub RefreshIfExpiredClick(ByVal e As Object, ByVal fr As System.EventArgs) Handles MenuItemSix.Click
+    Private Sub RefreshIfExpiredClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItemSix.Click
         ExecuteBrowserCommand(16)
     End Sub
-    Private Sub RefreshCompletelyClick(ByVal e As Object, ByVal fr As System.EventArgs) Handles MenuItemFive.Click
+    Private Sub RefreshCompletelyClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItemFive.Click
         ExecuteBrowserCommand(15)
     End Sub
-    Private Sub RefreshNormalClick(ByVal e As Object, ByVal fr As System.EventArgs) Handles MenuItemFour.Click
+    Private Sub RefreshNormalClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItemFour.Click
         ExecuteBrowserCommand(14)
     End Sub
 
-    Private Sub ExecuteDocumentCommand(ByVal e As Object, ByVal fr As System.EventArgs) Handles MenuItemEight.Click
+    Private Sub ExecuteDocumentCommand(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItemEight.Click
         ExecuteBrowserCommand(11)
     End Sub
-    Private Sub ExecuteDocumentCommandAlt(ByVal e As Object, ByVal fr As System.EventArgs) Handles MenuItemNine.Click
+    Private Sub ExecuteDocumentCommandAlt(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItemNine.Click
         ExecuteBrowserCommand(12)
     End Sub
-    Private Sub ExecuteDocumentCommandLast(ByVal e As Object, ByVal fr As System.EventArgs) Handles MenuItemTwentySeven.Click
+    Private Sub ExecuteDocumentCommandLast(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItemTwentySeven.Click
         ExecuteBrowserCommand(13)
     End Sub
-    Private Sub ShowPrintDialogClick(ByVal e As Object, ByVal fr As System.EventArgs) Handles ToolsMenuItem.Click
+    Private Sub ShowPrintDialogClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolsMenuItem.Click
         ExecuteBrowserCommand(8)
     End Sub
-    Private Sub HandleEnterKey(ByVal e As Object, ByVal fr As System.Windows.Forms.KeyEventArgs) Handles SearchTextBox.KeyDown
-        If fr.KeyCode = Keys.Enter Then
+    Private Sub HandleEnterKey(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles SearchTextBox.KeyDown
+        If e.KeyCode = Keys.Enter Then
             ExecuteBrowserCommand(0)
         End If
     End Sub
@@ -506,18 +506,18 @@ Partial Public Class frmgarvirio
             AppSettings.ShowError(ex.Message.ToString, "SaveIEFavourite")
         End Try
     End Sub
-    Private Sub FavouritesNoOp(ByVal e As Object, ByVal fr As System.EventArgs) Handles MenuItemI.Click
+    Private Sub FavouritesNoOp(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItemI.Click
         frmiedialogfavs.ShowDialog()
     End Sub
-    Private Sub PanelMouseNoOp(ByVal e As Object, ByVal fr As System.Windows.Forms.MouseEventArgs)
+    Private Sub PanelMouseNoOp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
     End Sub
-    Private Sub ToolbarNoOp(ByVal e As Object, ByVal fr As System.EventArgs)
+    Private Sub ToolbarNoOp(ByVal sender As Object, ByVal e As System.EventArgs)
 
     End Sub
-    Private Sub ShowOptionsDialog2(ByVal e As Object, ByVal fr As EventArgs) Handles MenuItemSeventeen.Click
+    Private Sub ShowOptionsDialog2(ByVal sender As Object, ByVal e As EventArgs) Handles MenuItemSeventeen.Click
         frmsettings.ShowDialog()
     End Sub
-    Private Sub ToggleMediaPlayer(ByVal e As Object, ByVal fr As EventArgs) Handles ToolStripButtonThree.Click, MenuItemFourteen.Click, MenuItemFifteen.Click
+    Private Sub ToggleMediaPlayer(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripButtonThree.Click, MenuItemFourteen.Click, MenuItemFifteen.Click
         ' Exactly one of the browser pane and the media player is visible after this runs.
         If WebBrowserPane.Visible Then
             WebBrowserPane.Visible = False
@@ -527,7 +527,7 @@ Partial Public Class frmgarvirio
             Me.AxWindowsMediaPlayer1.Visible = False
         End If
     End Sub
-    Private Sub OpenFilesClick(ByVal e As Object, ByVal fr As EventArgs) Handles ToolStripButtonOne.Click
+    Private Sub OpenFilesClick(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripButtonOne.Click
         Dim fname As String = String.Empty
         Dim mimetype As New ArrayList
         Dim lmimetype As New ArrayList
@@ -573,16 +573,16 @@ Partial Public Class frmgarvirio
             AppSettings.ShowError(ex.Message.ToString, "OpenFilesClick")
         End Try
     End Sub
-    Private Sub RefreshPageClick(ByVal e As Object, ByVal fr As EventArgs) Handles MenuItemQ.Click
+    Private Sub RefreshPageClick(ByVal sender As Object, ByVal e As EventArgs) Handles MenuItemQ.Click
         ExecuteBrowserCommand(4)
     End Sub
-    Private Sub GoBackClick(ByVal e As Object, ByVal fr As EventArgs) Handles MenuItemN2.Click
+    Private Sub GoBackClick(ByVal sender As Object, ByVal e As EventArgs) Handles MenuItemN2.Click
         ExecuteBrowserCommand(1)
     End Sub
-    Private Sub GoForwardClick(ByVal e As Object, ByVal fr As EventArgs) Handles MenuItemO.Click
+    Private Sub GoForwardClick(ByVal sender As Object, ByVal e As EventArgs) Handles MenuItemO.Click
         ExecuteBrowserCommand(2)
     End Sub
-    Private Sub NavigateToNodeClick(ByVal e As Object, ByVal fr As EventArgs) Handles MenuItemTwenty.Click
+    Private Sub NavigateToNodeClick(ByVal sender As Object, ByVal e As EventArgs) Handles MenuItemTwenty.Click
         Dim targetUri As Uri = Nothing
         Dim validfname As String = String.Empty
         Try
