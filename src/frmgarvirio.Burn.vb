@@ -9,7 +9,7 @@ Partial Public Class frmgarvirio
     ''' ExecuteBrowserCommand(19) runs on every tab change. Only tabs 1 and 2 set the two burn
     ''' buttons from GrantAccess; other tabs leave them as they were.
     ''' </summary>
-    Private Sub OnModeSelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles SetMainTabs.SelectedIndexChanged
+    Private Sub OnMainTabChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles SetMainTabs.SelectedIndexChanged
 
         ExecuteBrowserCommand(19)
 
@@ -295,7 +295,7 @@ Partial Public Class frmgarvirio
     ''' Files from the shell and data in the custom format are both accepted. Everything else is
     ''' refused.
     ''' </summary>
-    Private Sub UpdateDragEffect2(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles FileList.DragEnter
+    Private Sub UpdateFileListDragEffect(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles FileList.DragEnter
 
         Try
             If e.Data.GetDataPresent(DataFormats.FileDrop) Then
@@ -550,13 +550,13 @@ Partial Public Class frmgarvirio
         Me.LabelB.Text = String.Empty
     End Sub
 
-    Private Sub OnPresetOneClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnGoBackClick(ByVal sender As Object, ByVal e As System.EventArgs)
 
         ExecuteBrowserCommand(1)
 
     End Sub
 
-    Private Sub OnPresetTwoClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnGoForwardClick(ByVal sender As Object, ByVal e As System.EventArgs)
 
         ExecuteBrowserCommand(2)
 
@@ -575,7 +575,7 @@ Partial Public Class frmgarvirio
 
     End Sub
 
-    Private Sub CompleteDragCopy(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles SetSearchComboBox.MouseMove
+    Private Sub StartPendingDragCopy(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles SetSearchComboBox.MouseMove
 
         ' And evaluates both operands, so GetPlayerVolumeStyle is called even when no drag is
         ' pending.
@@ -603,15 +603,15 @@ Partial Public Class frmgarvirio
 
     End Sub
 
-    Private Sub OnPresetZeroClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItemB.Click
+    Private Sub OnNavigateClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItemB.Click
         ExecuteBrowserCommand(0)
     End Sub
 
-    Private Sub OnPresetFourClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnRefreshPageClick(ByVal sender As Object, ByVal e As System.EventArgs)
         ExecuteBrowserCommand(4)
     End Sub
 
-    Private Sub OnPresetThreeClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItemP.Click
+    Private Sub OnStopPageClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItemP.Click
         ExecuteBrowserCommand(3)
     End Sub
 
@@ -619,7 +619,7 @@ Partial Public Class frmgarvirio
 
     End Sub
 
-    Private Sub ValidateNodeLabelEdit2(ByVal sender As Object, ByVal e As System.Windows.Forms.NodeLabelEditEventArgs) Handles WebViewTree.BeforeLabelEdit
+    Private Sub CheckNodeLabelEditAllowed(ByVal sender As Object, ByVal e As System.Windows.Forms.NodeLabelEditEventArgs) Handles WebViewTree.BeforeLabelEdit
         Try
             ' Or evaluates both sides every time. The second test upper-cases the text before
             ' Contains, so it can only match if the resource string is itself upper case.

@@ -12,14 +12,14 @@ Partial Public Class frmgarvirio
     ''' The same rules as in refreshscreen apply: "Empty" means no disc, and an empty volume
     ''' text makes Remove throw.
     ''' </summary>
-    Private Sub OnPathSegmentEightSelected(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripLabelD.Click
+    Private Sub OnReadDiscInfoClicked(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripLabelD.Click
         Dim arrlistnames As New ArrayList
         If VolumeComboBox.Text.Contains("Empty") <> True Then
             arrlistnames = getriparrayforcurrentcd(8, VolumeComboBox.Text.TrimEnd("\"c))
         End If
     End Sub
 
-    Private Sub OnPathSegmentZeroSelected(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VolumeComboBox.DropDownClosed
+    Private Sub OnDriveListClosed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VolumeComboBox.DropDownClosed
         Dim arrlistnames As New ArrayList
         If VolumeComboBox.Text.Contains("Empty") <> True Then
             arrlistnames = getriparrayforcurrentcd(0, VolumeComboBox.Text.TrimEnd("\"c))
@@ -127,12 +127,12 @@ Partial Public Class frmgarvirio
     End Sub
 
 
-    Private Sub OnShowOptionsClicked(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetUpdateMenuItem.Click, OptionsMenuItem.Click
+    Private Sub OnCreatePlaylistClicked(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetUpdateMenuItem.Click, OptionsMenuItem.Click
         My.Forms.frmplaylistname.ShowDialog()
     End Sub
 
 
-    Private Sub OnRunPlayerCommandClicked(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnOpenSaveTabClicked(ByVal sender As System.Object, ByVal e As System.EventArgs)
         OpenUrlInNewTab("Save")
     End Sub
 
@@ -284,7 +284,7 @@ Partial Public Class frmgarvirio
 
     End Sub
 
-    Private Sub OnAddRootNodeClicked(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItemG2.Click
+    Private Sub OnAddFavouritesSubNodeClicked(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItemG2.Click
         Try
             If IsNothing(Me.WebViewTree.SelectedNode) = False Then
                 ' Only root-level nodes take children, and "Empty Folder" is a placeholder

@@ -164,7 +164,7 @@ Partial Public Class frmgarvirio
             AppSettings.ErrMsg(ex.Message.ToString, "ReadWord")
         End Try
     End Sub
-    Private Sub ToggleFirstMode(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripButtonTwelve.Click
+    Private Sub ToggleLoopMode(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripButtonTwelve.Click
         Dim objwmpsettings As IWMPSettings = Me.AxWindowsMediaPlayer1.settings
         Try
             ' The button's back colour is the only record of the loop state. Loop is turned off
@@ -181,7 +181,7 @@ Partial Public Class frmgarvirio
             AppSettings.ErrMsg(ex.Message.ToString, "setloop")
         End Try
     End Sub
-    Private Sub ToggleSecondMode(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripButtonThirteen.Click
+    Private Sub ToggleShuffleMode(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripButtonThirteen.Click
         Dim objwmpsettings As IWMPSettings = Me.AxWindowsMediaPlayer1.settings
         Try
             ' Shuffle state is read from the back colour, the same way as loop, and is treated as
@@ -197,7 +197,7 @@ Partial Public Class frmgarvirio
             AppSettings.ErrMsg(ex.Message.ToString, "setShuffle")
         End Try
     End Sub
-    Private Sub ToggleThirdMode(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripButtonFourteen.Click
+    Private Sub ToggleAutoStartMode(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripButtonFourteen.Click
         Dim objwmpsettings As IWMPSettings = Me.AxWindowsMediaPlayer1.settings
         Try
             ' Auto-start state is read from the back colour and is treated as on only when the
@@ -229,7 +229,7 @@ Partial Public Class frmgarvirio
             AppSettings.ErrMsg(ex.Message.ToString, "setloop")
         End Try
     End Sub
-    Private Sub ShowOptionsDialog3(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripButtonSixteen.Click
+    Private Sub ShowOptionsFromToolbar(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripButtonSixteen.Click
         My.Forms.frmsettings.ShowDialog()
     End Sub
     Private Sub ReadTrackValue(ByVal sender As Object, ByVal e As EventArgs) Handles SeekBar.Click
@@ -277,10 +277,10 @@ Partial Public Class frmgarvirio
             Me.VolumeBar.Value = a
         End If
     End Sub
-    Private Sub UpdateStatusFromPlayer(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetWebBrowser.StatusTextChanged
+    Private Sub UpdateStatusFromBrowser(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetWebBrowser.StatusTextChanged
         Me.MenuItemOne.Text = Me.SetWebBrowser.StatusText()
     End Sub
-    Private Sub ShowEncryptionLevel2(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles WebBrowserPane.EncryptionLevelChanged
+    Private Sub ShowPaneEncryptionLevel(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles WebBrowserPane.EncryptionLevelChanged
         encryptbrowser(Me.WebBrowserPane.EncryptionLevel, Me.WebBrowserPane.EncryptionLevel.ToString)
     End Sub
     Private Sub OnWebProgressChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.WebBrowserProgressChangedEventArgs) Handles WebBrowserPane.ProgressChanged
@@ -366,7 +366,7 @@ Partial Public Class frmgarvirio
             AppSettings.ErrMsg(ex.Message.ToString, "Deselect")
         End Try
     End Sub
-    Private Sub RemoveSelectedItems2(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonTwentyFour.Click
+    Private Sub RemoveSelectedFileListItems(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonTwentyFour.Click
         Dim litems As ListViewItem
         Try
             For Each litems In FileList.SelectedItems
@@ -392,7 +392,7 @@ Partial Public Class frmgarvirio
     Private Sub UpdateBurnAmount(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FileList.SelectedIndexChanged
         burnfilesamountdisplay()
     End Sub
-    Private Sub ProcessBurnText(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VolumeComboBox.TextChanged
+    Private Sub ReadDriveAuthors(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VolumeComboBox.TextChanged
         Dim ayplaylistitem As New ArrayList
         Dim cdromdrivename As String = String.Empty
         Dim toatolfiles As New ArrayList
@@ -473,10 +473,10 @@ Partial Public Class frmgarvirio
             End If
         Next
     End Sub
-    Private Sub ClearListAndView(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ShuffleButton.Click
+    Private Sub ClearTrackList(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ShuffleButton.Click
         Me.TrackList.Items.Clear()
     End Sub
-    Private Sub ReadProfileSetting(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonFour.Click
+    Private Sub StartRipClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonFour.Click
         Me.StartCdRip(CStr(0))
     End Sub
     Private Sub ConfirmStopRip(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VolumeUpButton.Click, StopCommandButton.Click
@@ -512,7 +512,7 @@ Partial Public Class frmgarvirio
         Me.SetListContextMenu.Show(Me.SetListContextMenu, Me.SetListContextMenu.Location.X, Me.SetListContextMenu.Location.Y)
         Me.SetListContextMenu.BringToFront()
     End Sub
-    Private Sub AddTextEntry(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VolumeComboBox.DropDown
+    Private Sub ReadDriveAlbums(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VolumeComboBox.DropDown
         Dim ayplaylistitem As New ArrayList
         If Not CType(VolumeComboBox, ToolStripControlHost).Text.Contains("base") Then
             ayplaylistitem = AppSettings.GetPlaylistItems(4, CType(VolumeComboBox, ToolStripControlHost).Text.TrimEnd("\"c))

@@ -423,13 +423,13 @@ Partial Public Class frmgarvirio
         ExecuteBrowserCommand(14)
     End Sub
 
-    Private Sub ExecuteDocumentCommand(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItemEight.Click
+    Private Sub CopyClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItemEight.Click
         ExecuteBrowserCommand(11)
     End Sub
-    Private Sub ExecuteDocumentCommandAlt(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItemNine.Click
+    Private Sub PasteClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItemNine.Click
         ExecuteBrowserCommand(12)
     End Sub
-    Private Sub ExecuteDocumentCommandLast(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItemTwentySeven.Click
+    Private Sub SelectAllClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItemTwentySeven.Click
         ExecuteBrowserCommand(13)
     End Sub
     Private Sub ShowPrintDialogClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolsMenuItem.Click
@@ -506,7 +506,7 @@ Partial Public Class frmgarvirio
             AppSettings.ShowError(ex.Message.ToString, "SaveIEFavourite")
         End Try
     End Sub
-    Private Sub FavouritesNoOp(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItemI.Click
+    Private Sub ShowFavouritesDialogClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItemI.Click
         frmiedialogfavs.ShowDialog()
     End Sub
     Private Sub PanelMouseNoOp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
@@ -514,7 +514,7 @@ Partial Public Class frmgarvirio
     Private Sub ToolbarNoOp(ByVal sender As Object, ByVal e As System.EventArgs)
 
     End Sub
-    Private Sub ShowOptionsDialog2(ByVal sender As Object, ByVal e As EventArgs) Handles MenuItemSeventeen.Click
+    Private Sub ShowOptionsFromBrowserMenu(ByVal sender As Object, ByVal e As EventArgs) Handles MenuItemSeventeen.Click
         frmsettings.ShowDialog()
     End Sub
     Private Sub ToggleMediaPlayer(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripButtonThree.Click, MenuItemFourteen.Click, MenuItemFifteen.Click
@@ -614,7 +614,7 @@ Partial Public Class frmgarvirio
     Private Sub HandleMediaError(ByVal sender As Object, ByVal e As AxWMPLib._WMPOCXEvents_MediaErrorEvent) Handles AxWindowsMediaPlayer1.MediaError
 
     End Sub
-    Private Sub StopPlaybackOnStateChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripButtonSix.Click, MenuItemZ.Click
+    Private Sub StopPlaybackClick(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripButtonSix.Click, MenuItemZ.Click
         Select Case AxWindowsMediaPlayer1.playState
             ' Any active state, whether playing, paused or scanning, is stopped, and the button
             ' then shows image 4 on green.

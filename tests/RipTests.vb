@@ -152,7 +152,7 @@ Public Class RipTests
         InsertDisc()
         M.NextButton.PerformClick()
         Dim failure As List(Of String) = Reply(DialogResult.OK)
-        Run("ReadProfileSetting")
+        Run("StartRipClick")
         Assert.That(failure.Single, [Does].StartWith("res:1477239602: Conversion from string ""res:"))
         Assert.That(Drive("D:").ripState, [Is].Not.EqualTo(WMPRipState.wmprsRipping))
         Assert.That(M.PlaybackTimer.Enabled, [Is].False)
@@ -232,7 +232,7 @@ Public Class RipTests
         M.NextButton.PerformClick()
         Assert.That(M.TrackList.Items.Count, [Is].EqualTo(0))
         Dim message As List(Of String) = Reply(DialogResult.OK)
-        Run("ReadProfileSetting")
+        Run("StartRipClick")
         Assert.That(message, [Is].EqualTo({"garvirio: res:1477239595"}))
     End Sub
 
