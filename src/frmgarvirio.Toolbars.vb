@@ -289,14 +289,14 @@ Partial Public Class frmgarvirio
     Private Sub UpdateStatusText(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles WebBrowserPane.StatusTextChanged
         Me.MenuItemOne.Text = Me.WebBrowserPane.StatusText()
     End Sub
-    Public Sub Webbrowser_Progchages(ByVal sender As System.Windows.Forms.WebBrowser, ByVal e As EventArgs)
-        Me.MenuItemOne.Text = CType(sender, WebBrowser).StatusText()
+    Public Sub TabBrowserProgressChanged(ByVal sender As System.Windows.Forms.WebBrowser, ByVal e As EventArgs)
+        Me.MenuItemOne.Text = sender.StatusText()
     End Sub
-    Public Sub Webbrowser_Statchanges(ByVal sender As System.Windows.Forms.WebBrowser, ByVal e As EventArgs)
-        Me.MenuItemOne.Text = CType(sender, WebBrowser).StatusText()
+    Public Sub TabBrowserStatusTextChanged(ByVal sender As System.Windows.Forms.WebBrowser, ByVal e As EventArgs)
+        Me.MenuItemOne.Text = sender.StatusText()
     End Sub
-    Public Sub Webbrowser_Encrchanges(ByVal sender As System.Windows.Forms.WebBrowser, ByVal e As EventArgs)
-        encryptbrowser(CType(sender, WebBrowser).EncryptionLevel, CType(sender, WebBrowser).EncryptionLevel.ToString)
+    Public Sub TabBrowserEncryptionLevelChanged(ByVal sender As System.Windows.Forms.WebBrowser, ByVal e As EventArgs)
+        encryptbrowser(sender.EncryptionLevel, sender.EncryptionLevel.ToString)
     End Sub
     Public Sub encryptbrowser(ByVal ivalue As Integer, ByVal strencypt As String)
         Try
@@ -485,14 +485,14 @@ Partial Public Class frmgarvirio
         ' Looks up the drive outside the Try, using the same backslash trim as the playlist
         ' loaders.
         Dim objCDromObject As IWMPCdrom = AxWindowsMediaPlayer1.cdromCollection.getByDriveSpecifier(CType(PlaylistComboBox, ToolStripControlHost).Text.TrimEnd("\"c))
-        Dim btPlay As Integer
+        Dim answer As Integer
         Dim objWMPRip As IWMPCdromRip = CType(objCDromObject, WMPLib.IWMPCdromRip)
         Try
             ' Ripping stops only while a rip is running and the user answers Yes. The rip values
             ' are reset after stopRip returns.
             If objWMPRip.ripState = WMPLib.WMPRipState.wmprsRipping Then
-                btPlay = MsgBox("Do you want stop to burn file", MsgBoxStyle.YesNo, "Confrim stop burn file")
-                If btPlay = MsgBoxResult.Yes Then
+                answer = MsgBox("Do you want stop to burn file", MsgBoxStyle.YesNo, "Confrim stop burn file")
+                If answer = MsgBoxResult.Yes Then
                     objWMPRip.stopRip()
                     resetripvalues()
                 End If

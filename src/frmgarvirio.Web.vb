@@ -11,10 +11,10 @@ Partial Public Class frmgarvirio
 
 
     ''' <summary>
-    ''' Runs command code e (0 to 19) against the WebBrowser in the selected tab. Nothing happens
+    ''' Runs the given command (0 to 19) against the WebBrowser in the selected tab. Nothing happens
     ''' when no tab is selected.
     ''' </summary>
-    Private Sub ExecuteBrowserCommand(ByVal e As Integer)
+    Private Sub ExecuteBrowserCommand(ByVal command As Integer)
         Dim sep As ArrayList
         Dim wscriptn() As Control
         Dim ss As Integer
@@ -41,7 +41,7 @@ Partial Public Class frmgarvirio
                     ss = SetMainTabs.SelectedIndex
                     carruri = SetMainTabs.TabPages(ss).Text
                     carrweb = CType(wscriptn(0), WebBrowser)
-                    Select Case e
+                    Select Case command
                         Case 0
                             If Uri.TryCreate(SearchTextBox.Text, UriKind.RelativeOrAbsolute, newwebvalue) Then
                                 If newwebvalue.ToString.StartsWith("https://") Or newwebvalue.ToString.StartsWith("http://") Or newwebvalue.ToString.Contains(".") Or newwebvalue.ToString.StartsWith("about:") Then
@@ -310,9 +310,9 @@ Partial Public Class frmgarvirio
             Using tabgraphics As Graphics = Me.CreateGraphics
                 TabTarget = tabgraphics.MeasureString("...", SetMainTabs.Font)
             End Using
-            AddHandler carrbrowser.EncryptionLevelChanged, AddressOf Webbrowser_Encrchanges
-            AddHandler carrbrowser.ProgressChanged, AddressOf Webbrowser_Progchages
-            AddHandler carrbrowser.StatusTextChanged, AddressOf Webbrowser_Statchanges
+            AddHandler carrbrowser.EncryptionLevelChanged, AddressOf TabBrowserEncryptionLevelChanged
+            AddHandler carrbrowser.ProgressChanged, AddressOf TabBrowserProgressChanged
+            AddHandler carrbrowser.StatusTextChanged, AddressOf TabBrowserStatusTextChanged
             ' This must run after the new tab is selected, because command 17 acts on the selected
             ' tab's browser.
             ExecuteBrowserCommand(17)
