@@ -9,7 +9,7 @@ Partial Public Class frmgarvirio
 
     Dim _dragPending As Boolean = False
     Public mySelectedNode As New TreeNode
-    Public TabTarget As New SizeF
+    Public TabCloseZoneSize As New SizeF
     ''' <summary>
     ''' Holds 500 characters; nSize passed with it must not exceed that, and longer INI values come
     ''' back truncated.

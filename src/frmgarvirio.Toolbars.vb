@@ -233,7 +233,7 @@ Partial Public Class frmgarvirio
         My.Forms.frmsettings.ShowDialog()
     End Sub
     Private Sub ReadTrackValue(ByVal sender As Object, ByVal e As EventArgs) Handles SeekBar.Click
-        Dim imousey As Double = CDbl(sender.Value)
+        Dim barValue As Double = CDbl(sender.Value)
     End Sub
     Private Sub SeekOnTrackClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles SeekBar.MouseClick
         ' Maps the click's X pixel onto the bar's range. For example, with Maximum 100, Width 200
@@ -281,7 +281,7 @@ Partial Public Class frmgarvirio
         Me.MenuItemOne.Text = Me.SetWebBrowser.StatusText()
     End Sub
     Private Sub ShowPaneEncryptionLevel(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles WebBrowserPane.EncryptionLevelChanged
-        encryptbrowser(Me.WebBrowserPane.EncryptionLevel, Me.WebBrowserPane.EncryptionLevel.ToString)
+        DisplayEncryptionLevel(Me.WebBrowserPane.EncryptionLevel, Me.WebBrowserPane.EncryptionLevel.ToString)
     End Sub
     Private Sub OnWebProgressChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.WebBrowserProgressChangedEventArgs) Handles WebBrowserPane.ProgressChanged
         Me.MenuItemOne.Text = Me.WebBrowserPane.StatusText()
@@ -296,14 +296,14 @@ Partial Public Class frmgarvirio
         Me.MenuItemOne.Text = sender.StatusText()
     End Sub
     Public Sub TabBrowserEncryptionLevelChanged(ByVal sender As System.Windows.Forms.WebBrowser, ByVal e As EventArgs)
-        encryptbrowser(sender.EncryptionLevel, sender.EncryptionLevel.ToString)
+        DisplayEncryptionLevel(sender.EncryptionLevel, sender.EncryptionLevel.ToString)
     End Sub
-    Public Sub encryptbrowser(ByVal ivalue As Integer, ByVal strencypt As String)
+    Public Sub DisplayEncryptionLevel(ByVal level As Integer, ByVal levelName As String)
         Try
             ' These are WebBrowserEncryptionLevel values. 3 to 6 are the 40-bit, 56-bit, Fortezza
             ' and 128-bit levels and get image 48. Insecure, mixed and unknown (0 to 2), and any
             ' other value, get image 30.
-            Select Case ivalue
+            Select Case level
                 Case 3, 4, 5, 6
                     Me.MenuItemTwentyOne.ImageIndex = 48
                 Case 0, 1, 2
@@ -312,7 +312,7 @@ Partial Public Class frmgarvirio
                     Me.MenuItemTwentyOne.ImageIndex = 30
             End Select
             ' The menu text shows the enum name, for example "Bit128".
-            Me.MenuItemTwentyOne.Text = strencypt
+            Me.MenuItemTwentyOne.Text = levelName
         Catch ex As Exception
             AppSettings.ErrMsg(ex.Message.ToString, "Encyptbrowser")
         End Try

@@ -49,7 +49,7 @@ Partial Public Class frmgarvirio
                                 Else
                                     carrweb.Navigate("http://cse.google.com/cse?cx=YOUR_SEARCH_ENGINE_ID&q=" + Uri.EscapeDataString(SearchTextBox.Text))
                                 End If
-                                encryptbrowser(carrweb.EncryptionLevel, carrweb.EncryptionLevel.ToString)
+                                DisplayEncryptionLevel(carrweb.EncryptionLevel, carrweb.EncryptionLevel.ToString)
                                 MenuItemOne.Text = carrweb.StatusText
                                 SetMainTabs.SelectedTab.ToolTipText = carrweb.Url?.AbsoluteUri
                                 ' Recent addresses are appended under the first root node of
@@ -137,7 +137,7 @@ Partial Public Class frmgarvirio
                             ' OpenUrlInNewTab.
                             OpenUrlInNewTab(carrweb.StatusText)
                         Case 19
-                            encryptbrowser(carrweb.EncryptionLevel, carrweb.EncryptionLevel.ToString)
+                            DisplayEncryptionLevel(carrweb.EncryptionLevel, carrweb.EncryptionLevel.ToString)
                             MenuItemOne.Text = carrweb.StatusText
                         Case Else
                     End Select
@@ -287,12 +287,12 @@ Partial Public Class frmgarvirio
             AppSettings.ShowError(ex.Message.ToString, "OpenSelectedFavoriteTab")
         End Try
     End Sub
-    Private Sub OpenUrlInNewTab(ByVal strcarr As String)
+    Private Sub OpenUrlInNewTab(ByVal url As String)
         Dim carrtab As TabPage
         Dim carrbrowser As WebBrowser
         Try
             ' A string that isn't an absolute URI throws here, before any tab is added.
-            Dim target As New Uri(strcarr)
+            Dim target As New Uri(url)
             ' The "..." title is the marker that TabCloseMouseUp and TabCloseMouseMove look for
             ' before offering the close area.
             carrtab = New TabPage("...")
@@ -308,7 +308,7 @@ Partial Public Class frmgarvirio
             ' The width of "..." in the tab font sets the close hit zone at the right edge of
             ' every tab header.
             Using tabgraphics As Graphics = Me.CreateGraphics
-                TabTarget = tabgraphics.MeasureString("...", SetMainTabs.Font)
+                TabCloseZoneSize = tabgraphics.MeasureString("...", SetMainTabs.Font)
             End Using
             AddHandler carrbrowser.EncryptionLevelChanged, AddressOf TabBrowserEncryptionLevelChanged
             AddHandler carrbrowser.ProgressChanged, AddressOf TabBrowserProgressChanged
@@ -333,7 +333,7 @@ Partial Public Class frmgarvirio
         End Try
     End Sub
     ''' <summary>
-    ''' Closes the selected tab when the mouse is released inside the rightmost TabTarget.Width
+    ''' Closes the selected tab when the mouse is released inside the rightmost TabCloseZoneSize.Width
     ''' pixels of its header, and only while its title still ends with "...".
     ''' </summary>
     Private Sub TabCloseMouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles SetMainTabs.MouseUp
@@ -345,7 +345,7 @@ Partial Public Class frmgarvirio
             If tabctrl.SelectedTab.Text.EndsWith("...") = True Then
                 r = tabctrl.GetTabRect(tabctrl.SelectedIndex)
                 If r.Contains(e.Location) Then
-                    If e.Location.X > r.Right - (TabTarget.Width) Then
+                    If e.Location.X > r.Right - (TabCloseZoneSize.Width) Then
                         selidx = tabctrl.SelectedTab.TabIndex
                         SetMainTabs.TabPages.Remove(tabctrl.SelectedTab)
                         ' selidx comes from TabIndex, not from the tab's position. A value of 0
@@ -368,7 +368,7 @@ Partial Public Class frmgarvirio
             If tabctrl.SelectedTab.Text.EndsWith("...") = True Then
                 r = tabctrl.GetTabRect(tabctrl.SelectedIndex)
                 If r.Contains(e.Location) Then
-                    If e.Location.X > r.Right - (TabTarget.Width) Then
+                    If e.Location.X > r.Right - (TabCloseZoneSize.Width) Then
                         g = SetMainTabs.CreateGraphics()
                         ' Drawn straight onto the control, so the next repaint of the tabs erases
                         ' the 11x11 square.
@@ -399,7 +399,7 @@ Partial Public Class frmgarvirio
     End Sub
     Private Sub ShowEncryptionLevel(ByVal sender As Object, ByVal e As System.EventArgs) Handles SetWebBrowser.EncryptionLevelChanged
         Try
-            encryptbrowser(SetWebBrowser.EncryptionLevel, SetWebBrowser.EncryptionLevel.ToString)
+            DisplayEncryptionLevel(SetWebBrowser.EncryptionLevel, SetWebBrowser.EncryptionLevel.ToString)
         Catch ex As Exception
             AppSettings.ShowError(ex.Message.ToString, "ShowEncryptionLevel")
         End Try

@@ -137,9 +137,9 @@ Public Class WebTests
         M.MenuItemTwentyOne.Text = "-"
         Tabs.SelectedTab = CType(tab.Parent, TabPage)
         Assert.That(M.MenuItemTwentyOne.Text, [Is].EqualTo("Insecure"))
-        M.encryptbrowser(WebBrowserEncryptionLevel.Bit128, "Bit128")
+        M.DisplayEncryptionLevel(WebBrowserEncryptionLevel.Bit128, "Bit128")
         Assert.That({M.MenuItemTwentyOne.ImageIndex.ToString, M.MenuItemTwentyOne.Text}, [Is].EqualTo({"48", "Bit128"}))
-        M.encryptbrowser(WebBrowserEncryptionLevel.Mixed, "Mixed")
+        M.DisplayEncryptionLevel(WebBrowserEncryptionLevel.Mixed, "Mixed")
         Assert.That(M.MenuItemTwentyOne.ImageIndex, [Is].EqualTo(30))
     End Sub
 
