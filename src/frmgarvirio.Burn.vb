@@ -320,7 +320,7 @@ Partial Public Class frmgarvirio
         Dim foldertreenode As TreeNode
         Dim folderfilenode As TreeNode
         Dim subfolderfilenode As TreeNode
-        Dim autoexpandnode As String
+        Dim draggedPath As String
         Dim folderfilesarray As String()
         Dim filecounter As Integer
 
@@ -334,14 +334,14 @@ Partial Public Class frmgarvirio
             ' drop is read as an array of path strings.
             If e.Data.GetDataPresent(GetType(System.Windows.Forms.TreeNode)) Then
                 foldertreenode = DirectCast(e.Data.GetData(GetType(System.Windows.Forms.TreeNode)), TreeNode)
-                autoexpandnode = foldertreenode.Name
-                If System.IO.Directory.Exists(autoexpandnode) Then
+                draggedPath = foldertreenode.Name
+                If System.IO.Directory.Exists(draggedPath) Then
 
-                    getfileslist(autoexpandnode, False)
+                    getfileslist(draggedPath, False)
                 Else
 
-                    If System.IO.File.Exists(autoexpandnode) Then
-                        AppSettings.strbrowsefiletypes.Add(autoexpandnode)
+                    If System.IO.File.Exists(draggedPath) Then
+                        AppSettings.strbrowsefiletypes.Add(draggedPath)
                     Else
                         For Each folderfilenode In foldertreenode.Nodes
                             If System.IO.File.Exists(folderfilenode.Name) Then
@@ -515,13 +515,13 @@ Partial Public Class frmgarvirio
     Public Function burnfilesamountdisplay() As ArrayList
         Dim burnfilesincluded As New ArrayList()
         Dim burnbreifinfo As New ArrayList()
-        Dim enumeratestrfilebytes, burnfilesamountlabel As String
+        Dim fileName, fileBytes As String
         Dim selectedItem As ListViewItem
         Try
             For Each selectedItem In Me.FileList.CheckedItems
-                enumeratestrfilebytes = selectedItem.Text
-                burnfilesamountlabel = selectedItem.SubItems.Item(1).Text
-                burnfilesincluded.Add(burnfilesamountlabel + ResourceStrings2.cl(1477240129) + enumeratestrfilebytes)
+                fileName = selectedItem.Text
+                fileBytes = selectedItem.SubItems.Item(1).Text
+                burnfilesincluded.Add(fileBytes + ResourceStrings2.cl(1477240129) + fileName)
             Next
             ' The stored totals are cleared first, the same step ClearBurnList uses. With nothing
             ' checked they stay cleared and an empty list is returned.

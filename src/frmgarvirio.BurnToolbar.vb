@@ -145,7 +145,7 @@ Partial Public Class frmgarvirio
         Dim nametoaddtoarray As New TreeNode
         Dim tstring As String = String.Empty
         Dim arrlistnames As New ArrayList
-        Dim strsringfordfiltering As String
+        Dim selectedPath As String
         Dim folderenu, tempnodelvl3 As TreeNode
         Try
             g_Strtreeviewstartstruct.Clear()
@@ -153,13 +153,13 @@ Partial Public Class frmgarvirio
             ' Node Name holds the path. A node that is neither a file nor a folder is treated
             ' as a grouping node, and its children are checked by Text instead.
             If IsNothing(Me.FolderTree.SelectedNode) = False Then
-                strsringfordfiltering = Me.FolderTree.SelectedNode.Name
+                selectedPath = Me.FolderTree.SelectedNode.Name
                 'either a file or folder
-                If Directory.Exists(strsringfordfiltering) = True Then
-                    getfileslist(strsringfordfiltering, False)
+                If Directory.Exists(selectedPath) = True Then
+                    getfileslist(selectedPath, False)
                 Else
-                    If File.Exists(strsringfordfiltering) = True Then
-                        g_Strtreeviewstartstruct.Add(strsringfordfiltering)
+                    If File.Exists(selectedPath) = True Then
+                        g_Strtreeviewstartstruct.Add(selectedPath)
                     Else
                         ' Only direct children are examined. Folders among them are walked
                         ' recursively.
@@ -194,7 +194,7 @@ Partial Public Class frmgarvirio
 
     Private Sub OnShowBurnSizeClicked(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StopButton.Click, MenuItemTwentySix.Click
         Dim arrlistnames As New ArrayList
-        Dim strsringfordfiltering As String
+        Dim selectedPath As String
         Dim objleiistsize As System.IO.FileInfo
         Dim lngsizeoffiles As Long = 0
         Try
@@ -205,13 +205,13 @@ Partial Public Class frmgarvirio
             Cursor.Current = Cursors.WaitCursor
             If IsNothing(Me.FolderTree.SelectedNode) = False Then
                 lngsizeoffiles = 0
-                strsringfordfiltering = Me.FolderTree.SelectedNode.Name
+                selectedPath = Me.FolderTree.SelectedNode.Name
                 'either a file or folder
-                If Directory.Exists(strsringfordfiltering) = True Then
-                    getfileslist(strsringfordfiltering, False)
+                If Directory.Exists(selectedPath) = True Then
+                    getfileslist(selectedPath, False)
                 Else
-                    If File.Exists(strsringfordfiltering) = True Then
-                        objleiistsize = My.Computer.FileSystem.GetFileInfo(strsringfordfiltering)
+                    If File.Exists(selectedPath) = True Then
+                        objleiistsize = My.Computer.FileSystem.GetFileInfo(selectedPath)
                         g_Longstreeviewtottl = g_Longstreeviewtottl + objleiistsize.Length
                     End If
                 End If
@@ -306,19 +306,19 @@ Partial Public Class frmgarvirio
         Me.ExecuteBrowserCommand(0)
     End Sub
 
-    Private Sub OnLateBoundSelectionChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetNetworkTree.AfterSelect
-        Dim strstringname, strstringfordfiltering As String
+    Private Sub OnNetworkNodeSelected(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetNetworkTree.AfterSelect
+        Dim strstringname, selectedPath As String
         Dim uriaddress As Uri
         Dim nametoaddtoarray As New TreeView
         ' Sender is read late-bound and must expose SelectedNode. This read runs before the
         ' Try, so a failure here is not logged. The node's Name is used as the address.
-        strstringfordfiltering = CStr(sender.SelectedNode.Name)
+        selectedPath = CStr(sender.SelectedNode.Name)
         strstringname = nametoaddtoarray.Name
         uriaddress = Nothing
         Try
             ' The box is filled and the browser command run only when g_Intdisplayfiles is 1.
             If g_Intdisplayfiles = 1 Then
-                Me.SearchTextBox.Text = strstringfordfiltering
+                Me.SearchTextBox.Text = selectedPath
                 Me.ExecuteBrowserCommand(0)
             End If
         Catch ex As Exception

@@ -141,7 +141,7 @@ Partial Class frmgarvirio
         End Get
     End Property
 
-    Private Sub PlaylistOpeningHandler(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles SetOpenFileDialog.FileOk
+    Private Sub AddChosenFilesHandler(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles SetOpenFileDialog.FileOk
         Try
             ' If no file was chosen, FileNames is empty and nothing is added. Each media file gets a
             ' row with no duplicate check, so opening the same file twice lists it twice.
