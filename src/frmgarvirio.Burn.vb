@@ -51,7 +51,7 @@ Partial Public Class frmgarvirio
         Dim tempbrowsertree As New TreeView()
         Dim orgparentnodename As String
         Dim filenamefind As String
-        Dim foldernameonly As String
+        Dim fileExtension As String
         Dim foldernamewithpath As String
         Dim origextension As Object
         Dim parentnodenamewithpath As String
@@ -139,7 +139,7 @@ Partial Public Class frmgarvirio
                             ' If the marker is absent, LastIndexOf gives -1 and the Substring
                             ' keeps the whole name.
                             positionindex = foldername1.LastIndexOf(ResourceStrings2.cl(1477239913))
-                            foldernameonly = foldername1.Substring(positionindex + 1, foldername1.Length - (positionindex + 1))
+                            fileExtension = foldername1.Substring(positionindex + 1, foldername1.Length - (positionindex + 1))
                             treefolderlist = AppSettings.mediumplayerinfo(foldername1)
                             ' A file gets a node only when the first entry of the list from
                             ' mediumplayerinfo converts to True and no node has its key yet.
@@ -156,7 +156,7 @@ Partial Public Class frmgarvirio
                     End Try
                 Else
                     positionindex = parentnodenamewithpath.LastIndexOf(ResourceStrings2.cl(1477239913))
-                    foldernameonly = parentnodenamewithpath.Substring(positionindex + 1, parentnodenamewithpath.Length - (positionindex + 1))
+                    fileExtension = parentnodenamewithpath.Substring(positionindex + 1, parentnodenamewithpath.Length - (positionindex + 1))
                     treefolderlist = AppSettings.mediumplayerinfo(parentnodenamewithpath)
 
                 End If
@@ -185,7 +185,7 @@ Partial Public Class frmgarvirio
         Dim uiNode As TreeNode
         Dim filename As String
         Dim foldersplit As String
-        Dim foldernameonly As String
+        Dim fileExtension As String
         Dim parentnodenamewithpath As String
         Dim folderfile As TreeNode()
 
@@ -243,11 +243,11 @@ Partial Public Class frmgarvirio
                                 foldernamewithpath = filename
                             End If
                             positionindex = foldername.LastIndexOf(ResourceStrings2.cl(1477239913))
-                            foldernameonly = foldername.Substring(positionindex + 1, foldername.Length - (positionindex + 1))
+                            fileExtension = foldername.Substring(positionindex + 1, foldername.Length - (positionindex + 1))
                             ' A file already listed by its key is skipped, and Exit For stops at the
                             ' first matching type, so a file is added once.
                             For i As Integer = 0 To (AppSettings.strmediumtypes.Count - 1)
-                                If foldernameonly = AppSettings.strmediumtypes(i) AndAlso e.Node.Nodes.Find(foldernamewithpath, False).Length = 0 Then
+                                If fileExtension = AppSettings.strmediumtypes(i) AndAlso e.Node.Nodes.Find(foldernamewithpath, False).Length = 0 Then
                                     uiNode = e.Node.Nodes.Add(foldernamewithpath, foldername)
                                     uiNode.ImageIndex = 31
                                     Exit For
