@@ -9,7 +9,7 @@ Partial Public Class frmgarvirio
     ''' ExecuteBrowserCommand(19) runs on every tab change. Only tabs 1 and 2 set the two burn
     ''' buttons from GrantAccess; other tabs leave them as they were.
     ''' </summary>
-    Private Sub OnModeSelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles SetMainTabs.SelectedIndexChanged
+    Private Sub OnMainTabChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles SetMainTabs.SelectedIndexChanged
 
         ExecuteBrowserCommand(19)
 
@@ -51,7 +51,7 @@ Partial Public Class frmgarvirio
         Dim tempbrowsertree As New TreeView()
         Dim orgparentnodename As String
         Dim filenamefind As String
-        Dim foldernameonly As String
+        Dim fileExtension As String
         Dim foldernamewithpath As String
         Dim origextension As Object
         Dim parentnodenamewithpath As String
@@ -139,7 +139,7 @@ Partial Public Class frmgarvirio
                             ' If the marker is absent, LastIndexOf gives -1 and the Substring
                             ' keeps the whole name.
                             positionindex = foldername1.LastIndexOf(ResourceStrings2.cl(1477239913))
-                            foldernameonly = foldername1.Substring(positionindex + 1, foldername1.Length - (positionindex + 1))
+                            fileExtension = foldername1.Substring(positionindex + 1, foldername1.Length - (positionindex + 1))
                             treefolderlist = AppSettings.mediumplayerinfo(foldername1)
                             ' A file gets a node only when the first entry of the list from
                             ' mediumplayerinfo converts to True and no node has its key yet.
@@ -156,7 +156,7 @@ Partial Public Class frmgarvirio
                     End Try
                 Else
                     positionindex = parentnodenamewithpath.LastIndexOf(ResourceStrings2.cl(1477239913))
-                    foldernameonly = parentnodenamewithpath.Substring(positionindex + 1, parentnodenamewithpath.Length - (positionindex + 1))
+                    fileExtension = parentnodenamewithpath.Substring(positionindex + 1, parentnodenamewithpath.Length - (positionindex + 1))
                     treefolderlist = AppSettings.mediumplayerinfo(parentnodenamewithpath)
 
                 End If
@@ -185,7 +185,7 @@ Partial Public Class frmgarvirio
         Dim uiNode As TreeNode
         Dim filename As String
         Dim foldersplit As String
-        Dim foldernameonly As String
+        Dim fileExtension As String
         Dim parentnodenamewithpath As String
         Dim folderfile As TreeNode()
 
@@ -243,11 +243,11 @@ Partial Public Class frmgarvirio
                                 foldernamewithpath = filename
                             End If
                             positionindex = foldername.LastIndexOf(ResourceStrings2.cl(1477239913))
-                            foldernameonly = foldername.Substring(positionindex + 1, foldername.Length - (positionindex + 1))
+                            fileExtension = foldername.Substring(positionindex + 1, foldername.Length - (positionindex + 1))
                             ' A file already listed by its key is skipped, and Exit For stops at the
                             ' first matching type, so a file is added once.
                             For i As Integer = 0 To (AppSettings.strmediumtypes.Count - 1)
-                                If foldernameonly = AppSettings.strmediumtypes(i) AndAlso e.Node.Nodes.Find(foldernamewithpath, False).Length = 0 Then
+                                If fileExtension = AppSettings.strmediumtypes(i) AndAlso e.Node.Nodes.Find(foldernamewithpath, False).Length = 0 Then
                                     uiNode = e.Node.Nodes.Add(foldernamewithpath, foldername)
                                     uiNode.ImageIndex = 31
                                     Exit For
@@ -295,7 +295,7 @@ Partial Public Class frmgarvirio
     ''' Files from the shell and data in the custom format are both accepted. Everything else is
     ''' refused.
     ''' </summary>
-    Private Sub UpdateDragEffect2(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles FileList.DragEnter
+    Private Sub UpdateFileListDragEffect(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles FileList.DragEnter
 
         Try
             If e.Data.GetDataPresent(DataFormats.FileDrop) Then
@@ -320,7 +320,7 @@ Partial Public Class frmgarvirio
         Dim foldertreenode As TreeNode
         Dim folderfilenode As TreeNode
         Dim subfolderfilenode As TreeNode
-        Dim autoexpandnode As String
+        Dim draggedPath As String
         Dim folderfilesarray As String()
         Dim filecounter As Integer
 
@@ -334,14 +334,14 @@ Partial Public Class frmgarvirio
             ' drop is read as an array of path strings.
             If e.Data.GetDataPresent(GetType(System.Windows.Forms.TreeNode)) Then
                 foldertreenode = DirectCast(e.Data.GetData(GetType(System.Windows.Forms.TreeNode)), TreeNode)
-                autoexpandnode = foldertreenode.Name
-                If System.IO.Directory.Exists(autoexpandnode) Then
+                draggedPath = foldertreenode.Name
+                If System.IO.Directory.Exists(draggedPath) Then
 
-                    getfileslist(autoexpandnode, False)
+                    getfileslist(draggedPath, False)
                 Else
 
-                    If System.IO.File.Exists(autoexpandnode) Then
-                        AppSettings.strbrowsefiletypes.Add(autoexpandnode)
+                    If System.IO.File.Exists(draggedPath) Then
+                        AppSettings.strbrowsefiletypes.Add(draggedPath)
                     Else
                         For Each folderfilenode In foldertreenode.Nodes
                             If System.IO.File.Exists(folderfilenode.Name) Then
@@ -515,13 +515,13 @@ Partial Public Class frmgarvirio
     Public Function burnfilesamountdisplay() As ArrayList
         Dim burnfilesincluded As New ArrayList()
         Dim burnbreifinfo As New ArrayList()
-        Dim enumeratestrfilebytes, burnfilesamountlabel As String
+        Dim fileName, fileBytes As String
         Dim selectedItem As ListViewItem
         Try
             For Each selectedItem In Me.FileList.CheckedItems
-                enumeratestrfilebytes = selectedItem.Text
-                burnfilesamountlabel = selectedItem.SubItems.Item(1).Text
-                burnfilesincluded.Add(burnfilesamountlabel + ResourceStrings2.cl(1477240129) + enumeratestrfilebytes)
+                fileName = selectedItem.Text
+                fileBytes = selectedItem.SubItems.Item(1).Text
+                burnfilesincluded.Add(fileBytes + ResourceStrings2.cl(1477240129) + fileName)
             Next
             ' The stored totals are cleared first, the same step ClearBurnList uses. With nothing
             ' checked they stay cleared and an empty list is returned.
@@ -550,13 +550,13 @@ Partial Public Class frmgarvirio
         Me.LabelB.Text = String.Empty
     End Sub
 
-    Private Sub OnPresetOneClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnGoBackClick(ByVal sender As Object, ByVal e As System.EventArgs)
 
         ExecuteBrowserCommand(1)
 
     End Sub
 
-    Private Sub OnPresetTwoClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnGoForwardClick(ByVal sender As Object, ByVal e As System.EventArgs)
 
         ExecuteBrowserCommand(2)
 
@@ -575,7 +575,7 @@ Partial Public Class frmgarvirio
 
     End Sub
 
-    Private Sub CompleteDragCopy(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles SetSearchComboBox.MouseMove
+    Private Sub StartPendingDragCopy(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles SetSearchComboBox.MouseMove
 
         ' And evaluates both operands, so allowdrag is called even when no drag is
         ' pending.
@@ -603,15 +603,15 @@ Partial Public Class frmgarvirio
 
     End Sub
 
-    Private Sub OnPresetZeroClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItemB.Click
+    Private Sub OnNavigateClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItemB.Click
         ExecuteBrowserCommand(0)
     End Sub
 
-    Private Sub OnPresetFourClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnRefreshPageClick(ByVal sender As Object, ByVal e As System.EventArgs)
         ExecuteBrowserCommand(4)
     End Sub
 
-    Private Sub OnPresetThreeClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItemP.Click
+    Private Sub OnStopPageClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItemP.Click
         ExecuteBrowserCommand(3)
     End Sub
 
@@ -619,7 +619,7 @@ Partial Public Class frmgarvirio
 
     End Sub
 
-    Private Sub ValidateNodeLabelEdit2(ByVal sender As Object, ByVal e As System.Windows.Forms.NodeLabelEditEventArgs) Handles WebViewTree.BeforeLabelEdit
+    Private Sub CheckNodeLabelEditAllowed(ByVal sender As Object, ByVal e As System.Windows.Forms.NodeLabelEditEventArgs) Handles WebViewTree.BeforeLabelEdit
         Try
             ' Or evaluates both sides every time. The second test upper-cases the text before
             ' Contains, so it can only match if the resource string is itself upper case.

@@ -164,7 +164,7 @@ Partial Public Class frmgarvirio
             AppSettings.ErrMsg(ex.Message.ToString, "ReadWord")
         End Try
     End Sub
-    Private Sub ToggleFirstMode(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripButtonTwelve.Click
+    Private Sub ToggleLoopMode(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripButtonTwelve.Click
         Dim objwmpsettings As IWMPSettings = Me.AxWindowsMediaPlayer1.settings
         Try
             ' The button's back colour is the only record of the loop state. Loop is turned off
@@ -181,7 +181,7 @@ Partial Public Class frmgarvirio
             AppSettings.ErrMsg(ex.Message.ToString, "setloop")
         End Try
     End Sub
-    Private Sub ToggleSecondMode(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripButtonThirteen.Click
+    Private Sub ToggleShuffleMode(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripButtonThirteen.Click
         Dim objwmpsettings As IWMPSettings = Me.AxWindowsMediaPlayer1.settings
         Try
             ' Shuffle state is read from the back colour, the same way as loop, and is treated as
@@ -197,7 +197,7 @@ Partial Public Class frmgarvirio
             AppSettings.ErrMsg(ex.Message.ToString, "setShuffle")
         End Try
     End Sub
-    Private Sub ToggleThirdMode(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripButtonFourteen.Click
+    Private Sub ToggleAutoStartMode(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripButtonFourteen.Click
         Dim objwmpsettings As IWMPSettings = Me.AxWindowsMediaPlayer1.settings
         Try
             ' Auto-start state is read from the back colour and is treated as on only when the
@@ -229,11 +229,11 @@ Partial Public Class frmgarvirio
             AppSettings.ErrMsg(ex.Message.ToString, "setloop")
         End Try
     End Sub
-    Private Sub ShowOptionsDialog3(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripButtonSixteen.Click
+    Private Sub ShowOptionsFromToolbar(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripButtonSixteen.Click
         My.Forms.frmsettings.ShowDialog()
     End Sub
     Private Sub ReadTrackValue(ByVal sender As Object, ByVal e As EventArgs) Handles SeekBar.Click
-        Dim imousey As Double = CDbl(sender.Value)
+        Dim barValue As Double = CDbl(sender.Value)
     End Sub
     Private Sub SeekOnTrackClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles SeekBar.MouseClick
         ' Maps the click's X pixel onto the bar's range. For example, with Maximum 100, Width 200
@@ -277,11 +277,11 @@ Partial Public Class frmgarvirio
             Me.VolumeBar.Value = a
         End If
     End Sub
-    Private Sub UpdateStatusFromPlayer(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetWebBrowser.StatusTextChanged
+    Private Sub UpdateStatusFromBrowser(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetWebBrowser.StatusTextChanged
         Me.MenuItemOne.Text = Me.SetWebBrowser.StatusText()
     End Sub
-    Private Sub ShowEncryptionLevel2(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles WebBrowserPane.EncryptionLevelChanged
-        encryptbrowser(Me.WebBrowserPane.EncryptionLevel, Me.WebBrowserPane.EncryptionLevel.ToString)
+    Private Sub ShowPaneEncryptionLevel(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles WebBrowserPane.EncryptionLevelChanged
+        DisplayEncryptionLevel(Me.WebBrowserPane.EncryptionLevel, Me.WebBrowserPane.EncryptionLevel.ToString)
     End Sub
     Private Sub OnWebProgressChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.WebBrowserProgressChangedEventArgs) Handles WebBrowserPane.ProgressChanged
         Me.MenuItemOne.Text = Me.WebBrowserPane.StatusText()
@@ -289,21 +289,21 @@ Partial Public Class frmgarvirio
     Private Sub UpdateStatusText(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles WebBrowserPane.StatusTextChanged
         Me.MenuItemOne.Text = Me.WebBrowserPane.StatusText()
     End Sub
-    Public Sub Webbrowser_Progchages(ByVal sender As System.Windows.Forms.WebBrowser, ByVal e As EventArgs)
-        Me.MenuItemOne.Text = CType(sender, WebBrowser).StatusText()
+    Public Sub TabBrowserProgressChanged(ByVal sender As System.Windows.Forms.WebBrowser, ByVal e As EventArgs)
+        Me.MenuItemOne.Text = sender.StatusText()
     End Sub
-    Public Sub Webbrowser_Statchanges(ByVal sender As System.Windows.Forms.WebBrowser, ByVal e As EventArgs)
-        Me.MenuItemOne.Text = CType(sender, WebBrowser).StatusText()
+    Public Sub TabBrowserStatusTextChanged(ByVal sender As System.Windows.Forms.WebBrowser, ByVal e As EventArgs)
+        Me.MenuItemOne.Text = sender.StatusText()
     End Sub
-    Public Sub Webbrowser_Encrchanges(ByVal sender As System.Windows.Forms.WebBrowser, ByVal e As EventArgs)
-        encryptbrowser(CType(sender, WebBrowser).EncryptionLevel, CType(sender, WebBrowser).EncryptionLevel.ToString)
+    Public Sub TabBrowserEncryptionLevelChanged(ByVal sender As System.Windows.Forms.WebBrowser, ByVal e As EventArgs)
+        DisplayEncryptionLevel(sender.EncryptionLevel, sender.EncryptionLevel.ToString)
     End Sub
-    Public Sub encryptbrowser(ByVal ivalue As Integer, ByVal strencypt As String)
+    Public Sub DisplayEncryptionLevel(ByVal level As Integer, ByVal levelName As String)
         Try
             ' These are WebBrowserEncryptionLevel values. 3 to 6 are the 40-bit, 56-bit, Fortezza
             ' and 128-bit levels and get image 48. Insecure, mixed and unknown (0 to 2), and any
             ' other value, get image 30.
-            Select Case ivalue
+            Select Case level
                 Case 3, 4, 5, 6
                     Me.MenuItemTwentyOne.ImageIndex = 48
                 Case 0, 1, 2
@@ -312,7 +312,7 @@ Partial Public Class frmgarvirio
                     Me.MenuItemTwentyOne.ImageIndex = 30
             End Select
             ' The menu text shows the enum name, for example "Bit128".
-            Me.MenuItemTwentyOne.Text = strencypt
+            Me.MenuItemTwentyOne.Text = levelName
         Catch ex As Exception
             AppSettings.ErrMsg(ex.Message.ToString, "Encyptbrowser")
         End Try
@@ -366,7 +366,7 @@ Partial Public Class frmgarvirio
             AppSettings.ErrMsg(ex.Message.ToString, "Deselect")
         End Try
     End Sub
-    Private Sub RemoveSelectedItems2(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonTwentyFour.Click
+    Private Sub RemoveSelectedFileListItems(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonTwentyFour.Click
         Dim litems As ListViewItem
         Try
             For Each litems In FileList.SelectedItems
@@ -392,7 +392,7 @@ Partial Public Class frmgarvirio
     Private Sub UpdateBurnAmount(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FileList.SelectedIndexChanged
         burnfilesamountdisplay()
     End Sub
-    Private Sub ProcessBurnText(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VolumeComboBox.TextChanged
+    Private Sub ReadDriveAuthors(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VolumeComboBox.TextChanged
         Dim ayplaylistitem As New ArrayList
         Dim cdromdrivename As String = String.Empty
         Dim toatolfiles As New ArrayList
@@ -473,10 +473,10 @@ Partial Public Class frmgarvirio
             End If
         Next
     End Sub
-    Private Sub ClearListAndView(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ShuffleButton.Click
+    Private Sub ClearTrackList(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ShuffleButton.Click
         Me.TrackList.Items.Clear()
     End Sub
-    Private Sub ReadProfileSetting(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonFour.Click
+    Private Sub StartRipClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonFour.Click
         Me.StartCdRip(CStr(0))
     End Sub
     Private Sub ConfirmStopRip(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VolumeUpButton.Click, StopCommandButton.Click
@@ -485,14 +485,14 @@ Partial Public Class frmgarvirio
         ' Looks up the drive outside the Try, using the same backslash trim as the playlist
         ' loaders.
         Dim objCDromObject As IWMPCdrom = AxWindowsMediaPlayer1.cdromCollection.getByDriveSpecifier(CType(PlaylistComboBox, ToolStripControlHost).Text.TrimEnd("\"c))
-        Dim btPlay As Integer
+        Dim answer As Integer
         Dim objWMPRip As IWMPCdromRip = CType(objCDromObject, WMPLib.IWMPCdromRip)
         Try
             ' Ripping stops only while a rip is running and the user answers Yes. The rip values
             ' are reset after stopRip returns.
             If objWMPRip.ripState = WMPLib.WMPRipState.wmprsRipping Then
-                btPlay = MsgBox("Do you want stop to burn file", MsgBoxStyle.YesNo, "Confrim stop burn file")
-                If btPlay = MsgBoxResult.Yes Then
+                answer = MsgBox("Do you want stop to burn file", MsgBoxStyle.YesNo, "Confrim stop burn file")
+                If answer = MsgBoxResult.Yes Then
                     objWMPRip.stopRip()
                     resetripvalues()
                 End If
@@ -512,7 +512,7 @@ Partial Public Class frmgarvirio
         Me.SetListContextMenu.Show(Me.SetListContextMenu, Me.SetListContextMenu.Location.X, Me.SetListContextMenu.Location.Y)
         Me.SetListContextMenu.BringToFront()
     End Sub
-    Private Sub AddTextEntry(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VolumeComboBox.DropDown
+    Private Sub ReadDriveAlbums(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VolumeComboBox.DropDown
         Dim ayplaylistitem As New ArrayList
         If Not CType(VolumeComboBox, ToolStripControlHost).Text.Contains("base") Then
             ayplaylistitem = AppSettings.GetPlaylistItems(4, CType(VolumeComboBox, ToolStripControlHost).Text.TrimEnd("\"c))

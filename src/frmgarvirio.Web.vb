@@ -11,10 +11,10 @@ Partial Public Class frmgarvirio
 
 
     ''' <summary>
-    ''' Runs command code e (0 to 19) against the WebBrowser in the selected tab. Nothing happens
+    ''' Runs the given command (0 to 19) against the WebBrowser in the selected tab. Nothing happens
     ''' when no tab is selected.
     ''' </summary>
-    Private Sub ExecuteBrowserCommand(ByVal e As Integer)
+    Private Sub ExecuteBrowserCommand(ByVal command As Integer)
         Dim sep As ArrayList
         Dim wscriptn() As Control
         Dim ss As Integer
@@ -41,7 +41,7 @@ Partial Public Class frmgarvirio
                     ss = SetMainTabs.SelectedIndex
                     carruri = SetMainTabs.TabPages(ss).Text
                     carrweb = CType(wscriptn(0), WebBrowser)
-                    Select Case e
+                    Select Case command
                         Case 0
                             If Uri.TryCreate(SearchTextBox.Text, UriKind.RelativeOrAbsolute, newwebvalue) Then
                                 If newwebvalue.ToString.StartsWith("https://") Or newwebvalue.ToString.StartsWith("http://") Or newwebvalue.ToString.Contains(".") Or newwebvalue.ToString.StartsWith("about:") Then
@@ -49,7 +49,7 @@ Partial Public Class frmgarvirio
                                 Else
                                     carrweb.Navigate("http://cse.google.com/cse?cx=YOUR_SEARCH_ENGINE_ID&q=" + Uri.EscapeDataString(SearchTextBox.Text))
                                 End If
-                                encryptbrowser(carrweb.EncryptionLevel, carrweb.EncryptionLevel.ToString)
+                                DisplayEncryptionLevel(carrweb.EncryptionLevel, carrweb.EncryptionLevel.ToString)
                                 MenuItemOne.Text = carrweb.StatusText
                                 SetMainTabs.SelectedTab.ToolTipText = carrweb.Url?.AbsoluteUri
                                 ' Recent addresses are appended under the first root node of
@@ -137,7 +137,7 @@ Partial Public Class frmgarvirio
                             ' OpenUrlInNewTab.
                             OpenUrlInNewTab(carrweb.StatusText)
                         Case 19
-                            encryptbrowser(carrweb.EncryptionLevel, carrweb.EncryptionLevel.ToString)
+                            DisplayEncryptionLevel(carrweb.EncryptionLevel, carrweb.EncryptionLevel.ToString)
                             MenuItemOne.Text = carrweb.StatusText
                         Case Else
                     End Select
@@ -155,14 +155,14 @@ Partial Public Class frmgarvirio
         End Try
     End Sub
     ''' <summary>
-    ''' fr is late-bound and must expose GetNodeAt. Otherwise the missing member is reported through
+    ''' sender is late-bound and must expose GetNodeAt. Otherwise the missing member is reported through
     ''' ShowError.
     ''' </summary>
-    Private Sub BeginTreeNodeEdit(ByVal fr As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles WebViewTree.MouseDoubleClick
+    Private Sub BeginTreeNodeEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles WebViewTree.MouseDoubleClick
         Try
-            If IsNothing(fr.GetNodeAt(e.X, e.Y)) = False Then
-                If fr.GetNodeAt(e.X, e.Y).Text <> String.Empty Then
-                    mySelectedNode = CType(fr.GetNodeAt(e.X, e.Y), TreeNode)
+            If IsNothing(sender.GetNodeAt(e.X, e.Y)) = False Then
+                If sender.GetNodeAt(e.X, e.Y).Text <> String.Empty Then
+                    mySelectedNode = CType(sender.GetNodeAt(e.X, e.Y), TreeNode)
                     If mySelectedNode.IsEditing = False Then
                         mySelectedNode.BeginEdit()
                     End If
@@ -173,12 +173,12 @@ Partial Public Class frmgarvirio
         End Try
 
     End Sub
-    Private Sub TreeMouseUpNoOp(ByVal fr As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub TreeMouseUpNoOp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
     End Sub
-    Private Sub AddFavoriteClick(ByVal e As Object, ByVal fr As System.EventArgs)
+    Private Sub AddFavoriteClick(ByVal sender As Object, ByVal e As System.EventArgs)
         ExecuteBrowserCommand(5)
     End Sub
-    Private Sub AddFolderClick(ByVal e As Object, ByVal fr As System.EventArgs) Handles MenuItemL2.Click
+    Private Sub AddFolderClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItemL2.Click
         Try
             WebViewTree.Nodes.Add("NewNodeName", "NewNodeName")
             AppSettings.refresh_RecentIEFavourites(WebViewTree)
@@ -186,7 +186,7 @@ Partial Public Class frmgarvirio
             AppSettings.ShowError(ex.Message.ToString, "AddFolderClick")
         End Try
     End Sub
-    Private Sub DeleteNodeClick(ByVal e As Object, ByVal fr As System.EventArgs) Handles MenuItemF.Click
+    Private Sub DeleteNodeClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItemF.Click
         Dim nodeselected As TreeNode = WebViewTree.SelectedNode
         Try
             ' Nodes named MYCOMPUTER, and any node whose path contains that text, are protected.
@@ -207,7 +207,7 @@ Partial Public Class frmgarvirio
             AppSettings.ShowError(ex.Message.ToString, "DeleteNodeClick")
         End Try
     End Sub
-    Private Sub LoadFavoritesClick(ByVal e As Object, ByVal fr As System.EventArgs) Handles MenuItemEleven.Click
+    Private Sub LoadFavoritesClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItemEleven.Click
         LoadFavoritesTree()
     End Sub
     Private Sub AddFilesToNode(ByVal dirf As IO.DirectoryInfo, ByVal iotree As TreeNode)
@@ -267,7 +267,7 @@ Partial Public Class frmgarvirio
             AppSettings.ShowError(ex.Message.ToString, "LoadFavoritesTree")
         End Try
     End Sub
-    Private Sub NavigateToSelectedFavorite(ByVal e As Object, ByVal fr As System.EventArgs) Handles LibraryMenuItem.Click
+    Private Sub NavigateToSelectedFavorite(ByVal sender As Object, ByVal e As System.EventArgs) Handles LibraryMenuItem.Click
         Try
             If Not IsNothing(WebViewTree.SelectedNode) Then
                 SearchTextBox.Text = WebViewTree.SelectedNode.Text
@@ -277,7 +277,7 @@ Partial Public Class frmgarvirio
             AppSettings.ShowError(ex.Message.ToString, "NavigateToSelectedFavorite")
         End Try
     End Sub
-    Private Sub OpenSelectedFavoriteTab(ByVal e As Object, ByVal fr As System.EventArgs) Handles MenuItemM.Click, MenuItemTwentyThree.Click
+    Private Sub OpenSelectedFavoriteTab(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItemM.Click, MenuItemTwentyThree.Click
         Try
             If Not IsNothing(WebViewTree.SelectedNode) Then
                 SearchTextBox.Text = WebViewTree.SelectedNode.Text
@@ -287,12 +287,12 @@ Partial Public Class frmgarvirio
             AppSettings.ShowError(ex.Message.ToString, "OpenSelectedFavoriteTab")
         End Try
     End Sub
-    Private Sub OpenUrlInNewTab(ByVal strcarr As String)
+    Private Sub OpenUrlInNewTab(ByVal url As String)
         Dim carrtab As TabPage
         Dim carrbrowser As WebBrowser
         Try
             ' A string that isn't an absolute URI throws here, before any tab is added.
-            Dim target As New Uri(strcarr)
+            Dim target As New Uri(url)
             ' The "..." title is the marker that TabCloseMouseUp and TabCloseMouseMove look for
             ' before offering the close area.
             carrtab = New TabPage("...")
@@ -308,11 +308,11 @@ Partial Public Class frmgarvirio
             ' The width of "..." in the tab font sets the close hit zone at the right edge of
             ' every tab header.
             Using tabgraphics As Graphics = Me.CreateGraphics
-                TabTarget = tabgraphics.MeasureString("...", SetMainTabs.Font)
+                TabCloseZoneSize = tabgraphics.MeasureString("...", SetMainTabs.Font)
             End Using
-            AddHandler carrbrowser.EncryptionLevelChanged, AddressOf Webbrowser_Encrchanges
-            AddHandler carrbrowser.ProgressChanged, AddressOf Webbrowser_Progchages
-            AddHandler carrbrowser.StatusTextChanged, AddressOf Webbrowser_Statchanges
+            AddHandler carrbrowser.EncryptionLevelChanged, AddressOf TabBrowserEncryptionLevelChanged
+            AddHandler carrbrowser.ProgressChanged, AddressOf TabBrowserProgressChanged
+            AddHandler carrbrowser.StatusTextChanged, AddressOf TabBrowserStatusTextChanged
             ' This must run after the new tab is selected, because command 17 acts on the selected
             ' tab's browser.
             ExecuteBrowserCommand(17)
@@ -333,10 +333,10 @@ Partial Public Class frmgarvirio
         End Try
     End Sub
     ''' <summary>
-    ''' Closes the selected tab when the mouse is released inside the rightmost TabTarget.Width
+    ''' Closes the selected tab when the mouse is released inside the rightmost TabCloseZoneSize.Width
     ''' pixels of its header, and only while its title still ends with "...".
     ''' </summary>
-    Private Sub TabCloseMouseUp(ByVal e As Object, ByVal fr As System.Windows.Forms.MouseEventArgs) Handles SetMainTabs.MouseUp
+    Private Sub TabCloseMouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles SetMainTabs.MouseUp
         Dim tabctrl As TabControl
         Dim r As Rectangle
         Dim selidx As Integer
@@ -344,8 +344,8 @@ Partial Public Class frmgarvirio
             tabctrl = CType(SetMainTabs, TabControl)
             If tabctrl.SelectedTab.Text.EndsWith("...") = True Then
                 r = tabctrl.GetTabRect(tabctrl.SelectedIndex)
-                If r.Contains(fr.Location) Then
-                    If fr.Location.X > r.Right - (TabTarget.Width) Then
+                If r.Contains(e.Location) Then
+                    If e.Location.X > r.Right - (TabCloseZoneSize.Width) Then
                         selidx = tabctrl.SelectedTab.TabIndex
                         SetMainTabs.TabPages.Remove(tabctrl.SelectedTab)
                         ' selidx comes from TabIndex, not from the tab's position. A value of 0
@@ -359,7 +359,7 @@ Partial Public Class frmgarvirio
             AppSettings.ShowError(ex.Message.ToString, "TabCloseMouseUp")
         End Try
     End Sub
-    Private Sub TabCloseMouseMove(ByVal e As Object, ByVal fr As System.Windows.Forms.MouseEventArgs) Handles SetMainTabs.MouseMove
+    Private Sub TabCloseMouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles SetMainTabs.MouseMove
         Dim tabctrl As TabControl
         Dim r As Rectangle
         Dim g As Graphics
@@ -367,8 +367,8 @@ Partial Public Class frmgarvirio
             tabctrl = CType(SetMainTabs, TabControl)
             If tabctrl.SelectedTab.Text.EndsWith("...") = True Then
                 r = tabctrl.GetTabRect(tabctrl.SelectedIndex)
-                If r.Contains(fr.Location) Then
-                    If fr.Location.X > r.Right - (TabTarget.Width) Then
+                If r.Contains(e.Location) Then
+                    If e.Location.X > r.Right - (TabCloseZoneSize.Width) Then
                         g = SetMainTabs.CreateGraphics()
                         ' Drawn straight onto the control, so the next repaint of the tabs erases
                         ' the 11x11 square.
@@ -382,24 +382,24 @@ Partial Public Class frmgarvirio
             AppSettings.ShowError(ex.Message.ToString, "TabCloseMouseMove")
         End Try
     End Sub
-    Private Sub OpenStatusInNewTab(ByVal e As Object, ByVal fr As System.EventArgs) Handles MenuItemOne.Click
+    Private Sub OpenStatusInNewTab(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItemOne.Click
         ExecuteBrowserCommand(18)
     End Sub
-    Private Sub AddCurrentPageClick(ByVal Sender As Object, ByVal e As System.EventArgs) Handles MenuItemK.Click
+    Private Sub AddCurrentPageClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItemK.Click
         ExecuteBrowserCommand(5)
     End Sub
-    Private Sub PrintPageClick(ByVal Sender As Object, ByVal e As System.EventArgs) Handles MenuItemTwo.Click
+    Private Sub PrintPageClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItemTwo.Click
         ExecuteBrowserCommand(6)
     End Sub
-    Private Sub PrintPreviewClick(ByVal Sender As Object, ByVal e As System.EventArgs) Handles MenuItemR2.Click
+    Private Sub PrintPreviewClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItemR2.Click
         ExecuteBrowserCommand(7)
     End Sub
-    Private Sub SaveAsClick(ByVal Sender As Object, ByVal e As System.EventArgs) Handles ViewMenuItem.Click
+    Private Sub SaveAsClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ViewMenuItem.Click
         ExecuteBrowserCommand(9)
     End Sub
     Private Sub ShowEncryptionLevel(ByVal sender As Object, ByVal e As System.EventArgs) Handles SetWebBrowser.EncryptionLevelChanged
         Try
-            encryptbrowser(SetWebBrowser.EncryptionLevel, SetWebBrowser.EncryptionLevel.ToString)
+            DisplayEncryptionLevel(SetWebBrowser.EncryptionLevel, SetWebBrowser.EncryptionLevel.ToString)
         Catch ex As Exception
             AppSettings.ShowError(ex.Message.ToString, "ShowEncryptionLevel")
         End Try
@@ -407,36 +407,36 @@ Partial Public Class frmgarvirio
     Private Sub OnBrowserProgressChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.WebBrowserProgressChangedEventArgs) Handles SetWebBrowser.ProgressChanged
         MenuItemOne.Text = SetWebBrowser.StatusText
     End Sub
-    Private Sub ViewSourceClick(ByVal e As Object, ByVal fr As System.EventArgs) Handles MenuItemSeven.Click
+    Private Sub ViewSourceClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItemSeven.Click
         ExecuteBrowserCommand(10)
     End Sub
-    Private Sub ViewNoOp(ByVal e As Object, ByVal fr As System.EventArgs)
+    Private Sub ViewNoOp(ByVal sender As Object, ByVal e As System.EventArgs)
 
     End Sub
-    Private Sub RefreshIfExpiredClick(ByVal e As Object, ByVal fr As System.EventArgs) Handles MenuItemSix.Click
+    Private Sub RefreshIfExpiredClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItemSix.Click
         ExecuteBrowserCommand(16)
     End Sub
-    Private Sub RefreshCompletelyClick(ByVal e As Object, ByVal fr As System.EventArgs) Handles MenuItemFive.Click
+    Private Sub RefreshCompletelyClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItemFive.Click
         ExecuteBrowserCommand(15)
     End Sub
-    Private Sub RefreshNormalClick(ByVal e As Object, ByVal fr As System.EventArgs) Handles MenuItemFour.Click
+    Private Sub RefreshNormalClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItemFour.Click
         ExecuteBrowserCommand(14)
     End Sub
 
-    Private Sub ExecuteDocumentCommand(ByVal e As Object, ByVal fr As System.EventArgs) Handles MenuItemEight.Click
+    Private Sub CopyClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItemEight.Click
         ExecuteBrowserCommand(11)
     End Sub
-    Private Sub ExecuteDocumentCommandAlt(ByVal e As Object, ByVal fr As System.EventArgs) Handles MenuItemNine.Click
+    Private Sub PasteClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItemNine.Click
         ExecuteBrowserCommand(12)
     End Sub
-    Private Sub ExecuteDocumentCommandLast(ByVal e As Object, ByVal fr As System.EventArgs) Handles MenuItemTwentySeven.Click
+    Private Sub SelectAllClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItemTwentySeven.Click
         ExecuteBrowserCommand(13)
     End Sub
-    Private Sub ShowPrintDialogClick(ByVal e As Object, ByVal fr As System.EventArgs) Handles ToolsMenuItem.Click
+    Private Sub ShowPrintDialogClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolsMenuItem.Click
         ExecuteBrowserCommand(8)
     End Sub
-    Private Sub HandleEnterKey(ByVal e As Object, ByVal fr As System.Windows.Forms.KeyEventArgs) Handles SearchTextBox.KeyDown
-        If fr.KeyCode = Keys.Enter Then
+    Private Sub HandleEnterKey(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles SearchTextBox.KeyDown
+        If e.KeyCode = Keys.Enter Then
             ExecuteBrowserCommand(0)
         End If
     End Sub
@@ -506,18 +506,18 @@ Partial Public Class frmgarvirio
             AppSettings.ShowError(ex.Message.ToString, "SaveIEFavourite")
         End Try
     End Sub
-    Private Sub FavouritesNoOp(ByVal e As Object, ByVal fr As System.EventArgs) Handles MenuItemI.Click
+    Private Sub ShowFavouritesDialogClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItemI.Click
         frmiedialogfavs.ShowDialog()
     End Sub
-    Private Sub PanelMouseNoOp(ByVal e As Object, ByVal fr As System.Windows.Forms.MouseEventArgs)
+    Private Sub PanelMouseNoOp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
     End Sub
-    Private Sub ToolbarNoOp(ByVal e As Object, ByVal fr As System.EventArgs)
+    Private Sub ToolbarNoOp(ByVal sender As Object, ByVal e As System.EventArgs)
 
     End Sub
-    Private Sub ShowOptionsDialog2(ByVal e As Object, ByVal fr As EventArgs) Handles MenuItemSeventeen.Click
+    Private Sub ShowOptionsFromBrowserMenu(ByVal sender As Object, ByVal e As EventArgs) Handles MenuItemSeventeen.Click
         frmsettings.ShowDialog()
     End Sub
-    Private Sub ToggleMediaPlayer(ByVal e As Object, ByVal fr As EventArgs) Handles ToolStripButtonThree.Click, MenuItemFourteen.Click, MenuItemFifteen.Click
+    Private Sub ToggleMediaPlayer(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripButtonThree.Click, MenuItemFourteen.Click, MenuItemFifteen.Click
         ' Exactly one of the browser pane and the media player is visible after this runs.
         If WebBrowserPane.Visible Then
             WebBrowserPane.Visible = False
@@ -527,7 +527,7 @@ Partial Public Class frmgarvirio
             Me.AxWindowsMediaPlayer1.Visible = False
         End If
     End Sub
-    Private Sub OpenFilesClick(ByVal e As Object, ByVal fr As EventArgs) Handles ToolStripButtonOne.Click
+    Private Sub OpenFilesClick(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripButtonOne.Click
         Dim fname As String = String.Empty
         Dim mimetype As New ArrayList
         Dim lmimetype As New ArrayList
@@ -573,16 +573,16 @@ Partial Public Class frmgarvirio
             AppSettings.ShowError(ex.Message.ToString, "OpenFilesClick")
         End Try
     End Sub
-    Private Sub RefreshPageClick(ByVal e As Object, ByVal fr As EventArgs) Handles MenuItemQ.Click
+    Private Sub RefreshPageClick(ByVal sender As Object, ByVal e As EventArgs) Handles MenuItemQ.Click
         ExecuteBrowserCommand(4)
     End Sub
-    Private Sub GoBackClick(ByVal e As Object, ByVal fr As EventArgs) Handles MenuItemN2.Click
+    Private Sub GoBackClick(ByVal sender As Object, ByVal e As EventArgs) Handles MenuItemN2.Click
         ExecuteBrowserCommand(1)
     End Sub
-    Private Sub GoForwardClick(ByVal e As Object, ByVal fr As EventArgs) Handles MenuItemO.Click
+    Private Sub GoForwardClick(ByVal sender As Object, ByVal e As EventArgs) Handles MenuItemO.Click
         ExecuteBrowserCommand(2)
     End Sub
-    Private Sub NavigateToNodeClick(ByVal e As Object, ByVal fr As EventArgs) Handles MenuItemTwenty.Click
+    Private Sub NavigateToNodeClick(ByVal sender As Object, ByVal e As EventArgs) Handles MenuItemTwenty.Click
         Dim targetUri As Uri = Nothing
         Dim validfname As String = String.Empty
         Try
@@ -614,7 +614,7 @@ Partial Public Class frmgarvirio
     Private Sub HandleMediaError(ByVal sender As Object, ByVal e As AxWMPLib._WMPOCXEvents_MediaErrorEvent) Handles AxWindowsMediaPlayer1.MediaError
 
     End Sub
-    Private Sub StopPlaybackOnStateChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripButtonSix.Click, MenuItemZ.Click
+    Private Sub StopPlaybackClick(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripButtonSix.Click, MenuItemZ.Click
         Select Case AxWindowsMediaPlayer1.playState
             ' Any active state, whether playing, paused or scanning, is stopped, and the button
             ' then shows image 4 on green.
