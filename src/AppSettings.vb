@@ -567,7 +567,7 @@ Public Module AppSettings
     ''' "Empty" as no disc, lists a drive without tracks as "D:\ Empty".
     ''' </summary>
     Public Sub loadcdromdrives()
-        For Each combo As ComboBox In New ComboBox() {frmgarvirio.PlaylistComboBox.ComboBox, frmgarvirio.VolumeComboBox.ComboBox, frmgarvirio.DeviceComboBox}
+        For Each combo As ComboBox In New ComboBox() {frmgarvirio.cdRomComboBox.ComboBox, frmgarvirio.VolumeComboBox.ComboBox, frmgarvirio.DeviceComboBox}
             combo.Items.Clear()
             For i As Integer = 0 To CdRomTotal - 1
                 Dim drive As WMPLib.IWMPCdrom = frmgarvirio.AxWindowsMediaPlayer1.cdromCollection.Item(i)

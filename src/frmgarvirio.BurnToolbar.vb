@@ -92,7 +92,7 @@ Partial Public Class frmgarvirio
     ''' for the same selection. Nothing is raised when the old index is already 0. It throws if
     ''' the list has no items.
     ''' </summary>
-    Private Sub OnComboSelectionReapplied(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PositionLabel.Click
+    Private Sub OnComboSelectionReapplied(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles driveLabel.Click
         Dim intcount As Integer = 0
         intcount = Me.DeviceComboBox.SelectedIndex
         Me.DeviceComboBox.SelectedIndex = 0
@@ -119,11 +119,11 @@ Partial Public Class frmgarvirio
 
     Sub refreshripcontrols(ByVal bvalue As Boolean)
         Me.SearchTextBox.Enabled = bvalue
-        Me.NextButton.Enabled = bvalue
+        Me.getFilesButton.Enabled = bvalue
         Me.MenuItemX.Enabled = bvalue
-        Me.RepeatButton.Enabled = bvalue
-        Me.ShuffleButton.Enabled = bvalue
-        Me.MuteButton.Enabled = bvalue
+        Me.clearAllSelectedButton.Enabled = bvalue
+        Me.clearListFilesButton.Enabled = bvalue
+        Me.ripFilesButton.Enabled = bvalue
     End Sub
 
 

@@ -138,11 +138,11 @@ Partial Public Class frmgarvirio
 
             ' The drive specifier is the combo text without its last character; for example, "D:\"
             ' gives "D:". Empty text makes Remove(-1, 1) throw, which the Catch below handles.
-            cdromdrive = AxWindowsMediaPlayer1.cdromCollection.getByDriveSpecifier(PlaylistComboBox.Text.Remove(PlaylistComboBox.Text.Length - 1, 1))
+            cdromdrive = AxWindowsMediaPlayer1.cdromCollection.getByDriveSpecifier(cdRomComboBox.Text.Remove(cdRomComboBox.Text.Length - 1, 1))
             ' The same COM object is used through its rip interface; startRip is called on it
             ' further down.
             cdrom = cdromdrive
-            wmpcdromiplaylist = AxWindowsMediaPlayer1.cdromCollection.getByDriveSpecifier(PlaylistComboBox.Text.Remove(PlaylistComboBox.Text.Length - 1, 1)).Playlist
+            wmpcdromiplaylist = AxWindowsMediaPlayer1.cdromCollection.getByDriveSpecifier(cdRomComboBox.Text.Remove(cdRomComboBox.Text.Length - 1, 1)).Playlist
             wmpcdromplaylist = Nothing
 
             Dim nfich As String = String.Empty
@@ -195,7 +195,7 @@ Partial Public Class frmgarvirio
                 ' the rip state is stopped.
                 PlaybackTimer.Start()
                 refreshripcontrols(False)
-                MuteButton.BackColor = Lime
+                ripFilesButton.BackColor = Lime
             Else
 
                 MsgBox(ResourceStrings2.Data(1477239595), MsgBoxStyle.OkOnly)
@@ -215,10 +215,10 @@ Partial Public Class frmgarvirio
         Dim wmpdragndropdata As String
         ' This lookup sits outside the Try, so an exception from an empty or unknown drive reaches
         ' the caller instead of the clipboard handler.
-        cdrom = AxWindowsMediaPlayer1.cdromCollection.getByDriveSpecifier(PlaylistComboBox.Text.Remove(PlaylistComboBox.Text.Length - 1, 1))
+        cdrom = AxWindowsMediaPlayer1.cdromCollection.getByDriveSpecifier(cdRomComboBox.Text.Remove(cdRomComboBox.Text.Length - 1, 1))
         cdromrip = cdrom
         wmpsourcemedia = AxWindowsMediaPlayer1.currentMedia
-        wmpdestplaylist = AxWindowsMediaPlayer1.cdromCollection.getByDriveSpecifier(PlaylistComboBox.Text.Remove(PlaylistComboBox.Text.Length - 1, 1)).Playlist
+        wmpdestplaylist = AxWindowsMediaPlayer1.cdromCollection.getByDriveSpecifier(cdRomComboBox.Text.Remove(cdRomComboBox.Text.Length - 1, 1)).Playlist
         cdromselectedtrack = String.Empty
         wmpdragndropdata = String.Empty
         Try
@@ -227,7 +227,7 @@ Partial Public Class frmgarvirio
                     ' ripProgress runs 0 to 100. A value outside the SeekBar's Minimum/Maximum
                     ' throws, and the Catch below takes it.
                     SeekBar.Value = cdromrip.ripProgress
-                    PlaylistComboBox.Enabled = False
+                    cdRomComboBox.Enabled = False
                     MenuItemE.Text = cdromrip.ripProgress.ToString + ResourceStrings2.Data(1477239640)
                     wmpdragndropdata = wmpdestplaylist.getItemInfo(ResourceStrings2.Data(1477239632))
                     StatusLabelHl.Text = wmpdestplaylist.Item(wmpdragndropdata).name
@@ -237,8 +237,8 @@ Partial Public Class frmgarvirio
                         PlaybackTimer.Stop()
                         refreshripcontrols(True)
                         resetripvalues()
-                        MuteButton.Text = ResourceStrings2.Data(1477239685)
-                        MuteButton.BackColor = Control.DefaultBackColor
+                        ripFilesButton.Text = ResourceStrings2.Data(1477239685)
+                        ripFilesButton.BackColor = Control.DefaultBackColor
 
                     End If
                 Case WMPLib.WMPRipState.wmprsStopped
@@ -249,14 +249,14 @@ Partial Public Class frmgarvirio
                         PlaybackTimer.Stop()
                         refreshripcontrols(True)
                         resetripvalues()
-                        MuteButton.Text = ResourceStrings2.Data(1477239685)
+                        ripFilesButton.Text = ResourceStrings2.Data(1477239685)
                     Else
-                        MuteButton.Text = ResourceStrings2.Data(1477239736)
+                        ripFilesButton.Text = ResourceStrings2.Data(1477239736)
                     End If
-                    MuteButton.BackColor = Control.DefaultBackColor
+                    ripFilesButton.BackColor = Control.DefaultBackColor
                 ' In the unknown state only the button text changes, and the timer keeps running.
                 Case WMPLib.WMPRipState.wmprsUnknown
-                    MuteButton.Text = ResourceStrings2.Data(1477239791)
+                    ripFilesButton.Text = ResourceStrings2.Data(1477239791)
 
             End Select
         Catch ex As Exception

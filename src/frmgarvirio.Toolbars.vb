@@ -409,7 +409,7 @@ Partial Public Class frmgarvirio
     Private Sub LoadPlaylistToList(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItemTen.Click, SetHelpMenuItem.Click
         ' The trailing backslash is dropped to form the drive specifier. An empty box text finds
         ' no drive, which the Try below reports.
-        Dim objCDromObject As IWMPCdrom = AxWindowsMediaPlayer1.cdromCollection.getByDriveSpecifier(CType(PlaylistComboBox, ToolStripControlHost).Text.TrimEnd("\"c))
+        Dim objCDromObject As IWMPCdrom = AxWindowsMediaPlayer1.cdromCollection.getByDriveSpecifier(CType(cdRomComboBox, ToolStripControlHost).Text.TrimEnd("\"c))
         Dim objwmpplaylist As IWMPPlaylist = Nothing
         Dim strtackfile As String = String.Empty
         Dim toatolfiles As New ArrayList
@@ -432,8 +432,8 @@ Partial Public Class frmgarvirio
             AppSettings.ErrMsg(ex.Message.ToString, "Getfile")
         End Try
     End Sub
-    Private Sub LoadPlaylistToView(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NextButton.Click
-        Dim objCDromObject As IWMPCdrom = AxWindowsMediaPlayer1.cdromCollection.getByDriveSpecifier(CType(PlaylistComboBox, ToolStripControlHost).Text.TrimEnd("\"c))
+    Private Sub LoadPlaylistToView(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles getFilesButton.Click
+        Dim objCDromObject As IWMPCdrom = AxWindowsMediaPlayer1.cdromCollection.getByDriveSpecifier(CType(cdRomComboBox, ToolStripControlHost).Text.TrimEnd("\"c))
         Dim objwmpplaylist As IWMPPlaylist = Nothing
         Dim strtackfile As String = String.Empty
         Dim toatolfiles As New ArrayList
@@ -459,13 +459,13 @@ Partial Public Class frmgarvirio
             AppSettings.ErrMsg(ex.Message.ToString, "Gettiems")
         End Try
     End Sub
-    Private Sub CheckAllEntries(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PreviousButton.Click
+    Private Sub CheckAllEntries(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles selectAllFilesButton.Click
         Dim litems As New ListViewItem
         For Each litems In Me.TrackList.Items
             litems.Checked = True
         Next
     End Sub
-    Private Sub UncheckAllEntries(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RepeatButton.Click
+    Private Sub UncheckAllEntries(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles clearAllSelectedButton.Click
         Dim litems As New ListViewItem
         For Each litems In Me.TrackList.Items
             If litems.Checked Then
@@ -473,18 +473,18 @@ Partial Public Class frmgarvirio
             End If
         Next
     End Sub
-    Private Sub ClearListAndView(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ShuffleButton.Click
+    Private Sub ClearListAndView(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles clearListFilesButton.Click
         Me.TrackList.Items.Clear()
     End Sub
     Private Sub ReadProfileSetting(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonFour.Click
         Me.StartCdRip(CStr(0))
     End Sub
-    Private Sub ConfirmStopRip(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VolumeUpButton.Click, StopCommandButton.Click
+    Private Sub ConfirmStopRip(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles stopRippingButton.Click, StopCommandButton.Click
         Dim controls As IWMPControls = Me.AxWindowsMediaPlayer1.Ctlcontrols
         Dim objwampcontrols As IWMPControls3 = CType(controls, IWMPControls3)
         ' Looks up the drive outside the Try, using the same backslash trim as the playlist
         ' loaders.
-        Dim objCDromObject As IWMPCdrom = AxWindowsMediaPlayer1.cdromCollection.getByDriveSpecifier(CType(PlaylistComboBox, ToolStripControlHost).Text.TrimEnd("\"c))
+        Dim objCDromObject As IWMPCdrom = AxWindowsMediaPlayer1.cdromCollection.getByDriveSpecifier(CType(cdRomComboBox, ToolStripControlHost).Text.TrimEnd("\"c))
         Dim btPlay As Integer
         Dim objWMPRip As IWMPCdromRip = CType(objCDromObject, WMPLib.IWMPCdromRip)
         Try

@@ -672,7 +672,7 @@ End Sub
         Dim Common As WMPLib.IWMPCdrom
         ' The drive is looked up by the combo text without its trailing backslash, e.g. "E:\"
         ' gives "E:". An empty text finds no drive.
-        Common = AxWindowsMediaPlayer1.cdromCollection.getByDriveSpecifier(PlaylistComboBox.Text.TrimEnd("\"c))
+        Common = AxWindowsMediaPlayer1.cdromCollection.getByDriveSpecifier(cdRomComboBox.Text.TrimEnd("\"c))
         Dim cdromB As WMPLib.IWMPCdromBurn = Nothing
         Dim cdromR As WMPLib.IWMPCdromRip
         ' The conversion to IWMPCdromRip happens at run time on the drive object returned above,

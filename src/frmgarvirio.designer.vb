@@ -143,15 +143,15 @@ Partial Class frmgarvirio
         Me.SetFirstTabPage = New System.Windows.Forms.TabPage()
         Me.TabPageHf = New System.Windows.Forms.TabPage()
         Me.MainToolStrip = New System.Windows.Forms.ToolStrip()
-        Me.PositionLabel = New System.Windows.Forms.ToolStripLabel()
-        Me.PlaylistComboBox = New System.Windows.Forms.ToolStripComboBox()
-        Me.NextButton = New System.Windows.Forms.ToolStripButton()
-        Me.PreviousButton = New System.Windows.Forms.ToolStripButton()
-        Me.RepeatButton = New System.Windows.Forms.ToolStripButton()
-        Me.ShuffleButton = New System.Windows.Forms.ToolStripButton()
-        Me.MuteButton = New System.Windows.Forms.ToolStripButton()
+        Me.driveLabel = New System.Windows.Forms.ToolStripLabel()
+        Me.cdRomComboBox = New System.Windows.Forms.ToolStripComboBox()
+        Me.getFilesButton = New System.Windows.Forms.ToolStripButton()
+        Me.selectAllFilesButton = New System.Windows.Forms.ToolStripButton()
+        Me.clearAllSelectedButton = New System.Windows.Forms.ToolStripButton()
+        Me.clearListFilesButton = New System.Windows.Forms.ToolStripButton()
+        Me.ripFilesButton = New System.Windows.Forms.ToolStripButton()
         Me.SecondSeparator = New System.Windows.Forms.ToolStripSeparator()
-        Me.VolumeUpButton = New System.Windows.Forms.ToolStripButton()
+        Me.stopRippingButton = New System.Windows.Forms.ToolStripButton()
         Me.TitleLabel = New System.Windows.Forms.ToolStripLabel()
         Me.LabelB = New System.Windows.Forms.Label()
         Me.LabelA = New System.Windows.Forms.Label()
@@ -1415,91 +1415,91 @@ Partial Class frmgarvirio
         'MainToolStrip
         '
         Me.MainToolStrip.BackColor = System.Drawing.SystemColors.ActiveBorder
-        Me.MainToolStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.PositionLabel, Me.PlaylistComboBox, Me.NextButton, Me.PreviousButton, Me.RepeatButton, Me.ShuffleButton, Me.MuteButton, Me.SecondSeparator, Me.VolumeUpButton, Me.TitleLabel})
+        Me.MainToolStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.driveLabel, Me.cdRomComboBox, Me.getFilesButton, Me.selectAllFilesButton, Me.clearAllSelectedButton, Me.clearListFilesButton, Me.ripFilesButton, Me.SecondSeparator, Me.stopRippingButton, Me.TitleLabel})
         Me.MainToolStrip.Location = New System.Drawing.Point(0, 0)
         Me.MainToolStrip.Name = ResourceStrings2.cl(1477232010)
         Me.MainToolStrip.Size = New System.Drawing.Size(1201, 28)
         Me.MainToolStrip.TabIndex = 44
         Me.MainToolStrip.Text = ResourceStrings2.cl(1477232021)
         '
-        'PositionLabel
+        'driveLabel
         '
-        Me.PositionLabel.Name = ResourceStrings2.cl(1477232038)
-        Me.PositionLabel.Size = New System.Drawing.Size(111, 25)
-        Me.PositionLabel.Text = ResourceStrings2.cl(1477232074)
-        Me.PositionLabel.ToolTipText = ResourceStrings2.cl(1477232082)
+        Me.driveLabel.Name = ResourceStrings2.cl(1477232038)
+        Me.driveLabel.Size = New System.Drawing.Size(111, 25)
+        Me.driveLabel.Text = ResourceStrings2.cl(1477232074)
+        Me.driveLabel.ToolTipText = ResourceStrings2.cl(1477232082)
         '
-        'PlaylistComboBox
+        'cdRomComboBox
         '
-        Me.PlaylistComboBox.Name = ResourceStrings2.cl(1477232128)
-        Me.PlaylistComboBox.Size = New System.Drawing.Size(160, 28)
+        Me.cdRomComboBox.Name = ResourceStrings2.cl(1477232128)
+        Me.cdRomComboBox.Size = New System.Drawing.Size(160, 28)
         '
-        'NextButton
+        'getFilesButton
         '
-        Me.NextButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.NextButton.Image = CType(resources.GetObject(ResourceStrings2.cl(1477232168)), System.Drawing.Image)
-        Me.NextButton.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.NextButton.Name = ResourceStrings2.cl(1477232201)
-        Me.NextButton.Size = New System.Drawing.Size(23, 25)
-        Me.NextButton.Text = ResourceStrings2.cl(1477234996)
-        Me.NextButton.ToolTipText = ResourceStrings2.cl(1477232236)
+        Me.getFilesButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.getFilesButton.Image = CType(resources.GetObject(ResourceStrings2.cl(1477232168)), System.Drawing.Image)
+        Me.getFilesButton.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.getFilesButton.Name = ResourceStrings2.cl(1477232201)
+        Me.getFilesButton.Size = New System.Drawing.Size(23, 25)
+        Me.getFilesButton.Text = ResourceStrings2.cl(1477234996)
+        Me.getFilesButton.ToolTipText = ResourceStrings2.cl(1477232236)
         '
-        'PreviousButton
+        'selectAllFilesButton
         '
-        Me.PreviousButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.PreviousButton.Image = CType(resources.GetObject(ResourceStrings2.cl(1477232240)), System.Drawing.Image)
-        Me.PreviousButton.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.PreviousButton.Name = ResourceStrings2.cl(1477232303)
-        Me.PreviousButton.Size = New System.Drawing.Size(23, 25)
-        Me.PreviousButton.Text = ResourceStrings2.cl(1477234996)
-        Me.PreviousButton.ToolTipText = ResourceStrings2.cl(1477232328)
+        Me.selectAllFilesButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.selectAllFilesButton.Image = CType(resources.GetObject(ResourceStrings2.cl(1477232240)), System.Drawing.Image)
+        Me.selectAllFilesButton.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.selectAllFilesButton.Name = ResourceStrings2.cl(1477232303)
+        Me.selectAllFilesButton.Size = New System.Drawing.Size(23, 25)
+        Me.selectAllFilesButton.Text = ResourceStrings2.cl(1477234996)
+        Me.selectAllFilesButton.ToolTipText = ResourceStrings2.cl(1477232328)
         '
-        'RepeatButton
+        'clearAllSelectedButton
         '
-        Me.RepeatButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.RepeatButton.Image = CType(resources.GetObject(ResourceStrings2.cl(1477232367)), System.Drawing.Image)
-        Me.RepeatButton.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.RepeatButton.Name = ResourceStrings2.cl(1477232384)
-        Me.RepeatButton.Size = New System.Drawing.Size(23, 25)
-        Me.RepeatButton.Text = ResourceStrings2.cl(1477234996)
-        Me.RepeatButton.ToolTipText = ResourceStrings2.cl(1477232419)
+        Me.clearAllSelectedButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.clearAllSelectedButton.Image = CType(resources.GetObject(ResourceStrings2.cl(1477232367)), System.Drawing.Image)
+        Me.clearAllSelectedButton.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.clearAllSelectedButton.Name = ResourceStrings2.cl(1477232384)
+        Me.clearAllSelectedButton.Size = New System.Drawing.Size(23, 25)
+        Me.clearAllSelectedButton.Text = ResourceStrings2.cl(1477234996)
+        Me.clearAllSelectedButton.ToolTipText = ResourceStrings2.cl(1477232419)
         '
-        'ShuffleButton
+        'clearListFilesButton
         '
-        Me.ShuffleButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.ShuffleButton.Image = CType(resources.GetObject(ResourceStrings2.cl(1477232494)), System.Drawing.Image)
-        Me.ShuffleButton.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.ShuffleButton.Name = ResourceStrings2.cl(1477232517)
-        Me.ShuffleButton.Size = New System.Drawing.Size(23, 25)
-        Me.ShuffleButton.Text = ResourceStrings2.cl(1477234996)
-        Me.ShuffleButton.ToolTipText = ResourceStrings2.cl(1477232550)
+        Me.clearListFilesButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.clearListFilesButton.Image = CType(resources.GetObject(ResourceStrings2.cl(1477232494)), System.Drawing.Image)
+        Me.clearListFilesButton.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.clearListFilesButton.Name = ResourceStrings2.cl(1477232517)
+        Me.clearListFilesButton.Size = New System.Drawing.Size(23, 25)
+        Me.clearListFilesButton.Text = ResourceStrings2.cl(1477234996)
+        Me.clearListFilesButton.ToolTipText = ResourceStrings2.cl(1477232550)
         '
-        'MuteButton
+        'ripFilesButton
         '
-        Me.MuteButton.BackColor = System.Drawing.SystemColors.Control
-        Me.MuteButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.MuteButton.Image = CType(resources.GetObject(ResourceStrings2.cl(1477232598)), System.Drawing.Image)
-        Me.MuteButton.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.MuteButton.Name = ResourceStrings2.cl(1477232631)
-        Me.MuteButton.Size = New System.Drawing.Size(23, 25)
-        Me.MuteButton.Text = ResourceStrings2.cl(1477234996)
-        Me.MuteButton.ToolTipText = ResourceStrings2.cl(1477230618)
+        Me.ripFilesButton.BackColor = System.Drawing.SystemColors.Control
+        Me.ripFilesButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.ripFilesButton.Image = CType(resources.GetObject(ResourceStrings2.cl(1477232598)), System.Drawing.Image)
+        Me.ripFilesButton.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.ripFilesButton.Name = ResourceStrings2.cl(1477232631)
+        Me.ripFilesButton.Size = New System.Drawing.Size(23, 25)
+        Me.ripFilesButton.Text = ResourceStrings2.cl(1477234996)
+        Me.ripFilesButton.ToolTipText = ResourceStrings2.cl(1477230618)
         '
         'SecondSeparator
         '
         Me.SecondSeparator.Name = ResourceStrings2.cl(1477230650)
         Me.SecondSeparator.Size = New System.Drawing.Size(6, 28)
         '
-        'VolumeUpButton
+        'stopRippingButton
         '
-        Me.VolumeUpButton.BackColor = System.Drawing.Color.Red
-        Me.VolumeUpButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.VolumeUpButton.Image = CType(resources.GetObject(ResourceStrings2.cl(1477230685)), System.Drawing.Image)
-        Me.VolumeUpButton.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.VolumeUpButton.Name = ResourceStrings2.cl(1477230713)
-        Me.VolumeUpButton.Size = New System.Drawing.Size(23, 25)
-        Me.VolumeUpButton.Text = ResourceStrings2.cl(1477234996)
-        Me.VolumeUpButton.ToolTipText = ResourceStrings2.cl(1477230751)
+        Me.stopRippingButton.BackColor = System.Drawing.Color.Red
+        Me.stopRippingButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.stopRippingButton.Image = CType(resources.GetObject(ResourceStrings2.cl(1477230685)), System.Drawing.Image)
+        Me.stopRippingButton.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.stopRippingButton.Name = ResourceStrings2.cl(1477230713)
+        Me.stopRippingButton.Size = New System.Drawing.Size(23, 25)
+        Me.stopRippingButton.Text = ResourceStrings2.cl(1477234996)
+        Me.stopRippingButton.ToolTipText = ResourceStrings2.cl(1477230751)
         '
         'TitleLabel
         '
@@ -2863,15 +2863,7 @@ Partial Class frmgarvirio
     Friend WithEvents SetFirstTabPage As System.Windows.Forms.TabPage
     Friend WithEvents TabPageHf As System.Windows.Forms.TabPage
     Friend WithEvents MainToolStrip As System.Windows.Forms.ToolStrip
-    Friend WithEvents PositionLabel As System.Windows.Forms.ToolStripLabel
-    Friend WithEvents PlaylistComboBox As System.Windows.Forms.ToolStripComboBox
-    Friend WithEvents NextButton As System.Windows.Forms.ToolStripButton
-    Friend WithEvents PreviousButton As System.Windows.Forms.ToolStripButton
-    Friend WithEvents RepeatButton As System.Windows.Forms.ToolStripButton
-    Friend WithEvents ShuffleButton As System.Windows.Forms.ToolStripButton
-    Friend WithEvents MuteButton As System.Windows.Forms.ToolStripButton
     Friend WithEvents SecondSeparator As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents VolumeUpButton As System.Windows.Forms.ToolStripButton
     Friend WithEvents TitleLabel As System.Windows.Forms.ToolStripLabel
     Friend WithEvents LabelB As System.Windows.Forms.Label
     Friend WithEvents LabelA As System.Windows.Forms.Label

@@ -255,9 +255,9 @@ Public Class BurnTests
             Dim shown As Integer = Harness.Shown.Count
             StartWithDrives(String.Empty)
             Assert.That(M.VolumeComboBox.Text, [Is].EqualTo("No drive"))
-            Assert.That(M.PlaylistComboBox.Text, [Is].EqualTo("No drive"))
+            Assert.That(M.cdRomComboBox.Text, [Is].EqualTo("No drive"))
             Assert.That(Closing().Cancel, [Is].False)
-            M.PlaylistComboBox.Text = String.Empty
+            M.cdRomComboBox.Text = String.Empty
             M.VolumeComboBox.Text = String.Empty
             Assert.That(Closing().Cancel, [Is].False)
             Assert.That(Harness.Shown.Count, [Is].EqualTo(shown))

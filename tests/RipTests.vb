@@ -20,7 +20,7 @@ Public Class RipTests
     Private Shared Sub InsertDisc()
         If Not File.Exists(Path.Combine(Disc1, "one.wav")) Then Harness.Wav(Disc1, "one.wav", 3)
         If Not File.Exists(Path.Combine(Disc1, "two.wav")) Then Harness.Wav(Disc1, "two.wav", 5)
-        M.PlaylistComboBox.SelectedIndex = 0
+        M.cdRomComboBox.SelectedIndex = 0
     End Sub
 
     Private Shared Function Drive(ByVal letter As String) As IWMPCdromRip
@@ -51,22 +51,22 @@ Public Class RipTests
     Public Sub Tidy()
         If Drive("D:") IsNot Nothing AndAlso Drive("D:").ripState = WMPRipState.wmprsRipping Then Drive("D:").stopRip()
         M.PlaybackTimer.Stop()
-        M.PlaylistComboBox.Enabled = True
+        M.cdRomComboBox.Enabled = True
         M.refreshripcontrols(True)
         M.TrackList.Items.Clear()
-        M.PlaylistComboBox.SelectedIndex = 0
+        M.cdRomComboBox.SelectedIndex = 0
     End Sub
 
     <Test>
     Public Sub DriveBoxesListTheDrivesAndTheLabelReappliesTheChoice()
-        Assert.That(Items(M.PlaylistComboBox.ComboBox), [Is].EqualTo({"D:\", "E:\"}))
+        Assert.That(Items(M.cdRomComboBox.ComboBox), [Is].EqualTo({"D:\", "E:\"}))
         Assert.That(Items(M.DeviceComboBox), [Is].EqualTo({"D:\", "E:\"}))
         Assert.That(AppSettings.gblNumOfCDroms, [Is].EqualTo(2))
         M.DeviceComboBox.SelectedIndex = 1
         Dim changes As Integer = 0
         Dim count As EventHandler = Sub() changes += 1
         AddHandler M.DeviceComboBox.SelectedIndexChanged, count
-        M.PositionLabel.PerformClick()
+        M.driveLabel.PerformClick()
         RemoveHandler M.DeviceComboBox.SelectedIndexChanged, count
         Assert.That(changes, [Is].EqualTo(2))
         Assert.That(M.DeviceComboBox.SelectedIndex, [Is].EqualTo(1))
@@ -75,7 +75,7 @@ Public Class RipTests
     <Test>
     Public Sub LoadsOneRowPerTrackAndGathersEveryDrivesTracks()
         InsertDisc()
-        M.NextButton.PerformClick()
+        M.getFilesButton.PerformClick()
         Assert.That(M.TrackList.Items.Count, [Is].EqualTo(2))
         Dim row As ListViewItem = M.TrackList.Items(0)
         Assert.That(row.Text, [Is].EqualTo("one"))
@@ -92,15 +92,15 @@ Public Class RipTests
     <Test>
     Public Sub ChecksUnchecksClearsAndReloadsTheTracks()
         InsertDisc()
-        M.NextButton.PerformClick()
-        M.RepeatButton.PerformClick()
+        M.getFilesButton.PerformClick()
+        M.clearAllSelectedButton.PerformClick()
         Assert.That(M.TrackList.CheckedItems.Count, [Is].EqualTo(0))
-        M.PreviousButton.PerformClick()
+        M.selectAllFilesButton.PerformClick()
         Assert.That(M.TrackList.CheckedItems.Count, [Is].EqualTo(2))
-        M.ShuffleButton.PerformClick()
+        M.clearListFilesButton.PerformClick()
         Assert.That(M.TrackList.Items.Count, [Is].EqualTo(0))
         Assert.That(M.TrackList.Columns.Count, [Is].EqualTo(7))
-        M.NextButton.PerformClick()
+        M.getFilesButton.PerformClick()
         Assert.That(M.TrackList.Items.Count, [Is].EqualTo(2))
         Dim drag As New DragEventArgs(New DataObject(New TreeNode("one")), 0, 0, 0, DragDropEffects.All, DragDropEffects.None)
         Raise(M.DriveTree, "OnDragEnter", drag)
@@ -150,7 +150,7 @@ Public Class RipTests
         ' Behind the check: what the gated button calls. Its track numbers are hidden strings, so
         ' CInt throws inside the Try and no rip starts.
         InsertDisc()
-        M.NextButton.PerformClick()
+        M.getFilesButton.PerformClick()
         Dim failure As List(Of String) = Reply(DialogResult.OK)
         Run("ReadProfileSetting")
         Assert.That(failure.Single, [Does].StartWith("res:1477239602: Conversion from string ""res:"))
@@ -160,7 +160,7 @@ Public Class RipTests
         Drive("D:").startRip()
         M.LabelA.Text = "50"
         Dim question As List(Of String) = Reply(DialogResult.Yes)
-        M.VolumeUpButton.PerformClick()
+        M.stopRippingButton.PerformClick()
         Assert.That(question, [Is].EqualTo({"Confrim stop burn file: Do you want stop to burn file"}))
         Assert.That(Drive("D:").ripState, [Is].EqualTo(WMPRipState.wmprsStopped))
         Assert.That(M.LabelA.Text, [Is].Empty)
@@ -172,7 +172,7 @@ Public Class RipTests
         InsertDisc()
         Drive("D:").startRip()
         Reply(DialogResult.No)
-        M.VolumeUpButton.PerformClick()
+        M.stopRippingButton.PerformClick()
         Assert.That(Drive("D:").ripState, [Is].EqualTo(WMPRipState.wmprsRipping))
     End Sub
 
@@ -184,7 +184,7 @@ Public Class RipTests
         Dim failure As List(Of String) = Reply(DialogResult.OK)
         Tick()
         Assert.That(M.MenuItemE.Text, [Is].EqualTo("0res:1477239640"))
-        Assert.That(M.PlaylistComboBox.Enabled, [Is].False)
+        Assert.That(M.cdRomComboBox.Enabled, [Is].False)
         Assert.That(failure.Single, [Does].StartWith("res:1477221385: "))
     End Sub
 
@@ -201,8 +201,8 @@ Public Class RipTests
         Assert.That(File.Exists(Path.Combine(Harness.Data, "rips", "two.wav")))
         M.LabelA.Text = "100"
         Tick()
-        Assert.That(M.MuteButton.Text, [Is].EqualTo("res:1477239685"))
-        Assert.That(M.NextButton.Enabled)
+        Assert.That(M.ripFilesButton.Text, [Is].EqualTo("res:1477239685"))
+        Assert.That(M.getFilesButton.Enabled)
         Assert.That(M.LabelA.Text, [Is].Empty)
     End Sub
 
@@ -213,23 +213,23 @@ Public Class RipTests
         Drive("D:").startRip()
         Drive("D:").stopRip()
         Tick()
-        Assert.That(M.MuteButton.Text, [Is].EqualTo("res:1477239736"))
-        Assert.That(M.NextButton.Enabled, [Is].False)
+        Assert.That(M.ripFilesButton.Text, [Is].EqualTo("res:1477239736"))
+        Assert.That(M.getFilesButton.Enabled, [Is].False)
     End Sub
 
     <Test>
     Public Sub UnknownRipStateOnlyChangesTheStatusText()
-        M.PlaylistComboBox.SelectedIndex = 1
-        M.MuteButton.Text = String.Empty
+        M.cdRomComboBox.SelectedIndex = 1
+        M.ripFilesButton.Text = String.Empty
         Tick()
         Assert.That(Drive("E:").ripState, [Is].EqualTo(WMPRipState.wmprsUnknown))
-        Assert.That(M.MuteButton.Text, [Is].EqualTo("res:1477239791"))
+        Assert.That(M.ripFilesButton.Text, [Is].EqualTo("res:1477239791"))
     End Sub
 
     <Test>
     Public Sub DriveWithNoDiscLoadsNothingAndTheRipShowsItsMessage()
-        M.PlaylistComboBox.SelectedIndex = 1
-        M.NextButton.PerformClick()
+        M.cdRomComboBox.SelectedIndex = 1
+        M.getFilesButton.PerformClick()
         Assert.That(M.TrackList.Items.Count, [Is].EqualTo(0))
         Dim message As List(Of String) = Reply(DialogResult.OK)
         Run("ReadProfileSetting")
@@ -242,10 +242,10 @@ Public Class RipTests
         Try
             Dim shown As Integer = Harness.Shown.Count
             StartWithDrives(String.Empty)
-            Assert.That(Items(M.PlaylistComboBox.ComboBox), [Is].EqualTo({"No drive"}))
+            Assert.That(Items(M.cdRomComboBox.ComboBox), [Is].EqualTo({"No drive"}))
             Assert.That(Harness.Shown.Count, [Is].EqualTo(shown))
             Dim message As List(Of String) = Reply(DialogResult.OK)
-            M.NextButton.PerformClick()
+            M.getFilesButton.PerformClick()
             Assert.That(message.Single, [Does].StartWith("Gettiems: "))
             Assert.That(M.TrackList.Items.Count, [Is].EqualTo(0))
         Finally
@@ -256,13 +256,13 @@ Public Class RipTests
     <Test>
     Public Sub ClearedDriveBoxesGiveTheCommandsMessagesNotACrash()
         Try
-            M.PlaylistComboBox.Text = String.Empty
+            M.cdRomComboBox.Text = String.Empty
             Dim load As List(Of String) = Reply(DialogResult.OK)
             M.MenuItemTen.PerformClick()
             Dim view As List(Of String) = Reply(DialogResult.OK)
-            M.NextButton.PerformClick()
+            M.getFilesButton.PerformClick()
             Dim stopping As List(Of String) = Reply(DialogResult.OK)
-            M.VolumeUpButton.PerformClick()
+            M.stopRippingButton.PerformClick()
             Assert.That({load.Single, view.Single, stopping.Single}.Select(Function(s) s.Split(":"c)(0)), [Is].EqualTo({"Getfile", "Gettiems", "Stopburn"}))
             Dim shown As Integer = Harness.Shown.Count
             M.VolumeComboBox.Text = String.Empty
