@@ -567,11 +567,11 @@ Public Module AppSettings
     ''' "Empty" as no disc, lists a drive without tracks as "D:\ Empty".
     ''' </summary>
     Public Sub loadcdromdrives()
-        For Each combo As ComboBox In New ComboBox() {frmgarvirio.cdRomComboBox.ComboBox, frmgarvirio.VolumeComboBox.ComboBox, frmgarvirio.DeviceComboBox}
+        For Each combo As ComboBox In New ComboBox() {frmgarvirio.cdRomComboBox.ComboBox, frmgarvirio.burnCdComboBox.ComboBox, frmgarvirio.DeviceComboBox}
             combo.Items.Clear()
             For i As Integer = 0 To CdRomTotal - 1
                 Dim drive As WMPLib.IWMPCdrom = frmgarvirio.AxWindowsMediaPlayer1.cdromCollection.Item(i)
-                combo.Items.Add(drive.driveSpecifier & "\" & If(combo Is frmgarvirio.VolumeComboBox.ComboBox AndAlso drive.Playlist.count = 0, " Empty", String.Empty))
+                combo.Items.Add(drive.driveSpecifier & "\" & If(combo Is frmgarvirio.burnCdComboBox.ComboBox AndAlso drive.Playlist.count = 0, " Empty", String.Empty))
             Next
             If combo.Items.Count = 0 Then combo.Items.Add("No drive")
             combo.SelectedIndex = 0

@@ -19,10 +19,10 @@ Partial Public Class frmgarvirio
                 If AppSettings.GrantAccess = False Then
                     MsgBox(ResourceStrings2.cl(1477221642), MsgBoxStyle.Critical)
                     Me.ToolStripButtonFour.Enabled = False
-                    Me.FullscreenButton.Enabled = False
+                    Me.burnSelectedButton.Enabled = False
                 Else
                     Me.ToolStripButtonFour.Enabled = True
-                    Me.FullscreenButton.Enabled = True
+                    Me.burnSelectedButton.Enabled = True
                 End If
         End Select
 
@@ -410,7 +410,7 @@ Partial Public Class frmgarvirio
     ''' <summary>
     ''' Removes every burn entry and resets the stored burn totals.
     ''' </summary>
-    Private Sub ClearBurnList(ByVal sender As Object, ByVal e As System.EventArgs) Handles PauseButton.Click
+    Private Sub ClearBurnList(ByVal sender As Object, ByVal e As System.EventArgs) Handles clearFileListButton.Click
         Try
             Me.FileList.Items.Clear()
             Me.FileList.Refresh()

@@ -14,22 +14,22 @@ Partial Public Class frmgarvirio
     ''' </summary>
     Private Sub OnPathSegmentEightSelected(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripLabelD.Click
         Dim arrlistnames As New ArrayList
-        If VolumeComboBox.Text.Contains("Empty") <> True Then
-            arrlistnames = getriparrayforcurrentcd(8, VolumeComboBox.Text.TrimEnd("\"c))
+        If burnCdComboBox.Text.Contains("Empty") <> True Then
+            arrlistnames = getriparrayforcurrentcd(8, burnCdComboBox.Text.TrimEnd("\"c))
         End If
     End Sub
 
-    Private Sub OnPathSegmentZeroSelected(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VolumeComboBox.DropDownClosed
+    Private Sub OnPathSegmentZeroSelected(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles burnCdComboBox.DropDownClosed
         Dim arrlistnames As New ArrayList
-        If VolumeComboBox.Text.Contains("Empty") <> True Then
-            arrlistnames = getriparrayforcurrentcd(0, VolumeComboBox.Text.TrimEnd("\"c))
+        If burnCdComboBox.Text.Contains("Empty") <> True Then
+            arrlistnames = getriparrayforcurrentcd(0, burnCdComboBox.Text.TrimEnd("\"c))
         End If
     End Sub
 
     Private Sub OnNoOpClicked(ByVal sender As System.Object, ByVal e As System.EventArgs)
     End Sub
 
-    Private Sub OnRefreshRequested(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonTwentyFive.Click, VolumeComboBox.SelectedIndexChanged
+    Private Sub OnRefreshRequested(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonTwentyFive.Click, burnCdComboBox.SelectedIndexChanged
         refreshscreen()
     End Sub
 
@@ -38,16 +38,16 @@ Partial Public Class frmgarvirio
         Me.EjectButton.Enabled = bvalue
         Me.SeekForwardButton.Enabled = bvalue
         Me.DeviceComboBox.Enabled = bvalue
-        Me.VolumeComboBox.Enabled = bvalue
+        Me.burnCdComboBox.Enabled = bvalue
         Me.ToolStripButtonTwentyThree.Enabled = bvalue
-        Me.PauseButton.Enabled = bvalue
-        Me.StopButton.Enabled = bvalue
-        Me.OpenFileButton.Enabled = bvalue
-        ' Fullscreen stays disabled for the whole burn, whatever bvalue is.
+        Me.clearFileListButton.Enabled = bvalue
+        Me.checkFileSizeButton.Enabled = bvalue
+        Me.selectAllBurnFilesButton.Enabled = bvalue
+        ' The burn button stays disabled for the whole burn, whatever bvalue is.
         If g_Boolburning Then
-            Me.FullscreenButton.Enabled = False
+            Me.burnSelectedButton.Enabled = False
         Else
-            Me.FullscreenButton.Enabled = True
+            Me.burnSelectedButton.Enabled = True
         End If
     End Sub
 
@@ -57,10 +57,10 @@ Partial Public Class frmgarvirio
             ' Any volume text containing "Empty" means no disc. Remove drops the last
             ' character so the text can be compared with a drive specifier. It throws on an
             ' empty string, and that error is logged below.
-            If VolumeComboBox.Text.Contains("Empty") <> True Then
+            If burnCdComboBox.Text.Contains("Empty") <> True Then
                 ' Entries 0 to 3 are read as folder name, total, listened and burned. A
                 ' shorter list throws and is logged below.
-                arrlistnames = getriparrayforcurrentcd(1, VolumeComboBox.Text.Remove(VolumeComboBox.Text.Length - 1, 1))
+                arrlistnames = getriparrayforcurrentcd(1, burnCdComboBox.Text.Remove(burnCdComboBox.Text.Length - 1, 1))
                 Me.LabelE.Text = "Folder name: " & arrlistnames(0).ToString
                 Me.LabelD.Text = "Total: " & arrlistnames(1).ToString
                 Me.LabelH.Text = "(Listened to: " & arrlistnames(2).ToString
@@ -104,7 +104,7 @@ Partial Public Class frmgarvirio
         Try
             ' Only a change on the drive shown in the volume box refreshes the screen. Changes
             ' on other drives are ignored.
-            If VolumeComboBox.Text.Remove(VolumeComboBox.Text.Length - 1, 1) = AxWindowsMediaPlayer1.cdromCollection.Item(e.cdromNum).driveSpecifier Then
+            If burnCdComboBox.Text.Remove(burnCdComboBox.Text.Length - 1, 1) = AxWindowsMediaPlayer1.cdromCollection.Item(e.cdromNum).driveSpecifier Then
                 refreshscreen()
             End If
         Catch ex As Exception
@@ -192,7 +192,7 @@ Partial Public Class frmgarvirio
     End Sub
 
 
-    Private Sub OnShowBurnSizeClicked(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StopButton.Click, MenuItemTwentySix.Click
+    Private Sub OnShowBurnSizeClicked(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles checkFileSizeButton.Click, MenuItemTwentySix.Click
         Dim arrlistnames As New ArrayList
         Dim strsringfordfiltering As String
         Dim objleiistsize As System.IO.FileInfo
@@ -329,7 +329,7 @@ Partial Public Class frmgarvirio
     Private Sub OnShowHiddenControls(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItemSixteen.Click
         Me.SeparatorOne.Visible = True
         Me.AboutButton.Visible = True
-        Me.PauseButton.Visible = True
+        Me.clearFileListButton.Visible = True
     End Sub
 
 End Class

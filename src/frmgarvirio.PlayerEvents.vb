@@ -37,7 +37,7 @@ Partial Class frmgarvirio
                     If ProgressBarB.Value = 100 Then
                         RefreshTimer.Stop()
                         refreshcontrols(True)
-                        FullscreenButton.BackColor = Control.DefaultBackColor
+                        burnSelectedButton.BackColor = Control.DefaultBackColor
                     End If
                     StatusToolStripLabel.Text = ResourceStrings2.GetString(1477241004) & burn.burnProgress.ToString() & ResourceStrings2.GetString(1477241014)
                 Case WMPLib.WMPBurnState.wmpbsBusy
@@ -73,11 +73,11 @@ Partial Class frmgarvirio
                             RefreshTimer.Stop()
                             refreshcontrols(True)
                             StatusToolStripLabel.Text = ResourceStrings2.GetString(1477241258)
-                            FullscreenButton.BackColor = Control.DefaultBackColor
+                            burnSelectedButton.BackColor = Control.DefaultBackColor
                         End If
                         ' The burn button colour is reset on every stop that is not an erase,
                         ' whether or not the burn finished.
-                        FullscreenButton.BackColor = Control.DefaultBackColor
+                        burnSelectedButton.BackColor = Control.DefaultBackColor
                     End If
                 Case WMPLib.WMPBurnState.wmpbsWaitingForDisc
                     StatusToolStripLabel.Text = ResourceStrings2.GetString(1477241315)

@@ -355,7 +355,7 @@ Partial Public Class frmgarvirio
     Private Sub OpenHelpLink(ByVal sender As Object, ByVal e As EventArgs) Handles MenuItemEighteen.Click
         Process.Start("https://www.studio.example/")
     End Sub
-    Private Sub CheckAllItems(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenFileButton.Click
+    Private Sub CheckAllItems(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles selectAllBurnFilesButton.Click
         Try
             For i As Integer = 0 To FileList.Items.Count - 1
                 FileList.Items(i).Checked = True
@@ -379,7 +379,7 @@ Partial Public Class frmgarvirio
             AppSettings.ErrMsg(ex.Message.ToString, "Remove")
         End Try
     End Sub
-    Private Sub ClearItems(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PauseButton.Click
+    Private Sub ClearItems(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles clearFileListButton.Click
         Try
             FileList.Items.Clear()
             FileList.Refresh()
@@ -392,15 +392,15 @@ Partial Public Class frmgarvirio
     Private Sub UpdateBurnAmount(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FileList.SelectedIndexChanged
         burnfilesamountdisplay()
     End Sub
-    Private Sub ProcessBurnText(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VolumeComboBox.TextChanged
+    Private Sub ProcessBurnText(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles burnCdComboBox.TextChanged
         Dim ayplaylistitem As New ArrayList
         Dim cdromdrivename As String = String.Empty
         Dim toatolfiles As New ArrayList
         Try
-            If Not CType(VolumeComboBox, ToolStripControlHost).Text.Contains("base") Then
+            If Not CType(burnCdComboBox, ToolStripControlHost).Text.Contains("base") Then
                 ' Box text containing "base" is skipped. Otherwise a trailing backslash is dropped
                 ' before lookup, so "E:\" becomes "E:".
-                toatolfiles = AppSettings.GetPlaylistItems(3, CType(VolumeComboBox, ToolStripControlHost).Text.TrimEnd("\"c))
+                toatolfiles = AppSettings.GetPlaylistItems(3, CType(burnCdComboBox, ToolStripControlHost).Text.TrimEnd("\"c))
             End If
         Catch ex As Exception
             AppSettings.ErrMsg(ex.Message.ToString, "Additem")
@@ -512,10 +512,10 @@ Partial Public Class frmgarvirio
         Me.SetListContextMenu.Show(Me.SetListContextMenu, Me.SetListContextMenu.Location.X, Me.SetListContextMenu.Location.Y)
         Me.SetListContextMenu.BringToFront()
     End Sub
-    Private Sub AddTextEntry(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VolumeComboBox.DropDown
+    Private Sub AddTextEntry(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles burnCdComboBox.DropDown
         Dim ayplaylistitem As New ArrayList
-        If Not CType(VolumeComboBox, ToolStripControlHost).Text.Contains("base") Then
-            ayplaylistitem = AppSettings.GetPlaylistItems(4, CType(VolumeComboBox, ToolStripControlHost).Text.TrimEnd("\"c))
+        If Not CType(burnCdComboBox, ToolStripControlHost).Text.Contains("base") Then
+            ayplaylistitem = AppSettings.GetPlaylistItems(4, CType(burnCdComboBox, ToolStripControlHost).Text.TrimEnd("\"c))
         End If
     End Sub
 End Class

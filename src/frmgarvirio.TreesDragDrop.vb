@@ -681,9 +681,9 @@ End Sub
         Dim result As Integer = 0
 
 
-        If Not VolumeComboBox.Text.Contains("No drive") Then
+        If Not burnCdComboBox.Text.Contains("No drive") Then
 
-            cdromB = AxWindowsMediaPlayer1.cdromCollection.getByDriveSpecifier(VolumeComboBox.Text.TrimEnd("\"c))
+            cdromB = AxWindowsMediaPlayer1.cdromCollection.getByDriveSpecifier(burnCdComboBox.Text.TrimEnd("\"c))
 
         End If
 

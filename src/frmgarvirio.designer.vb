@@ -210,17 +210,17 @@ Partial Class frmgarvirio
         Me.LabelJ = New System.Windows.Forms.Label()
         Me.CdToolStrip = New System.Windows.Forms.ToolStrip()
         Me.ToolStripLabelD = New System.Windows.Forms.ToolStripLabel()
-        Me.VolumeComboBox = New System.Windows.Forms.ToolStripComboBox()
+        Me.burnCdComboBox = New System.Windows.Forms.ToolStripComboBox()
         Me.ToolStripButtonTwentyFive = New System.Windows.Forms.ToolStripButton()
         Me.ToolStripButtonTwentyThree = New System.Windows.Forms.ToolStripButton()
-        Me.OpenFileButton = New System.Windows.Forms.ToolStripButton()
+        Me.selectAllBurnFilesButton = New System.Windows.Forms.ToolStripButton()
         Me.ToolStripButtonTwentyFour = New System.Windows.Forms.ToolStripButton()
-        Me.PauseButton = New System.Windows.Forms.ToolStripButton()
+        Me.clearFileListButton = New System.Windows.Forms.ToolStripButton()
         Me.ToolStripLabelC = New System.Windows.Forms.ToolStripLabel()
-        Me.StopButton = New System.Windows.Forms.ToolStripButton()
+        Me.checkFileSizeButton = New System.Windows.Forms.ToolStripButton()
         Me.EjectButton = New System.Windows.Forms.ToolStripButton()
         Me.FirstSeparator = New System.Windows.Forms.ToolStripSeparator()
-        Me.FullscreenButton = New System.Windows.Forms.ToolStripButton()
+        Me.burnSelectedButton = New System.Windows.Forms.ToolStripButton()
         Me.ThirdSeparator = New System.Windows.Forms.ToolStripSeparator()
         Me.FourthSeparator = New System.Windows.Forms.ToolStripSeparator()
         Me.FifthSeparator = New System.Windows.Forms.ToolStripSeparator()
@@ -2033,7 +2033,7 @@ Partial Class frmgarvirio
         '
         'CdToolStrip
         '
-        Me.CdToolStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripLabelD, Me.VolumeComboBox, Me.ToolStripButtonTwentyFive, Me.ToolStripButtonTwentyThree, Me.OpenFileButton, Me.ToolStripButtonTwentyFour, Me.PauseButton, Me.ToolStripLabelC, Me.StopButton, Me.EjectButton, Me.FirstSeparator, Me.FullscreenButton, Me.ThirdSeparator, Me.FourthSeparator, Me.FifthSeparator, Me.SixthSeparator, Me.SeekForwardButton, Me.StatusToolStripLabel, Me.AboutButton})
+        Me.CdToolStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripLabelD, Me.burnCdComboBox, Me.ToolStripButtonTwentyFive, Me.ToolStripButtonTwentyThree, Me.selectAllBurnFilesButton, Me.ToolStripButtonTwentyFour, Me.clearFileListButton, Me.ToolStripLabelC, Me.checkFileSizeButton, Me.EjectButton, Me.FirstSeparator, Me.burnSelectedButton, Me.ThirdSeparator, Me.FourthSeparator, Me.FifthSeparator, Me.SixthSeparator, Me.SeekForwardButton, Me.StatusToolStripLabel, Me.AboutButton})
         Me.CdToolStrip.LayoutStyle = System.Windows.Forms.ToolStripLayoutStyle.HorizontalStackWithOverflow
         Me.CdToolStrip.Location = New System.Drawing.Point(3, 2)
         Me.CdToolStrip.Name = ResourceStrings2.cl(1477246808)
@@ -2047,10 +2047,10 @@ Partial Class frmgarvirio
         Me.ToolStripLabelD.Size = New System.Drawing.Size(95, 25)
         Me.ToolStripLabelD.Text = ResourceStrings2.cl(1477246835)
         '
-        'VolumeComboBox
+        'burnCdComboBox
         '
-        Me.VolumeComboBox.Name = ResourceStrings2.cl(1477246872)
-        Me.VolumeComboBox.Size = New System.Drawing.Size(121, 28)
+        Me.burnCdComboBox.Name = ResourceStrings2.cl(1477246872)
+        Me.burnCdComboBox.Size = New System.Drawing.Size(121, 28)
         '
         'ToolStripButtonTwentyFive
         '
@@ -2072,14 +2072,14 @@ Partial Class frmgarvirio
         Me.ToolStripButtonTwentyThree.Text = ResourceStrings2.cl(1477234996)
         Me.ToolStripButtonTwentyThree.ToolTipText = ResourceStrings2.cl(1477244986)
         '
-        'OpenFileButton
+        'selectAllBurnFilesButton
         '
-        Me.OpenFileButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.OpenFileButton.Image = CType(resources.GetObject(ResourceStrings2.cl(1477244995)), System.Drawing.Image)
-        Me.OpenFileButton.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.OpenFileButton.Name = ResourceStrings2.cl(1477245047)
-        Me.OpenFileButton.Size = New System.Drawing.Size(23, 25)
-        Me.OpenFileButton.Text = ResourceStrings2.cl(1477245101)
+        Me.selectAllBurnFilesButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.selectAllBurnFilesButton.Image = CType(resources.GetObject(ResourceStrings2.cl(1477244995)), System.Drawing.Image)
+        Me.selectAllBurnFilesButton.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.selectAllBurnFilesButton.Name = ResourceStrings2.cl(1477245047)
+        Me.selectAllBurnFilesButton.Size = New System.Drawing.Size(23, 25)
+        Me.selectAllBurnFilesButton.Text = ResourceStrings2.cl(1477245101)
         '
         'ToolStripButtonTwentyFour
         '
@@ -2090,15 +2090,15 @@ Partial Class frmgarvirio
         Me.ToolStripButtonTwentyFour.Size = New System.Drawing.Size(23, 25)
         Me.ToolStripButtonTwentyFour.Text = ResourceStrings2.cl(1477245198)
         '
-        'PauseButton
+        'clearFileListButton
         '
-        Me.PauseButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.PauseButton.Image = CType(resources.GetObject(ResourceStrings2.cl(1477245216)), System.Drawing.Image)
-        Me.PauseButton.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.PauseButton.Name = ResourceStrings2.cl(1477245278)
-        Me.PauseButton.Size = New System.Drawing.Size(23, 25)
-        Me.PauseButton.Text = ResourceStrings2.cl(1477233126)
-        Me.PauseButton.ToolTipText = ResourceStrings2.cl(1477245310)
+        Me.clearFileListButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.clearFileListButton.Image = CType(resources.GetObject(ResourceStrings2.cl(1477245216)), System.Drawing.Image)
+        Me.clearFileListButton.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.clearFileListButton.Name = ResourceStrings2.cl(1477245278)
+        Me.clearFileListButton.Size = New System.Drawing.Size(23, 25)
+        Me.clearFileListButton.Text = ResourceStrings2.cl(1477233126)
+        Me.clearFileListButton.ToolTipText = ResourceStrings2.cl(1477245310)
         '
         'ToolStripLabelC
         '
@@ -2106,15 +2106,15 @@ Partial Class frmgarvirio
         Me.ToolStripLabelC.Size = New System.Drawing.Size(118, 25)
         Me.ToolStripLabelC.Text = ResourceStrings2.cl(1477245349)
         '
-        'StopButton
+        'checkFileSizeButton
         '
-        Me.StopButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.StopButton.Image = CType(resources.GetObject(ResourceStrings2.cl(1477245391)), System.Drawing.Image)
-        Me.StopButton.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.StopButton.Name = ResourceStrings2.cl(1477245419)
-        Me.StopButton.Size = New System.Drawing.Size(23, 25)
-        Me.StopButton.Text = ResourceStrings2.cl(1477233230)
-        Me.StopButton.ToolTipText = ResourceStrings2.cl(1477245449)
+        Me.checkFileSizeButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.checkFileSizeButton.Image = CType(resources.GetObject(ResourceStrings2.cl(1477245391)), System.Drawing.Image)
+        Me.checkFileSizeButton.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.checkFileSizeButton.Name = ResourceStrings2.cl(1477245419)
+        Me.checkFileSizeButton.Size = New System.Drawing.Size(23, 25)
+        Me.checkFileSizeButton.Text = ResourceStrings2.cl(1477233230)
+        Me.checkFileSizeButton.ToolTipText = ResourceStrings2.cl(1477245449)
         '
         'EjectButton
         '
@@ -2132,16 +2132,16 @@ Partial Class frmgarvirio
         Me.FirstSeparator.Name = ResourceStrings2.cl(1477245595)
         Me.FirstSeparator.Size = New System.Drawing.Size(6, 28)
         '
-        'FullscreenButton
+        'burnSelectedButton
         '
-        Me.FullscreenButton.BackColor = System.Drawing.Color.Red
-        Me.FullscreenButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.FullscreenButton.Image = CType(resources.GetObject(ResourceStrings2.cl(1477245630)), System.Drawing.Image)
-        Me.FullscreenButton.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.FullscreenButton.Name = ResourceStrings2.cl(1477245663)
-        Me.FullscreenButton.Size = New System.Drawing.Size(23, 25)
-        Me.FullscreenButton.Text = ResourceStrings2.cl(1477234996)
-        Me.FullscreenButton.ToolTipText = ResourceStrings2.cl(1477245666)
+        Me.burnSelectedButton.BackColor = System.Drawing.Color.Red
+        Me.burnSelectedButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.burnSelectedButton.Image = CType(resources.GetObject(ResourceStrings2.cl(1477245630)), System.Drawing.Image)
+        Me.burnSelectedButton.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.burnSelectedButton.Name = ResourceStrings2.cl(1477245663)
+        Me.burnSelectedButton.Size = New System.Drawing.Size(23, 25)
+        Me.burnSelectedButton.Text = ResourceStrings2.cl(1477234996)
+        Me.burnSelectedButton.ToolTipText = ResourceStrings2.cl(1477245666)
         '
         'ThirdSeparator
         '
@@ -2915,17 +2915,12 @@ Partial Class frmgarvirio
     Friend WithEvents LabelJ As System.Windows.Forms.Label
     Friend WithEvents CdToolStrip As System.Windows.Forms.ToolStrip
     Friend WithEvents ToolStripLabelD As System.Windows.Forms.ToolStripLabel
-    Friend WithEvents VolumeComboBox As System.Windows.Forms.ToolStripComboBox
     Friend WithEvents ToolStripButtonTwentyFive As System.Windows.Forms.ToolStripButton
     Friend WithEvents ToolStripButtonTwentyThree As System.Windows.Forms.ToolStripButton
-    Friend WithEvents OpenFileButton As System.Windows.Forms.ToolStripButton
     Friend WithEvents ToolStripButtonTwentyFour As System.Windows.Forms.ToolStripButton
-    Friend WithEvents PauseButton As System.Windows.Forms.ToolStripButton
     Friend WithEvents ToolStripLabelC As System.Windows.Forms.ToolStripLabel
-    Friend WithEvents StopButton As System.Windows.Forms.ToolStripButton
     Friend WithEvents EjectButton As System.Windows.Forms.ToolStripButton
     Friend WithEvents FirstSeparator As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents FullscreenButton As System.Windows.Forms.ToolStripButton
     Friend WithEvents ThirdSeparator As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents FourthSeparator As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents FifthSeparator As System.Windows.Forms.ToolStripSeparator

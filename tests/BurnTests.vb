@@ -80,9 +80,9 @@ Public Class BurnTests
 
     <TearDown>
     Public Sub Tidy()
-        M.PauseButton.PerformClick()
+        M.clearFileListButton.PerformClick()
         M.refreshcontrols(True)
-        M.FullscreenButton.Enabled = AppSettings.GrantAccess
+        M.burnSelectedButton.Enabled = AppSettings.GrantAccess
         AppSettings.IsErasing = False
         M.ProgressBarB.Value = 0
         M.SetMainTabs.SelectedIndex = 0
@@ -130,7 +130,7 @@ Public Class BurnTests
         ShowBurnTab()
         Drop(New DataObject(New TreeNode("burnsrc") With {.Name = Source}))
         Assert.That(M.FileList.Items.Count, [Is].EqualTo(3))
-        M.OpenFileButton.PerformClick()
+        M.selectAllBurnFilesButton.PerformClick()
         Assert.That(M.FileList.CheckedItems.Count, [Is].EqualTo(3))
         Assert.That(M.ToolStripLabelC.Text, [Is].EqualTo("5.95 KB"))
         For Each row As ListViewItem In M.FileList.Items
@@ -138,12 +138,12 @@ Public Class BurnTests
         Next
         Assert.That(AppSettings.pubBrowseData(AppSettings.strtotalburnfiles).Count, [Is].EqualTo(0))
         Assert.That(M.ToolStripLabelC.Text, [Is].EqualTo("0 bytes"))
-        M.OpenFileButton.PerformClick()
+        M.selectAllBurnFilesButton.PerformClick()
         M.FileList.FindItemWithText("a.wav").Selected = True
         M.ToolStripButtonTwentyFour.PerformClick()
         Assert.That(Names(M.FileList), [Is].EqualTo({"b.wav", "notes.txt"}))
         Assert.That(M.ToolStripLabelC.Text, [Is].EqualTo("3.95 KB"))
-        M.PauseButton.PerformClick()
+        M.clearFileListButton.PerformClick()
         Assert.That(M.FileList.Items.Count, [Is].EqualTo(0))
         Assert.That(M.ToolStripLabelC.Text, [Is].EqualTo("0 bytes"))
     End Sub
@@ -153,7 +153,7 @@ Public Class BurnTests
         ShowBurnTab()
         SelectNode(SourceNode())
         Dim message As List(Of String) = Reply(DialogResult.OK)
-        M.StopButton.PerformClick()
+        M.checkFileSizeButton.PerformClick()
         Assert.That(message, [Is].EqualTo({"garvirio: Size of all files in this folder is 5.95 KB(6,093 bytes)"}))
     End Sub
 
@@ -166,11 +166,11 @@ Public Class BurnTests
         Dim third As String = Path.Combine(disc1, "three.wav")
         Try
             StartWithDrives(Environment.GetEnvironmentVariable("GARVIRIO_CDROMS"))
-            Assert.That(M.VolumeComboBox.Items.Cast(Of Object).Select(Function(o) o.ToString), [Is].EqualTo({"D:\", "E:\ Empty"}))
-            M.VolumeComboBox.SelectedIndex = 1
-            Raise(M.VolumeComboBox, "OnDropDown", EventArgs.Empty)
+            Assert.That(M.burnCdComboBox.Items.Cast(Of Object).Select(Function(o) o.ToString), [Is].EqualTo({"D:\", "E:\ Empty"}))
+            M.burnCdComboBox.SelectedIndex = 1
+            Raise(M.burnCdComboBox, "OnDropDown", EventArgs.Empty)
             Assert.That({M.LabelE.Text, M.LabelD.Text, M.LabelH.Text, M.LabelG.Text}, [Is].EqualTo({"Folder name: -- -- --", "Total: -- -- --", "(Listened to: --:--:--", "Burned: --:--:--)"}))
-            M.VolumeComboBox.SelectedIndex = 0
+            M.burnCdComboBox.SelectedIndex = 0
             Assert.That({M.LabelE.Text, M.LabelD.Text, M.LabelG.Text}, [Is].EqualTo({"Folder name: disc1", "Total: 00:00:08", "Burned: 0"}))
             Harness.Wav(disc1, "three.wav", 1)
             M.AxWindowsMediaPlayer1.RaiseOnCdromMediaChange(M.AxWindowsMediaPlayer1, New AxWMPLib._WMPOCXEvents_CdromMediaChangeEvent(0))
@@ -189,13 +189,13 @@ Public Class BurnTests
         BurnEvent(WMPBurnState.wmpbsBurning)
         Assert.That(M.StatusToolStripLabel.Text, [Is].EqualTo("res:1477241004" & "0" & "res:1477241014"))
         Assert.That(M.LabelC.Text, [Is].EqualTo(M.StatusToolStripLabel.Text))
-        Assert.That(M.OpenFileButton.Enabled, [Is].False)
+        Assert.That(M.selectAllBurnFilesButton.Enabled, [Is].False)
         BurnEvent(WMPBurnState.wmpbsErasing)
         Assert.That(M.ProgressBarB.Value, [Is].EqualTo(45))
         BurnEvent(WMPBurnState.wmpbsStopped)
         Assert.That(M.StatusToolStripLabel.Text, [Is].EqualTo("res:1477241206"))
         Assert.That(M.ProgressBarB.Value, [Is].EqualTo(100))
-        Assert.That(M.OpenFileButton.Enabled)
+        Assert.That(M.selectAllBurnFilesButton.Enabled)
         Assert.That(AppSettings.IsErasing, [Is].False)
     End Sub
 
@@ -204,11 +204,11 @@ Public Class BurnTests
         ShowBurnTab()
         M.refreshcontrols(False)
         M.ProgressBarB.Value = 98
-        M.FullscreenButton.BackColor = Drawing.Color.Lime
+        M.burnSelectedButton.BackColor = Drawing.Color.Lime
         BurnEvent(WMPBurnState.wmpbsStopped)
         Assert.That(M.StatusToolStripLabel.Text, [Is].EqualTo("res:1477241258"))
-        Assert.That(M.OpenFileButton.Enabled)
-        Assert.That(M.FullscreenButton.BackColor, [Is].EqualTo(Control.DefaultBackColor))
+        Assert.That(M.selectAllBurnFilesButton.Enabled)
+        Assert.That(M.burnSelectedButton.BackColor, [Is].EqualTo(Control.DefaultBackColor))
     End Sub
 
     <Test>
@@ -217,11 +217,11 @@ Public Class BurnTests
         M.refreshcontrols(False)
         M.ProgressBarB.Value = 97
         M.StatusToolStripLabel.Text = "burning"
-        M.FullscreenButton.BackColor = Drawing.Color.Lime
+        M.burnSelectedButton.BackColor = Drawing.Color.Lime
         BurnEvent(WMPBurnState.wmpbsStopped)
         Assert.That(M.StatusToolStripLabel.Text, [Is].EqualTo("burning"))
-        Assert.That(M.OpenFileButton.Enabled, [Is].False)
-        Assert.That(M.FullscreenButton.BackColor, [Is].EqualTo(Control.DefaultBackColor))
+        Assert.That(M.selectAllBurnFilesButton.Enabled, [Is].False)
+        Assert.That(M.burnSelectedButton.BackColor, [Is].EqualTo(Control.DefaultBackColor))
     End Sub
 
     <Test>
@@ -254,11 +254,11 @@ Public Class BurnTests
         Try
             Dim shown As Integer = Harness.Shown.Count
             StartWithDrives(String.Empty)
-            Assert.That(M.VolumeComboBox.Text, [Is].EqualTo("No drive"))
+            Assert.That(M.burnCdComboBox.Text, [Is].EqualTo("No drive"))
             Assert.That(M.cdRomComboBox.Text, [Is].EqualTo("No drive"))
             Assert.That(Closing().Cancel, [Is].False)
             M.cdRomComboBox.Text = String.Empty
-            M.VolumeComboBox.Text = String.Empty
+            M.burnCdComboBox.Text = String.Empty
             Assert.That(Closing().Cancel, [Is].False)
             Assert.That(Harness.Shown.Count, [Is].EqualTo(shown))
         Finally

@@ -146,7 +146,7 @@ Public Class RipTests
         M.SetMainTabs.SelectedIndex = 1
         Assert.That(registration, [Is].EqualTo({"garvirio: res:1477221642"}))
         Assert.That(M.ToolStripButtonFour.Enabled, [Is].False)
-        Assert.That(M.FullscreenButton.Enabled, [Is].False)
+        Assert.That(M.burnSelectedButton.Enabled, [Is].False)
         ' Behind the check: what the gated button calls. Its track numbers are hidden strings, so
         ' CInt throws inside the Try and no rip starts.
         InsertDisc()
@@ -265,13 +265,13 @@ Public Class RipTests
             M.stopRippingButton.PerformClick()
             Assert.That({load.Single, view.Single, stopping.Single}.Select(Function(s) s.Split(":"c)(0)), [Is].EqualTo({"Getfile", "Gettiems", "Stopburn"}))
             Dim shown As Integer = Harness.Shown.Count
-            M.VolumeComboBox.Text = String.Empty
-            Raise(M.VolumeComboBox, "OnDropDown", EventArgs.Empty)
-            Raise(M.VolumeComboBox, "OnDropDownClosed", EventArgs.Empty)
+            M.burnCdComboBox.Text = String.Empty
+            Raise(M.burnCdComboBox, "OnDropDown", EventArgs.Empty)
+            Raise(M.burnCdComboBox, "OnDropDownClosed", EventArgs.Empty)
             M.ToolStripLabelD.PerformClick()
             Assert.That(Harness.Shown.Count, [Is].EqualTo(shown))
         Finally
-            M.VolumeComboBox.SelectedIndex = 0
+            M.burnCdComboBox.SelectedIndex = 0
         End Try
     End Sub
 

@@ -222,7 +222,7 @@ Public Class SettingsTests
         Dim f = Harness.Main
         Assert.That(f.AboutButton.Available, [Is].False)
         f.MenuItemSixteen.PerformClick()
-        Assert.That({f.SeparatorOne.Available, f.AboutButton.Available, f.PauseButton.Available}, [Is].All.True)
+        Assert.That({f.SeparatorOne.Available, f.AboutButton.Available, f.clearFileListButton.Available}, [Is].All.True)
         f.AboutButton.Available = False
     End Sub
 
