@@ -428,7 +428,7 @@ Partial Public Class frmgarvirio
                     Case 1
                         ' Balance is the spinner value times 10, e.g. 5 gives 50 and -3 gives -30.
                         ' CInt rounds a fractional spinner value before scaling.
-                        .settings.balance = CInt(VolumeUpDown.Value) * 10
+                        .settings.balance = CInt(balanceUpDown.Value) * 10
                     Case 2
                     Case 3
 
@@ -465,7 +465,7 @@ Partial Public Class frmgarvirio
     End Function
 
 
-    Private Sub ClearPlaylist(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VolumeDownButton.Click, MenuItemTwentyFour.Click
+    Private Sub ClearPlaylist(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles clearMusicListButton.Click, MenuItemTwentyFour.Click
         Dim _selection As Integer = 0
         Try
             If SetMusicList.Items.Count > 0 Then

@@ -119,7 +119,7 @@ Partial Public Class frmgarvirio
         End Try
 
     End Sub
-    Private Sub ApplyPlaySettings(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VolumeUpDown.ValueChanged
+    Private Sub ApplyPlaySettings(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles balanceUpDown.ValueChanged
         Set_play_settings(1)
 
     End Sub
@@ -280,7 +280,7 @@ Partial Public Class frmgarvirio
         End Select
 
     End Sub
-    Private Sub BrowseForFolder(ByVal sender As Object, ByVal e As System.EventArgs) Handles PlayButton.Click
+    Private Sub BrowseForFolder(ByVal sender As Object, ByVal e As System.EventArgs) Handles selectFolderButton.Click
         Dim folderBrowserDialog1 As New FolderBrowserDialog
         Try
             folderBrowserDialog1.Description = ResourceStrings2.Data(1477221392)

@@ -73,7 +73,7 @@ Partial Class frmgarvirio
         Me.ToolStripButtonNineteen = New System.Windows.Forms.ToolStripButton()
         Me.ToolStripButtonTwenty = New System.Windows.Forms.ToolStripButton()
         Me.ToolStripButtonTwentyOne = New System.Windows.Forms.ToolStripButton()
-        Me.VolumeDownButton = New System.Windows.Forms.ToolStripButton()
+        Me.clearMusicListButton = New System.Windows.Forms.ToolStripButton()
         Me.ToolStripButtonTwentyTwo = New System.Windows.Forms.ToolStripButton()
         Me.SetNetworkTree = New System.Windows.Forms.TreeView()
         Me.TrackContextMenu = New System.Windows.Forms.ContextMenuStrip(Me._components)
@@ -135,7 +135,7 @@ Partial Class frmgarvirio
         Me.ProgressBarSecondary = New System.Windows.Forms.ToolStripProgressBar()
         Me.ToolStripLabelSecondary = New System.Windows.Forms.ToolStripLabel()
         Me.SetStatusLabel = New System.Windows.Forms.Label()
-        Me.VolumeUpDown = New System.Windows.Forms.NumericUpDown()
+        Me.balanceUpDown = New System.Windows.Forms.NumericUpDown()
         Me.SetTitleLabel = New System.Windows.Forms.Label()
         Me.LabelN = New System.Windows.Forms.Label()
         Me.StatusLabel = New System.Windows.Forms.Label()
@@ -181,7 +181,7 @@ Partial Class frmgarvirio
         Me.LabelM = New System.Windows.Forms.Label()
         Me.StatusLabelHn = New System.Windows.Forms.Label()
         Me.SeekBar = New System.Windows.Forms.ProgressBar()
-        Me.PlayButton = New System.Windows.Forms.Button()
+        Me.selectFolderButton = New System.Windows.Forms.Button()
         Me.PathTextBox = New System.Windows.Forms.TextBox()
         Me.StatusLabelHi = New System.Windows.Forms.Label()
         Me.TrackList = New System.Windows.Forms.ListView()
@@ -305,7 +305,7 @@ Partial Class frmgarvirio
         Me.SetListContextMenu.SuspendLayout()
         Me.MainPanel.SuspendLayout()
         Me.ToolStripSecondary.SuspendLayout()
-        CType(Me.VolumeUpDown, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.balanceUpDown, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SetMainTabs.SuspendLayout()
         Me.SetFirstTabPage.SuspendLayout()
         Me.TabPageHf.SuspendLayout()
@@ -651,7 +651,7 @@ Partial Class frmgarvirio
         '
         Me.ToolStripMain.ContextMenuStrip = Me.PlaylistContextMenu
         Me.ToolStripMain.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.ToolStripMain.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripButtonOne, Me.ToolStripButtonTwo, Me.ToolStripButtonThree, Me.ToolStripButtonFour, Me.ToolStripButtonFive, Me.ToolStripButtonSeventeen, Me.ToolStripButtonEighteen, Me.ToolStripButtonNineteen, Me.ToolStripButtonTwenty, Me.ToolStripButtonTwentyOne, Me.VolumeDownButton, Me.ToolStripButtonTwentyTwo})
+        Me.ToolStripMain.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripButtonOne, Me.ToolStripButtonTwo, Me.ToolStripButtonThree, Me.ToolStripButtonFour, Me.ToolStripButtonFive, Me.ToolStripButtonSeventeen, Me.ToolStripButtonEighteen, Me.ToolStripButtonNineteen, Me.ToolStripButtonTwenty, Me.ToolStripButtonTwentyOne, Me.clearMusicListButton, Me.ToolStripButtonTwentyTwo})
         Me.ToolStripMain.Location = New System.Drawing.Point(0, 0)
         Me.ToolStripMain.Name = "ToolStrip1"
         Me.ToolStripMain.Size = New System.Drawing.Size(407, 30)
@@ -818,15 +818,15 @@ Partial Class frmgarvirio
         Me.ToolStripButtonTwentyOne.Size = New System.Drawing.Size(23, 27)
         Me.ToolStripButtonTwentyOne.Text = ResourceStrings2.cl(1477234907)
         '
-        'VolumeDownButton
+        'clearMusicListButton
         '
-        Me.VolumeDownButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.VolumeDownButton.Image = CType(resources.GetObject(ResourceStrings2.cl(1477234942)), System.Drawing.Image)
-        Me.VolumeDownButton.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.VolumeDownButton.Name = ResourceStrings2.cl(1477234964)
-        Me.VolumeDownButton.Size = New System.Drawing.Size(23, 27)
-        Me.VolumeDownButton.Text = ResourceStrings2.cl(1477234996)
-        Me.VolumeDownButton.ToolTipText = ResourceStrings2.cl(1477235011)
+        Me.clearMusicListButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.clearMusicListButton.Image = CType(resources.GetObject(ResourceStrings2.cl(1477234942)), System.Drawing.Image)
+        Me.clearMusicListButton.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.clearMusicListButton.Name = ResourceStrings2.cl(1477234964)
+        Me.clearMusicListButton.Size = New System.Drawing.Size(23, 27)
+        Me.clearMusicListButton.Text = ResourceStrings2.cl(1477234996)
+        Me.clearMusicListButton.ToolTipText = ResourceStrings2.cl(1477235011)
         '
         'ToolStripButtonTwentyTwo
         '
@@ -1139,7 +1139,7 @@ Partial Class frmgarvirio
         Me.MainPanel.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.MainPanel.Controls.Add(Me.ToolStripSecondary)
         Me.MainPanel.Controls.Add(Me.SetStatusLabel)
-        Me.MainPanel.Controls.Add(Me.VolumeUpDown)
+        Me.MainPanel.Controls.Add(Me.balanceUpDown)
         Me.MainPanel.Controls.Add(Me.SetTitleLabel)
         Me.MainPanel.Controls.Add(Me.LabelN)
         Me.MainPanel.Controls.Add(Me.StatusLabel)
@@ -1303,17 +1303,17 @@ Partial Class frmgarvirio
         Me.SetStatusLabel.Size = New System.Drawing.Size(0, 17)
         Me.SetStatusLabel.TabIndex = 8
         '
-        'VolumeUpDown
+        'balanceUpDown
         '
-        Me.VolumeUpDown.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.VolumeUpDown.BackColor = System.Drawing.Color.White
-        Me.VolumeUpDown.Location = New System.Drawing.Point(729, 6)
-        Me.VolumeUpDown.Margin = New System.Windows.Forms.Padding(3, 2, 3, 2)
-        Me.VolumeUpDown.Maximum = New Decimal(New Integer() {10, 0, 0, 0})
-        Me.VolumeUpDown.Minimum = New Decimal(New Integer() {10, 0, 0, -2147483648})
-        Me.VolumeUpDown.Name = ResourceStrings2.cl(1477231846)
-        Me.VolumeUpDown.Size = New System.Drawing.Size(48, 22)
-        Me.VolumeUpDown.TabIndex = 22
+        Me.balanceUpDown.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.balanceUpDown.BackColor = System.Drawing.Color.White
+        Me.balanceUpDown.Location = New System.Drawing.Point(729, 6)
+        Me.balanceUpDown.Margin = New System.Windows.Forms.Padding(3, 2, 3, 2)
+        Me.balanceUpDown.Maximum = New Decimal(New Integer() {10, 0, 0, 0})
+        Me.balanceUpDown.Minimum = New Decimal(New Integer() {10, 0, 0, -2147483648})
+        Me.balanceUpDown.Name = ResourceStrings2.cl(1477231846)
+        Me.balanceUpDown.Size = New System.Drawing.Size(48, 22)
+        Me.balanceUpDown.TabIndex = 22
         '
         'SetTitleLabel
         '
@@ -1400,7 +1400,7 @@ Partial Class frmgarvirio
         Me.TabPageHf.Controls.Add(Me.LabelM)
         Me.TabPageHf.Controls.Add(Me.StatusLabelHn)
         Me.TabPageHf.Controls.Add(Me.SeekBar)
-        Me.TabPageHf.Controls.Add(Me.PlayButton)
+        Me.TabPageHf.Controls.Add(Me.selectFolderButton)
         Me.TabPageHf.Controls.Add(Me.PathTextBox)
         Me.TabPageHf.Controls.Add(Me.StatusLabelHi)
         Me.TabPageHf.Controls.Add(Me.TrackList)
@@ -1815,17 +1815,17 @@ Partial Class frmgarvirio
         Me.SeekBar.Style = System.Windows.Forms.ProgressBarStyle.Continuous
         Me.SeekBar.TabIndex = 10
         '
-        'PlayButton
+        'selectFolderButton
         '
-        Me.PlayButton.Enabled = False
-        Me.PlayButton.Location = New System.Drawing.Point(400, 489)
-        Me.PlayButton.Margin = New System.Windows.Forms.Padding(3, 2, 3, 2)
-        Me.PlayButton.Name = ResourceStrings2.cl(1477246159)
-        Me.PlayButton.Size = New System.Drawing.Size(27, 23)
-        Me.PlayButton.TabIndex = 8
-        Me.PlayButton.Text = ResourceStrings2.cl(1477245992)
-        Me.PlayButton.UseVisualStyleBackColor = True
-        Me.PlayButton.Visible = False
+        Me.selectFolderButton.Enabled = False
+        Me.selectFolderButton.Location = New System.Drawing.Point(400, 489)
+        Me.selectFolderButton.Margin = New System.Windows.Forms.Padding(3, 2, 3, 2)
+        Me.selectFolderButton.Name = ResourceStrings2.cl(1477246159)
+        Me.selectFolderButton.Size = New System.Drawing.Size(27, 23)
+        Me.selectFolderButton.TabIndex = 8
+        Me.selectFolderButton.Text = ResourceStrings2.cl(1477245992)
+        Me.selectFolderButton.UseVisualStyleBackColor = True
+        Me.selectFolderButton.Visible = False
         '
         'PathTextBox
         '
@@ -2704,7 +2704,7 @@ Partial Class frmgarvirio
         Me.MainPanel.PerformLayout()
         Me.ToolStripSecondary.ResumeLayout(False)
         Me.ToolStripSecondary.PerformLayout()
-        CType(Me.VolumeUpDown, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.balanceUpDown, System.ComponentModel.ISupportInitialize).EndInit()
         Me.SetMainTabs.ResumeLayout(False)
         Me.SetFirstTabPage.ResumeLayout(False)
         Me.TabPageHf.ResumeLayout(False)
@@ -2797,7 +2797,6 @@ Partial Class frmgarvirio
     Friend WithEvents ToolStripButtonNineteen As System.Windows.Forms.ToolStripButton
     Friend WithEvents ToolStripButtonTwenty As System.Windows.Forms.ToolStripButton
     Friend WithEvents ToolStripButtonTwentyOne As System.Windows.Forms.ToolStripButton
-    Friend WithEvents VolumeDownButton As System.Windows.Forms.ToolStripButton
     Friend WithEvents ToolStripButtonTwentyTwo As System.Windows.Forms.ToolStripButton
     Friend WithEvents SetNetworkTree As System.Windows.Forms.TreeView
     Friend WithEvents TrackContextMenu As System.Windows.Forms.ContextMenuStrip
@@ -2855,7 +2854,6 @@ Partial Class frmgarvirio
     Friend WithEvents ProgressBarSecondary As System.Windows.Forms.ToolStripProgressBar
     Friend WithEvents ToolStripLabelSecondary As System.Windows.Forms.ToolStripLabel
     Friend WithEvents SetStatusLabel As System.Windows.Forms.Label
-    Friend WithEvents VolumeUpDown As System.Windows.Forms.NumericUpDown
     Friend WithEvents SetTitleLabel As System.Windows.Forms.Label
     Friend WithEvents LabelN As System.Windows.Forms.Label
     Friend WithEvents StatusLabel As System.Windows.Forms.Label
@@ -2893,7 +2891,6 @@ Partial Class frmgarvirio
     Friend WithEvents LabelM As System.Windows.Forms.Label
     Friend WithEvents StatusLabelHn As System.Windows.Forms.Label
     Friend WithEvents SeekBar As System.Windows.Forms.ProgressBar
-    Friend WithEvents PlayButton As System.Windows.Forms.Button
     Friend WithEvents PathTextBox As System.Windows.Forms.TextBox
     Friend WithEvents StatusLabelHi As System.Windows.Forms.Label
     Friend WithEvents TrackList As System.Windows.Forms.ListView

@@ -104,10 +104,10 @@ Public Class MusicListTests
         F.MenuItemR.PerformClick()
         Assert.That(Names(), [Is].EqualTo({"a.wav"}))
         Harness.Answer(DialogResult.No)
-        F.VolumeDownButton.PerformClick()
+        F.clearMusicListButton.PerformClick()
         Assert.That(Names(), [Is].EqualTo({"a.wav"}))
         Harness.Answer(DialogResult.Yes)
-        F.VolumeDownButton.PerformClick()
+        F.clearMusicListButton.PerformClick()
         Assert.That(Names(), [Is].Empty)
     End Sub
 
@@ -167,7 +167,7 @@ Public Class MusicListTests
         CreatePlaylist(name, True)
         Assert.That(F.cmdmlists.Items.Contains(name))
         Harness.Answer(DialogResult.Yes)
-        F.VolumeDownButton.PerformClick()
+        F.clearMusicListButton.PerformClick()
         F.cmdmlists.SelectedItem = name
         Harness.Pump()
         Assert.That(Names(), [Is].EqualTo({"a.wav"}))

@@ -266,9 +266,9 @@ Public Class PlayerTests
 
     <Test>
     Public Sub BalanceSpinnerSetsBalance()
-        M.VolumeUpDown.Value = -3
+        M.balanceUpDown.Value = -3
         Assert.AreEqual(-30, P.settings.balance)
-        M.VolumeUpDown.Value = 0
+        M.balanceUpDown.Value = 0
     End Sub
 
     ' SetBrightness has no caller (no event has its signature), so it is called directly.

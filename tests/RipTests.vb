@@ -122,7 +122,7 @@ Public Class RipTests
                              d.DialogResult = DialogResult.OK
                          End Sub)
         ' The designer hides the folder button, so its click is raised directly.
-        Raise(M.PlayButton, "OnClick", EventArgs.Empty)
+        Raise(M.selectFolderButton, "OnClick", EventArgs.Empty)
         Assert.That(M.PathTextBox.Text, [Is].EqualTo(rips))
         For Each target As Integer In {3, 2, 1, 0}
             M.SelectionComboBox.SelectedIndex = target
