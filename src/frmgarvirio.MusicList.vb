@@ -107,7 +107,7 @@ Partial Public Class frmgarvirio
         End Try
     End Sub
 
-    Private Sub SavePlaylist(ByVal sender As Object, ByVal e As System.EventArgs) Handles SetRegisterMenuItem.Click, RecentMenuItem.Click
+    Private Sub SavePlaylist(ByVal sender As Object, ByVal e As System.EventArgs) Handles savePlaylistMenuItem.Click, RecentMenuItem.Click
         Dim _files As New ArrayList
         Dim _lvi As ListViewItem
         Dim _tempstring As String = String.Empty
@@ -125,7 +125,7 @@ Partial Public Class frmgarvirio
         End Try
     End Sub
 
-    Private Sub SaveSelectedItems(ByVal sender As Object, ByVal e As System.EventArgs) Handles SetDonateMenuItem.Click
+    Private Sub SaveSelectedItems(ByVal sender As Object, ByVal e As System.EventArgs) Handles saveSelectedMenuItem.Click
         Dim _list As Integer
         Dim _songname As String = String.Empty
         Dim _songpath As String = String.Empty

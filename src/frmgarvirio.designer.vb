@@ -110,8 +110,8 @@ Partial Class frmgarvirio
         Me.SetUpdateMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.SetSecondSeparator = New System.Windows.Forms.ToolStripSeparator()
         Me.SetOptionsMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.SetRegisterMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.SetDonateMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.savePlaylistMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.saveSelectedMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.MenuSeparatorQ = New System.Windows.Forms.ToolStripSeparator()
         Me.MenuItemS = New System.Windows.Forms.ToolStripMenuItem()
         Me.MenuItemU = New System.Windows.Forms.ToolStripMenuItem()
@@ -1075,22 +1075,22 @@ Partial Class frmgarvirio
         '
         'SetOptionsMenuItem
         '
-        Me.SetOptionsMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SetRegisterMenuItem, Me.SetDonateMenuItem})
+        Me.SetOptionsMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.savePlaylistMenuItem, Me.saveSelectedMenuItem})
         Me.SetOptionsMenuItem.Name = ResourceStrings2.cl(1477234533)
         Me.SetOptionsMenuItem.Size = New System.Drawing.Size(213, 24)
         Me.SetOptionsMenuItem.Text = ResourceStrings2.cl(1477234574)
         '
-        'SetRegisterMenuItem
+        'savePlaylistMenuItem
         '
-        Me.SetRegisterMenuItem.Name = ResourceStrings2.cl(1477234580)
-        Me.SetRegisterMenuItem.Size = New System.Drawing.Size(176, 24)
-        Me.SetRegisterMenuItem.Text = ResourceStrings2.cl(1477234612)
+        Me.savePlaylistMenuItem.Name = ResourceStrings2.cl(1477234580)
+        Me.savePlaylistMenuItem.Size = New System.Drawing.Size(176, 24)
+        Me.savePlaylistMenuItem.Text = ResourceStrings2.cl(1477234612)
         '
-        'SetDonateMenuItem
+        'saveSelectedMenuItem
         '
-        Me.SetDonateMenuItem.Name = ResourceStrings2.cl(1477234628)
-        Me.SetDonateMenuItem.Size = New System.Drawing.Size(176, 24)
-        Me.SetDonateMenuItem.Text = ResourceStrings2.cl(1477234657)
+        Me.saveSelectedMenuItem.Name = ResourceStrings2.cl(1477234628)
+        Me.saveSelectedMenuItem.Size = New System.Drawing.Size(176, 24)
+        Me.saveSelectedMenuItem.Text = ResourceStrings2.cl(1477234657)
         '
         'MenuSeparatorQ
         '
@@ -2829,8 +2829,8 @@ Partial Class frmgarvirio
     Friend WithEvents SetUpdateMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SetSecondSeparator As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents SetOptionsMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents SetRegisterMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents SetDonateMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents savePlaylistMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents saveSelectedMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents MenuSeparatorQ As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents MenuItemS As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents MenuItemU As System.Windows.Forms.ToolStripMenuItem

@@ -189,10 +189,10 @@ Public Class MusicListTests
         AppSettings.SavePlaylist(name, New ArrayList)
         AppSettings.loadplaylists(name)
         Add(Path.Combine(dir, "a.wav"), Path.Combine(dir, "b.wav"))
-        F.SetRegisterMenuItem.PerformClick()
+        F.savePlaylistMenuItem.PerformClick()
         Assert.That(AppSettings.ReadListFile(file), [Is].EqualTo({dir & "\a.wav", dir & "\b.wav"}))
         SelectRows("b.wav")
-        F.SetDonateMenuItem.PerformClick()
+        F.saveSelectedMenuItem.PerformClick()
         Assert.That(AppSettings.ReadListFile(file), [Is].EqualTo({dir & "\b.wav"}))
     End Sub
 
