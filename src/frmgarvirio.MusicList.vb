@@ -387,9 +387,9 @@ Partial Public Class frmgarvirio
 
         Select Case _automenu
             Case 3
-                SetPlayMenuItem.Enabled = True
+                fullScreenMenuItem.Enabled = True
             Case Else
-                SetPlayMenuItem.Enabled = False
+                fullScreenMenuItem.Enabled = False
         End Select
 
     End Sub

@@ -97,7 +97,7 @@ Partial Public Class frmgarvirio
         End If
     End Sub
 
-    Private Sub ToggleFullScreen(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetPlayMenuItem.Click
+    Private Sub ToggleFullScreen(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles fullScreenMenuItem.Click
         Try
 
             ' Full screen is attempted only while the player is playing; any other state shows a

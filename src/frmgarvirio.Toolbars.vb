@@ -8,7 +8,7 @@ Partial Public Class frmgarvirio
     ''' Play and pause share one button. Idle, ready, scanning and stopped states start or resume
     ''' play, paused resumes, and playing pauses.
     ''' </summary>
-    Private Sub TogglePlayback(ByVal sender As System.Object, ByVal e As EventArgs) Handles ToolStripButtonSeven.Click, SetFileMenuItem.Click, PlayMediaMenuItem.Click
+    Private Sub TogglePlayback(ByVal sender As System.Object, ByVal e As EventArgs) Handles ToolStripButtonSeven.Click, playPauseMenuItem.Click, PlayMediaMenuItem.Click
         Dim objwmpcotrols As IWMPControls3 = CType(Me.AxWindowsMediaPlayer1.Ctlcontrols, IWMPControls3)
 
         Try

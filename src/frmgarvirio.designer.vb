@@ -8,7 +8,7 @@ Partial Class frmgarvirio
         Me._components = New System.ComponentModel.Container()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmgarvirio))
         Me.SetMenuBar = New System.Windows.Forms.MenuStrip()
-        Me.SetFileMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.playPauseMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.cmdmlists = New System.Windows.Forms.ToolStripComboBox()
         Me.SetViewMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.MenuItemTwelve = New System.Windows.Forms.ToolStripMenuItem()
@@ -39,7 +39,7 @@ Partial Class frmgarvirio
         Me.MenuItemL = New System.Windows.Forms.ToolStripMenuItem()
         Me.MenuItemN = New System.Windows.Forms.ToolStripMenuItem()
         Me.MenuSeparatorM = New System.Windows.Forms.ToolStripSeparator()
-        Me.SetPlayMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.fullScreenMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.MenuSeparatorO = New System.Windows.Forms.ToolStripSeparator()
         Me.MenuItemZ = New System.Windows.Forms.ToolStripMenuItem()
         Me.SeparatorThree = New System.Windows.Forms.ToolStripSeparator()
@@ -328,7 +328,7 @@ Partial Class frmgarvirio
         '
         'SetMenuBar
         '
-        Me.SetMenuBar.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SetFileMenuItem, Me.cmdmlists, Me.SetViewMenuItem, Me.MenuItemA, Me.MenuItemB, Me.SearchTextBox, Me.MenuItemE2, Me.MenuItemC, Me.MenuItemSixteen, Me.MenuItemTen, Me.MenuItemJ, Me.MenuItemTwentyOne, Me.MenuItemOne})
+        Me.SetMenuBar.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.playPauseMenuItem, Me.cmdmlists, Me.SetViewMenuItem, Me.MenuItemA, Me.MenuItemB, Me.SearchTextBox, Me.MenuItemE2, Me.MenuItemC, Me.MenuItemSixteen, Me.MenuItemTen, Me.MenuItemJ, Me.MenuItemTwentyOne, Me.MenuItemOne})
         Me.SetMenuBar.Location = New System.Drawing.Point(0, 0)
         Me.SetMenuBar.Name = "MenuStrip1"
         Me.SetMenuBar.Padding = New System.Windows.Forms.Padding(5, 2, 0, 2)
@@ -336,12 +336,12 @@ Partial Class frmgarvirio
         Me.SetMenuBar.TabIndex = 0
         Me.SetMenuBar.Text = "MenuStrip1"
         '
-        'SetFileMenuItem
+        'playPauseMenuItem
         '
-        Me.SetFileMenuItem.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.SetFileMenuItem.Name = "ToolStripPlayStop"
-        Me.SetFileMenuItem.Size = New System.Drawing.Size(12, 28)
-        Me.SetFileMenuItem.Text = "Play/Stop"
+        Me.playPauseMenuItem.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.playPauseMenuItem.Name = "ToolStripPlayStop"
+        Me.playPauseMenuItem.Size = New System.Drawing.Size(12, 28)
+        Me.playPauseMenuItem.Text = "Play/Stop"
         '
         'cmdmlists
         '
@@ -455,7 +455,7 @@ Partial Class frmgarvirio
         '
         'mnumediaplayer
         '
-        Me.mnumediaplayer.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.PlayMediaMenuItem, Me.SetHelpMenuItem, Me.MediaMenuSeparator, Me.MenuItemD, Me.MenuItemT, Me.MenuItemV, Me.MenuItemL, Me.MenuItemN, Me.MenuSeparatorM, Me.SetPlayMenuItem, Me.MenuSeparatorO, Me.MenuItemZ, Me.SeparatorThree, Me.MenuItemFourteen})
+        Me.mnumediaplayer.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.PlayMediaMenuItem, Me.SetHelpMenuItem, Me.MediaMenuSeparator, Me.MenuItemD, Me.MenuItemT, Me.MenuItemV, Me.MenuItemL, Me.MenuItemN, Me.MenuSeparatorM, Me.fullScreenMenuItem, Me.MenuSeparatorO, Me.MenuItemZ, Me.SeparatorThree, Me.MenuItemFourteen})
         Me.mnumediaplayer.Name = "Strip_media_player"
         Me.mnumediaplayer.Size = New System.Drawing.Size(205, 268)
         '
@@ -542,11 +542,11 @@ Partial Class frmgarvirio
         Me.MenuSeparatorM.Name = ResourceStrings2.cl(1477237438)
         Me.MenuSeparatorM.Size = New System.Drawing.Size(201, 6)
         '
-        'SetPlayMenuItem
+        'fullScreenMenuItem
         '
-        Me.SetPlayMenuItem.Name = ResourceStrings2.cl(1477237440)
-        Me.SetPlayMenuItem.Size = New System.Drawing.Size(204, 24)
-        Me.SetPlayMenuItem.Text = ResourceStrings2.cl(1477237476)
+        Me.fullScreenMenuItem.Name = ResourceStrings2.cl(1477237440)
+        Me.fullScreenMenuItem.Size = New System.Drawing.Size(204, 24)
+        Me.fullScreenMenuItem.Text = ResourceStrings2.cl(1477237476)
         '
         'MenuSeparatorO
         '
@@ -2735,7 +2735,7 @@ Partial Class frmgarvirio
     End Sub
 
     Friend WithEvents SetMenuBar As System.Windows.Forms.MenuStrip
-    Friend WithEvents SetFileMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents playPauseMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SetViewMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents MenuItemTwelve As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents MenuItemThirteen As System.Windows.Forms.ToolStripMenuItem
@@ -2763,7 +2763,7 @@ Partial Class frmgarvirio
     Friend WithEvents MenuItemL As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents MenuItemN As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents MenuSeparatorM As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents SetPlayMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents fullScreenMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents MenuSeparatorO As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents MenuItemZ As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SeparatorThree As System.Windows.Forms.ToolStripSeparator

@@ -299,7 +299,7 @@ Public Class PlayerTests
     Public Sub FullScreenMenuItemWorksWhilePlaying()
         OpenTwo(True)
         MouseDown(2)
-        M.SetPlayMenuItem.PerformClick()
+        M.fullScreenMenuItem.PerformClick()
         Assert.AreEqual({True, ResourceStrings2.Data(1477239420), False}, {P.fullScreen, P.uiMode, P.enableContextMenu})
         P.fullScreen = False : P.enableContextMenu = True : P.uiMode = "full"
     End Sub
@@ -309,7 +309,7 @@ Public Class PlayerTests
     Public Sub FullScreenWhenNotPlayingShowsMessage()
         OpenTwo(False)
         dialogs = 1
-        GetType(frmgarvirio).GetMethod("ToggleFullScreen", Hidden).Invoke(M, New Object() {M.SetPlayMenuItem, EventArgs.Empty})
+        GetType(frmgarvirio).GetMethod("ToggleFullScreen", Hidden).Invoke(M, New Object() {M.fullScreenMenuItem, EventArgs.Empty})
         Assert.IsFalse(Harness.Shown.Last.StartsWith(ResourceStrings2.Data(1477239486)), "the message, not the error box")
         Assert.IsFalse(P.fullScreen)
     End Sub
@@ -333,7 +333,7 @@ Public Class PlayerTests
         P.RaiseOnClickEvent(P, New _WMPOCXEvents_ClickEvent(1, 0, 5, 5))
         Assert.IsFalse(M.mnumediaplayer.Visible)
         MouseDown(2)
-        Assert.AreEqual({True, enabled}, {M.mnumediaplayer.Visible, M.SetPlayMenuItem.Enabled})
+        Assert.AreEqual({True, enabled}, {M.mnumediaplayer.Visible, M.fullScreenMenuItem.Enabled})
     End Sub
 
     <Test>
