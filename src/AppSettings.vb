@@ -665,7 +665,7 @@ Public Module AppSettings
         For Each entry As String In browsedata(key)
             total += CLng(Split(entry, ResourceStrings2.cl(1477240129))(0))
         Next
-        frmgarvirio.ToolStripLabelC.Text = formatdiskspace(total)(0)
+        frmgarvirio.fileSizesLabel.Text = formatdiskspace(total)(0)
     End Sub
     Public Sub ShowSampleTable(ByVal key As String, ByVal entries As Object)
         pubBrowseData(key, entries)

@@ -12,7 +12,7 @@ Partial Public Class frmgarvirio
     ''' The same rules as in refreshscreen apply: "Empty" means no disc, and an empty volume
     ''' text makes Remove throw.
     ''' </summary>
-    Private Sub OnPathSegmentEightSelected(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripLabelD.Click
+    Private Sub OnPathSegmentEightSelected(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles burnDriveLabel.Click
         Dim arrlistnames As New ArrayList
         If burnCdComboBox.Text.Contains("Empty") <> True Then
             arrlistnames = getriparrayforcurrentcd(8, burnCdComboBox.Text.TrimEnd("\"c))

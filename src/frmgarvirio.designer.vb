@@ -209,14 +209,14 @@ Partial Class frmgarvirio
         Me.StatusTextLabel = New System.Windows.Forms.Label()
         Me.LabelJ = New System.Windows.Forms.Label()
         Me.CdToolStrip = New System.Windows.Forms.ToolStrip()
-        Me.ToolStripLabelD = New System.Windows.Forms.ToolStripLabel()
+        Me.burnDriveLabel = New System.Windows.Forms.ToolStripLabel()
         Me.burnCdComboBox = New System.Windows.Forms.ToolStripComboBox()
         Me.ToolStripButtonTwentyFive = New System.Windows.Forms.ToolStripButton()
         Me.ToolStripButtonTwentyThree = New System.Windows.Forms.ToolStripButton()
         Me.selectAllBurnFilesButton = New System.Windows.Forms.ToolStripButton()
         Me.ToolStripButtonTwentyFour = New System.Windows.Forms.ToolStripButton()
         Me.clearFileListButton = New System.Windows.Forms.ToolStripButton()
-        Me.ToolStripLabelC = New System.Windows.Forms.ToolStripLabel()
+        Me.fileSizesLabel = New System.Windows.Forms.ToolStripLabel()
         Me.checkFileSizeButton = New System.Windows.Forms.ToolStripButton()
         Me.EjectButton = New System.Windows.Forms.ToolStripButton()
         Me.FirstSeparator = New System.Windows.Forms.ToolStripSeparator()
@@ -2033,7 +2033,7 @@ Partial Class frmgarvirio
         '
         'CdToolStrip
         '
-        Me.CdToolStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripLabelD, Me.burnCdComboBox, Me.ToolStripButtonTwentyFive, Me.ToolStripButtonTwentyThree, Me.selectAllBurnFilesButton, Me.ToolStripButtonTwentyFour, Me.clearFileListButton, Me.ToolStripLabelC, Me.checkFileSizeButton, Me.EjectButton, Me.FirstSeparator, Me.burnSelectedButton, Me.ThirdSeparator, Me.FourthSeparator, Me.FifthSeparator, Me.SixthSeparator, Me.SeekForwardButton, Me.StatusToolStripLabel, Me.AboutButton})
+        Me.CdToolStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.burnDriveLabel, Me.burnCdComboBox, Me.ToolStripButtonTwentyFive, Me.ToolStripButtonTwentyThree, Me.selectAllBurnFilesButton, Me.ToolStripButtonTwentyFour, Me.clearFileListButton, Me.fileSizesLabel, Me.checkFileSizeButton, Me.EjectButton, Me.FirstSeparator, Me.burnSelectedButton, Me.ThirdSeparator, Me.FourthSeparator, Me.FifthSeparator, Me.SixthSeparator, Me.SeekForwardButton, Me.StatusToolStripLabel, Me.AboutButton})
         Me.CdToolStrip.LayoutStyle = System.Windows.Forms.ToolStripLayoutStyle.HorizontalStackWithOverflow
         Me.CdToolStrip.Location = New System.Drawing.Point(3, 2)
         Me.CdToolStrip.Name = ResourceStrings2.cl(1477246808)
@@ -2041,11 +2041,11 @@ Partial Class frmgarvirio
         Me.CdToolStrip.TabIndex = 40
         Me.CdToolStrip.Text = ResourceStrings2.cl(1477235742)
         '
-        'ToolStripLabelD
+        'burnDriveLabel
         '
-        Me.ToolStripLabelD.Name = ResourceStrings2.cl(1477246820)
-        Me.ToolStripLabelD.Size = New System.Drawing.Size(95, 25)
-        Me.ToolStripLabelD.Text = ResourceStrings2.cl(1477246835)
+        Me.burnDriveLabel.Name = ResourceStrings2.cl(1477246820)
+        Me.burnDriveLabel.Size = New System.Drawing.Size(95, 25)
+        Me.burnDriveLabel.Text = ResourceStrings2.cl(1477246835)
         '
         'burnCdComboBox
         '
@@ -2100,11 +2100,11 @@ Partial Class frmgarvirio
         Me.clearFileListButton.Text = ResourceStrings2.cl(1477233126)
         Me.clearFileListButton.ToolTipText = ResourceStrings2.cl(1477245310)
         '
-        'ToolStripLabelC
+        'fileSizesLabel
         '
-        Me.ToolStripLabelC.Name = ResourceStrings2.cl(1477245339)
-        Me.ToolStripLabelC.Size = New System.Drawing.Size(118, 25)
-        Me.ToolStripLabelC.Text = ResourceStrings2.cl(1477245349)
+        Me.fileSizesLabel.Name = ResourceStrings2.cl(1477245339)
+        Me.fileSizesLabel.Size = New System.Drawing.Size(118, 25)
+        Me.fileSizesLabel.Text = ResourceStrings2.cl(1477245349)
         '
         'checkFileSizeButton
         '
@@ -2911,11 +2911,9 @@ Partial Class frmgarvirio
     Friend WithEvents StatusTextLabel As System.Windows.Forms.Label
     Friend WithEvents LabelJ As System.Windows.Forms.Label
     Friend WithEvents CdToolStrip As System.Windows.Forms.ToolStrip
-    Friend WithEvents ToolStripLabelD As System.Windows.Forms.ToolStripLabel
     Friend WithEvents ToolStripButtonTwentyFive As System.Windows.Forms.ToolStripButton
     Friend WithEvents ToolStripButtonTwentyThree As System.Windows.Forms.ToolStripButton
     Friend WithEvents ToolStripButtonTwentyFour As System.Windows.Forms.ToolStripButton
-    Friend WithEvents ToolStripLabelC As System.Windows.Forms.ToolStripLabel
     Friend WithEvents EjectButton As System.Windows.Forms.ToolStripButton
     Friend WithEvents FirstSeparator As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents ThirdSeparator As System.Windows.Forms.ToolStripSeparator

@@ -132,20 +132,20 @@ Public Class BurnTests
         Assert.That(M.FileList.Items.Count, [Is].EqualTo(3))
         M.selectAllBurnFilesButton.PerformClick()
         Assert.That(M.FileList.CheckedItems.Count, [Is].EqualTo(3))
-        Assert.That(M.ToolStripLabelC.Text, [Is].EqualTo("5.95 KB"))
+        Assert.That(M.fileSizesLabel.Text, [Is].EqualTo("5.95 KB"))
         For Each row As ListViewItem In M.FileList.Items
             row.Checked = False
         Next
         Assert.That(AppSettings.pubBrowseData(AppSettings.strtotalburnfiles).Count, [Is].EqualTo(0))
-        Assert.That(M.ToolStripLabelC.Text, [Is].EqualTo("0 bytes"))
+        Assert.That(M.fileSizesLabel.Text, [Is].EqualTo("0 bytes"))
         M.selectAllBurnFilesButton.PerformClick()
         M.FileList.FindItemWithText("a.wav").Selected = True
         M.ToolStripButtonTwentyFour.PerformClick()
         Assert.That(Names(M.FileList), [Is].EqualTo({"b.wav", "notes.txt"}))
-        Assert.That(M.ToolStripLabelC.Text, [Is].EqualTo("3.95 KB"))
+        Assert.That(M.fileSizesLabel.Text, [Is].EqualTo("3.95 KB"))
         M.clearFileListButton.PerformClick()
         Assert.That(M.FileList.Items.Count, [Is].EqualTo(0))
-        Assert.That(M.ToolStripLabelC.Text, [Is].EqualTo("0 bytes"))
+        Assert.That(M.fileSizesLabel.Text, [Is].EqualTo("0 bytes"))
     End Sub
 
     <Test>

@@ -268,7 +268,7 @@ Public Class RipTests
             M.burnCdComboBox.Text = String.Empty
             Raise(M.burnCdComboBox, "OnDropDown", EventArgs.Empty)
             Raise(M.burnCdComboBox, "OnDropDownClosed", EventArgs.Empty)
-            M.ToolStripLabelD.PerformClick()
+            M.burnDriveLabel.PerformClick()
             Assert.That(Harness.Shown.Count, [Is].EqualTo(shown))
         Finally
             M.burnCdComboBox.SelectedIndex = 0
