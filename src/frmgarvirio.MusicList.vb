@@ -107,7 +107,7 @@ Partial Public Class frmgarvirio
         End Try
     End Sub
 
-    Private Sub SavePlaylist(ByVal sender As Object, ByVal e As System.EventArgs) Handles SetRegisterMenuItem.Click, RecentMenuItem.Click
+    Private Sub SavePlaylist(ByVal sender As Object, ByVal e As System.EventArgs) Handles savePlaylistMenuItem.Click, RecentMenuItem.Click
         Dim _files As New ArrayList
         Dim _lvi As ListViewItem
         Dim _tempstring As String = String.Empty
@@ -125,7 +125,7 @@ Partial Public Class frmgarvirio
         End Try
     End Sub
 
-    Private Sub SaveSelectedItems(ByVal sender As Object, ByVal e As System.EventArgs) Handles SetDonateMenuItem.Click
+    Private Sub SaveSelectedItems(ByVal sender As Object, ByVal e As System.EventArgs) Handles saveSelectedMenuItem.Click
         Dim _list As Integer
         Dim _songname As String = String.Empty
         Dim _songpath As String = String.Empty
@@ -387,9 +387,9 @@ Partial Public Class frmgarvirio
 
         Select Case _automenu
             Case 3
-                SetPlayMenuItem.Enabled = True
+                fullScreenMenuItem.Enabled = True
             Case Else
-                SetPlayMenuItem.Enabled = False
+                fullScreenMenuItem.Enabled = False
         End Select
 
     End Sub
@@ -428,7 +428,7 @@ Partial Public Class frmgarvirio
                     Case 1
                         ' Balance is the spinner value times 10, e.g. 5 gives 50 and -3 gives -30.
                         ' CInt rounds a fractional spinner value before scaling.
-                        .settings.balance = CInt(VolumeUpDown.Value) * 10
+                        .settings.balance = CInt(balanceUpDown.Value) * 10
                     Case 2
                     Case 3
 
@@ -465,7 +465,7 @@ Partial Public Class frmgarvirio
     End Function
 
 
-    Private Sub ClearPlaylist(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VolumeDownButton.Click, MenuItemTwentyFour.Click
+    Private Sub ClearPlaylist(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles clearMusicListButton.Click, MenuItemTwentyFour.Click
         Dim _selection As Integer = 0
         Try
             If SetMusicList.Items.Count > 0 Then

@@ -8,7 +8,7 @@ Partial Public Class frmgarvirio
     ''' Play and pause share one button. Idle, ready, scanning and stopped states start or resume
     ''' play, paused resumes, and playing pauses.
     ''' </summary>
-    Private Sub TogglePlayback(ByVal sender As System.Object, ByVal e As EventArgs) Handles ToolStripButtonSeven.Click, SetFileMenuItem.Click, PlayMediaMenuItem.Click
+    Private Sub TogglePlayback(ByVal sender As System.Object, ByVal e As EventArgs) Handles ToolStripButtonSeven.Click, playPauseMenuItem.Click, PlayMediaMenuItem.Click
         Dim objwmpcotrols As IWMPControls3 = CType(Me.AxWindowsMediaPlayer1.Ctlcontrols, IWMPControls3)
 
         Try
@@ -355,7 +355,7 @@ Partial Public Class frmgarvirio
     Private Sub OpenHelpLink(ByVal sender As Object, ByVal e As EventArgs) Handles MenuItemEighteen.Click
         Process.Start("https://www.studio.example/")
     End Sub
-    Private Sub CheckAllItems(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenFileButton.Click
+    Private Sub CheckAllItems(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles selectAllBurnFilesButton.Click
         Try
             For i As Integer = 0 To FileList.Items.Count - 1
                 FileList.Items(i).Checked = True
@@ -379,7 +379,7 @@ Partial Public Class frmgarvirio
             AppSettings.ErrMsg(ex.Message.ToString, "Remove")
         End Try
     End Sub
-    Private Sub ClearItems(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PauseButton.Click
+    Private Sub ClearItems(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles clearFileListButton.Click
         Try
             FileList.Items.Clear()
             FileList.Refresh()
@@ -392,15 +392,15 @@ Partial Public Class frmgarvirio
     Private Sub UpdateBurnAmount(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FileList.SelectedIndexChanged
         burnfilesamountdisplay()
     End Sub
-    Private Sub ReadDriveAuthors(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VolumeComboBox.TextChanged
+    Private Sub ReadDriveAuthors(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles burnCdComboBox.TextChanged
         Dim ayplaylistitem As New ArrayList
         Dim cdromdrivename As String = String.Empty
         Dim toatolfiles As New ArrayList
         Try
-            If Not CType(VolumeComboBox, ToolStripControlHost).Text.Contains("base") Then
+            If Not CType(burnCdComboBox, ToolStripControlHost).Text.Contains("base") Then
                 ' Box text containing "base" is skipped. Otherwise a trailing backslash is dropped
                 ' before lookup, so "E:\" becomes "E:".
-                toatolfiles = AppSettings.GetPlaylistItems(3, CType(VolumeComboBox, ToolStripControlHost).Text.TrimEnd("\"c))
+                toatolfiles = AppSettings.GetPlaylistItems(3, CType(burnCdComboBox, ToolStripControlHost).Text.TrimEnd("\"c))
             End If
         Catch ex As Exception
             AppSettings.ErrMsg(ex.Message.ToString, "Additem")
@@ -409,7 +409,7 @@ Partial Public Class frmgarvirio
     Private Sub LoadPlaylistToList(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItemTen.Click, SetHelpMenuItem.Click
         ' The trailing backslash is dropped to form the drive specifier. An empty box text finds
         ' no drive, which the Try below reports.
-        Dim objCDromObject As IWMPCdrom = AxWindowsMediaPlayer1.cdromCollection.getByDriveSpecifier(CType(PlaylistComboBox, ToolStripControlHost).Text.TrimEnd("\"c))
+        Dim objCDromObject As IWMPCdrom = AxWindowsMediaPlayer1.cdromCollection.getByDriveSpecifier(CType(cdRomComboBox, ToolStripControlHost).Text.TrimEnd("\"c))
         Dim objwmpplaylist As IWMPPlaylist = Nothing
         Dim strtackfile As String = String.Empty
         Dim toatolfiles As New ArrayList
@@ -432,8 +432,8 @@ Partial Public Class frmgarvirio
             AppSettings.ErrMsg(ex.Message.ToString, "Getfile")
         End Try
     End Sub
-    Private Sub LoadPlaylistToView(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NextButton.Click
-        Dim objCDromObject As IWMPCdrom = AxWindowsMediaPlayer1.cdromCollection.getByDriveSpecifier(CType(PlaylistComboBox, ToolStripControlHost).Text.TrimEnd("\"c))
+    Private Sub LoadPlaylistToView(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles getFilesButton.Click
+        Dim objCDromObject As IWMPCdrom = AxWindowsMediaPlayer1.cdromCollection.getByDriveSpecifier(CType(cdRomComboBox, ToolStripControlHost).Text.TrimEnd("\"c))
         Dim objwmpplaylist As IWMPPlaylist = Nothing
         Dim strtackfile As String = String.Empty
         Dim toatolfiles As New ArrayList
@@ -459,13 +459,13 @@ Partial Public Class frmgarvirio
             AppSettings.ErrMsg(ex.Message.ToString, "Gettiems")
         End Try
     End Sub
-    Private Sub CheckAllEntries(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PreviousButton.Click
+    Private Sub CheckAllEntries(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles selectAllFilesButton.Click
         Dim litems As New ListViewItem
         For Each litems In Me.TrackList.Items
             litems.Checked = True
         Next
     End Sub
-    Private Sub UncheckAllEntries(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RepeatButton.Click
+    Private Sub UncheckAllEntries(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles clearAllSelectedButton.Click
         Dim litems As New ListViewItem
         For Each litems In Me.TrackList.Items
             If litems.Checked Then
@@ -473,18 +473,18 @@ Partial Public Class frmgarvirio
             End If
         Next
     End Sub
-    Private Sub ClearTrackList(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ShuffleButton.Click
+    Private Sub ClearTrackList(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles clearListFilesButton.Click
         Me.TrackList.Items.Clear()
     End Sub
     Private Sub StartRipClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonFour.Click
         Me.StartCdRip(CStr(0))
     End Sub
-    Private Sub ConfirmStopRip(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VolumeUpButton.Click, StopCommandButton.Click
+    Private Sub ConfirmStopRip(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles stopRippingButton.Click, StopCommandButton.Click
         Dim controls As IWMPControls = Me.AxWindowsMediaPlayer1.Ctlcontrols
         Dim objwampcontrols As IWMPControls3 = CType(controls, IWMPControls3)
         ' Looks up the drive outside the Try, using the same backslash trim as the playlist
         ' loaders.
-        Dim objCDromObject As IWMPCdrom = AxWindowsMediaPlayer1.cdromCollection.getByDriveSpecifier(CType(PlaylistComboBox, ToolStripControlHost).Text.TrimEnd("\"c))
+        Dim objCDromObject As IWMPCdrom = AxWindowsMediaPlayer1.cdromCollection.getByDriveSpecifier(CType(cdRomComboBox, ToolStripControlHost).Text.TrimEnd("\"c))
         Dim answer As Integer
         Dim objWMPRip As IWMPCdromRip = CType(objCDromObject, WMPLib.IWMPCdromRip)
         Try
@@ -512,10 +512,10 @@ Partial Public Class frmgarvirio
         Me.SetListContextMenu.Show(Me.SetListContextMenu, Me.SetListContextMenu.Location.X, Me.SetListContextMenu.Location.Y)
         Me.SetListContextMenu.BringToFront()
     End Sub
-    Private Sub ReadDriveAlbums(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VolumeComboBox.DropDown
+    Private Sub ReadDriveAlbums(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles burnCdComboBox.DropDown
         Dim ayplaylistitem As New ArrayList
-        If Not CType(VolumeComboBox, ToolStripControlHost).Text.Contains("base") Then
-            ayplaylistitem = AppSettings.GetPlaylistItems(4, CType(VolumeComboBox, ToolStripControlHost).Text.TrimEnd("\"c))
+        If Not CType(burnCdComboBox, ToolStripControlHost).Text.Contains("base") Then
+            ayplaylistitem = AppSettings.GetPlaylistItems(4, CType(burnCdComboBox, ToolStripControlHost).Text.TrimEnd("\"c))
         End If
     End Sub
 End Class

@@ -8,7 +8,7 @@ Partial Class frmgarvirio
         Me._components = New System.ComponentModel.Container()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmgarvirio))
         Me.SetMenuBar = New System.Windows.Forms.MenuStrip()
-        Me.SetFileMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.playPauseMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.cmdmlists = New System.Windows.Forms.ToolStripComboBox()
         Me.SetViewMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.MenuItemTwelve = New System.Windows.Forms.ToolStripMenuItem()
@@ -39,7 +39,7 @@ Partial Class frmgarvirio
         Me.MenuItemL = New System.Windows.Forms.ToolStripMenuItem()
         Me.MenuItemN = New System.Windows.Forms.ToolStripMenuItem()
         Me.MenuSeparatorM = New System.Windows.Forms.ToolStripSeparator()
-        Me.SetPlayMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.fullScreenMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.MenuSeparatorO = New System.Windows.Forms.ToolStripSeparator()
         Me.MenuItemZ = New System.Windows.Forms.ToolStripMenuItem()
         Me.SeparatorThree = New System.Windows.Forms.ToolStripSeparator()
@@ -73,7 +73,7 @@ Partial Class frmgarvirio
         Me.ToolStripButtonNineteen = New System.Windows.Forms.ToolStripButton()
         Me.ToolStripButtonTwenty = New System.Windows.Forms.ToolStripButton()
         Me.ToolStripButtonTwentyOne = New System.Windows.Forms.ToolStripButton()
-        Me.VolumeDownButton = New System.Windows.Forms.ToolStripButton()
+        Me.clearMusicListButton = New System.Windows.Forms.ToolStripButton()
         Me.ToolStripButtonTwentyTwo = New System.Windows.Forms.ToolStripButton()
         Me.SetNetworkTree = New System.Windows.Forms.TreeView()
         Me.TrackContextMenu = New System.Windows.Forms.ContextMenuStrip(Me._components)
@@ -110,8 +110,8 @@ Partial Class frmgarvirio
         Me.SetUpdateMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.SetSecondSeparator = New System.Windows.Forms.ToolStripSeparator()
         Me.SetOptionsMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.SetRegisterMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.SetDonateMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.savePlaylistMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.saveSelectedMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.MenuSeparatorQ = New System.Windows.Forms.ToolStripSeparator()
         Me.MenuItemS = New System.Windows.Forms.ToolStripMenuItem()
         Me.MenuItemU = New System.Windows.Forms.ToolStripMenuItem()
@@ -135,7 +135,7 @@ Partial Class frmgarvirio
         Me.ProgressBarSecondary = New System.Windows.Forms.ToolStripProgressBar()
         Me.ToolStripLabelSecondary = New System.Windows.Forms.ToolStripLabel()
         Me.SetStatusLabel = New System.Windows.Forms.Label()
-        Me.VolumeUpDown = New System.Windows.Forms.NumericUpDown()
+        Me.balanceUpDown = New System.Windows.Forms.NumericUpDown()
         Me.SetTitleLabel = New System.Windows.Forms.Label()
         Me.LabelN = New System.Windows.Forms.Label()
         Me.StatusLabel = New System.Windows.Forms.Label()
@@ -143,15 +143,15 @@ Partial Class frmgarvirio
         Me.SetFirstTabPage = New System.Windows.Forms.TabPage()
         Me.TabPageHf = New System.Windows.Forms.TabPage()
         Me.MainToolStrip = New System.Windows.Forms.ToolStrip()
-        Me.PositionLabel = New System.Windows.Forms.ToolStripLabel()
-        Me.PlaylistComboBox = New System.Windows.Forms.ToolStripComboBox()
-        Me.NextButton = New System.Windows.Forms.ToolStripButton()
-        Me.PreviousButton = New System.Windows.Forms.ToolStripButton()
-        Me.RepeatButton = New System.Windows.Forms.ToolStripButton()
-        Me.ShuffleButton = New System.Windows.Forms.ToolStripButton()
-        Me.MuteButton = New System.Windows.Forms.ToolStripButton()
+        Me.driveLabel = New System.Windows.Forms.ToolStripLabel()
+        Me.cdRomComboBox = New System.Windows.Forms.ToolStripComboBox()
+        Me.getFilesButton = New System.Windows.Forms.ToolStripButton()
+        Me.selectAllFilesButton = New System.Windows.Forms.ToolStripButton()
+        Me.clearAllSelectedButton = New System.Windows.Forms.ToolStripButton()
+        Me.clearListFilesButton = New System.Windows.Forms.ToolStripButton()
+        Me.ripFilesButton = New System.Windows.Forms.ToolStripButton()
         Me.SecondSeparator = New System.Windows.Forms.ToolStripSeparator()
-        Me.VolumeUpButton = New System.Windows.Forms.ToolStripButton()
+        Me.stopRippingButton = New System.Windows.Forms.ToolStripButton()
         Me.TitleLabel = New System.Windows.Forms.ToolStripLabel()
         Me.LabelB = New System.Windows.Forms.Label()
         Me.LabelA = New System.Windows.Forms.Label()
@@ -181,7 +181,7 @@ Partial Class frmgarvirio
         Me.LabelM = New System.Windows.Forms.Label()
         Me.StatusLabelHn = New System.Windows.Forms.Label()
         Me.SeekBar = New System.Windows.Forms.ProgressBar()
-        Me.PlayButton = New System.Windows.Forms.Button()
+        Me.selectFolderButton = New System.Windows.Forms.Button()
         Me.PathTextBox = New System.Windows.Forms.TextBox()
         Me.StatusLabelHi = New System.Windows.Forms.Label()
         Me.TrackList = New System.Windows.Forms.ListView()
@@ -209,18 +209,18 @@ Partial Class frmgarvirio
         Me.StatusTextLabel = New System.Windows.Forms.Label()
         Me.LabelJ = New System.Windows.Forms.Label()
         Me.CdToolStrip = New System.Windows.Forms.ToolStrip()
-        Me.ToolStripLabelD = New System.Windows.Forms.ToolStripLabel()
-        Me.VolumeComboBox = New System.Windows.Forms.ToolStripComboBox()
+        Me.burnDriveLabel = New System.Windows.Forms.ToolStripLabel()
+        Me.burnCdComboBox = New System.Windows.Forms.ToolStripComboBox()
         Me.ToolStripButtonTwentyFive = New System.Windows.Forms.ToolStripButton()
         Me.ToolStripButtonTwentyThree = New System.Windows.Forms.ToolStripButton()
-        Me.OpenFileButton = New System.Windows.Forms.ToolStripButton()
+        Me.selectAllBurnFilesButton = New System.Windows.Forms.ToolStripButton()
         Me.ToolStripButtonTwentyFour = New System.Windows.Forms.ToolStripButton()
-        Me.PauseButton = New System.Windows.Forms.ToolStripButton()
-        Me.ToolStripLabelC = New System.Windows.Forms.ToolStripLabel()
-        Me.StopButton = New System.Windows.Forms.ToolStripButton()
+        Me.clearFileListButton = New System.Windows.Forms.ToolStripButton()
+        Me.fileSizesLabel = New System.Windows.Forms.ToolStripLabel()
+        Me.checkFileSizeButton = New System.Windows.Forms.ToolStripButton()
         Me.EjectButton = New System.Windows.Forms.ToolStripButton()
         Me.FirstSeparator = New System.Windows.Forms.ToolStripSeparator()
-        Me.FullscreenButton = New System.Windows.Forms.ToolStripButton()
+        Me.burnSelectedButton = New System.Windows.Forms.ToolStripButton()
         Me.ThirdSeparator = New System.Windows.Forms.ToolStripSeparator()
         Me.FourthSeparator = New System.Windows.Forms.ToolStripSeparator()
         Me.FifthSeparator = New System.Windows.Forms.ToolStripSeparator()
@@ -305,7 +305,7 @@ Partial Class frmgarvirio
         Me.SetListContextMenu.SuspendLayout()
         Me.MainPanel.SuspendLayout()
         Me.ToolStripSecondary.SuspendLayout()
-        CType(Me.VolumeUpDown, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.balanceUpDown, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SetMainTabs.SuspendLayout()
         Me.SetFirstTabPage.SuspendLayout()
         Me.TabPageHf.SuspendLayout()
@@ -328,7 +328,7 @@ Partial Class frmgarvirio
         '
         'SetMenuBar
         '
-        Me.SetMenuBar.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SetFileMenuItem, Me.cmdmlists, Me.SetViewMenuItem, Me.MenuItemA, Me.MenuItemB, Me.SearchTextBox, Me.MenuItemE2, Me.MenuItemC, Me.MenuItemSixteen, Me.MenuItemTen, Me.MenuItemJ, Me.MenuItemTwentyOne, Me.MenuItemOne})
+        Me.SetMenuBar.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.playPauseMenuItem, Me.cmdmlists, Me.SetViewMenuItem, Me.MenuItemA, Me.MenuItemB, Me.SearchTextBox, Me.MenuItemE2, Me.MenuItemC, Me.MenuItemSixteen, Me.MenuItemTen, Me.MenuItemJ, Me.MenuItemTwentyOne, Me.MenuItemOne})
         Me.SetMenuBar.Location = New System.Drawing.Point(0, 0)
         Me.SetMenuBar.Name = "MenuStrip1"
         Me.SetMenuBar.Padding = New System.Windows.Forms.Padding(5, 2, 0, 2)
@@ -336,12 +336,12 @@ Partial Class frmgarvirio
         Me.SetMenuBar.TabIndex = 0
         Me.SetMenuBar.Text = "MenuStrip1"
         '
-        'SetFileMenuItem
+        'playPauseMenuItem
         '
-        Me.SetFileMenuItem.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.SetFileMenuItem.Name = "ToolStripPlayStop"
-        Me.SetFileMenuItem.Size = New System.Drawing.Size(12, 28)
-        Me.SetFileMenuItem.Text = "Play/Stop"
+        Me.playPauseMenuItem.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.playPauseMenuItem.Name = "ToolStripPlayStop"
+        Me.playPauseMenuItem.Size = New System.Drawing.Size(12, 28)
+        Me.playPauseMenuItem.Text = "Play/Stop"
         '
         'cmdmlists
         '
@@ -455,7 +455,7 @@ Partial Class frmgarvirio
         '
         'mnumediaplayer
         '
-        Me.mnumediaplayer.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.PlayMediaMenuItem, Me.SetHelpMenuItem, Me.MediaMenuSeparator, Me.MenuItemD, Me.MenuItemT, Me.MenuItemV, Me.MenuItemL, Me.MenuItemN, Me.MenuSeparatorM, Me.SetPlayMenuItem, Me.MenuSeparatorO, Me.MenuItemZ, Me.SeparatorThree, Me.MenuItemFourteen})
+        Me.mnumediaplayer.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.PlayMediaMenuItem, Me.SetHelpMenuItem, Me.MediaMenuSeparator, Me.MenuItemD, Me.MenuItemT, Me.MenuItemV, Me.MenuItemL, Me.MenuItemN, Me.MenuSeparatorM, Me.fullScreenMenuItem, Me.MenuSeparatorO, Me.MenuItemZ, Me.SeparatorThree, Me.MenuItemFourteen})
         Me.mnumediaplayer.Name = "Strip_media_player"
         Me.mnumediaplayer.Size = New System.Drawing.Size(205, 268)
         '
@@ -542,11 +542,11 @@ Partial Class frmgarvirio
         Me.MenuSeparatorM.Name = ResourceStrings2.cl(1477237438)
         Me.MenuSeparatorM.Size = New System.Drawing.Size(201, 6)
         '
-        'SetPlayMenuItem
+        'fullScreenMenuItem
         '
-        Me.SetPlayMenuItem.Name = ResourceStrings2.cl(1477237440)
-        Me.SetPlayMenuItem.Size = New System.Drawing.Size(204, 24)
-        Me.SetPlayMenuItem.Text = ResourceStrings2.cl(1477237476)
+        Me.fullScreenMenuItem.Name = ResourceStrings2.cl(1477237440)
+        Me.fullScreenMenuItem.Size = New System.Drawing.Size(204, 24)
+        Me.fullScreenMenuItem.Text = ResourceStrings2.cl(1477237476)
         '
         'MenuSeparatorO
         '
@@ -651,7 +651,7 @@ Partial Class frmgarvirio
         '
         Me.ToolStripMain.ContextMenuStrip = Me.PlaylistContextMenu
         Me.ToolStripMain.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.ToolStripMain.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripButtonOne, Me.ToolStripButtonTwo, Me.ToolStripButtonThree, Me.ToolStripButtonFour, Me.ToolStripButtonFive, Me.ToolStripButtonSeventeen, Me.ToolStripButtonEighteen, Me.ToolStripButtonNineteen, Me.ToolStripButtonTwenty, Me.ToolStripButtonTwentyOne, Me.VolumeDownButton, Me.ToolStripButtonTwentyTwo})
+        Me.ToolStripMain.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripButtonOne, Me.ToolStripButtonTwo, Me.ToolStripButtonThree, Me.ToolStripButtonFour, Me.ToolStripButtonFive, Me.ToolStripButtonSeventeen, Me.ToolStripButtonEighteen, Me.ToolStripButtonNineteen, Me.ToolStripButtonTwenty, Me.ToolStripButtonTwentyOne, Me.clearMusicListButton, Me.ToolStripButtonTwentyTwo})
         Me.ToolStripMain.Location = New System.Drawing.Point(0, 0)
         Me.ToolStripMain.Name = "ToolStrip1"
         Me.ToolStripMain.Size = New System.Drawing.Size(407, 30)
@@ -818,15 +818,15 @@ Partial Class frmgarvirio
         Me.ToolStripButtonTwentyOne.Size = New System.Drawing.Size(23, 27)
         Me.ToolStripButtonTwentyOne.Text = ResourceStrings2.cl(1477234907)
         '
-        'VolumeDownButton
+        'clearMusicListButton
         '
-        Me.VolumeDownButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.VolumeDownButton.Image = CType(resources.GetObject(ResourceStrings2.cl(1477234942)), System.Drawing.Image)
-        Me.VolumeDownButton.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.VolumeDownButton.Name = ResourceStrings2.cl(1477234964)
-        Me.VolumeDownButton.Size = New System.Drawing.Size(23, 27)
-        Me.VolumeDownButton.Text = ResourceStrings2.cl(1477234996)
-        Me.VolumeDownButton.ToolTipText = ResourceStrings2.cl(1477235011)
+        Me.clearMusicListButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.clearMusicListButton.Image = CType(resources.GetObject(ResourceStrings2.cl(1477234942)), System.Drawing.Image)
+        Me.clearMusicListButton.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.clearMusicListButton.Name = ResourceStrings2.cl(1477234964)
+        Me.clearMusicListButton.Size = New System.Drawing.Size(23, 27)
+        Me.clearMusicListButton.Text = ResourceStrings2.cl(1477234996)
+        Me.clearMusicListButton.ToolTipText = ResourceStrings2.cl(1477235011)
         '
         'ToolStripButtonTwentyTwo
         '
@@ -1075,22 +1075,22 @@ Partial Class frmgarvirio
         '
         'SetOptionsMenuItem
         '
-        Me.SetOptionsMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SetRegisterMenuItem, Me.SetDonateMenuItem})
+        Me.SetOptionsMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.savePlaylistMenuItem, Me.saveSelectedMenuItem})
         Me.SetOptionsMenuItem.Name = ResourceStrings2.cl(1477234533)
         Me.SetOptionsMenuItem.Size = New System.Drawing.Size(213, 24)
         Me.SetOptionsMenuItem.Text = ResourceStrings2.cl(1477234574)
         '
-        'SetRegisterMenuItem
+        'savePlaylistMenuItem
         '
-        Me.SetRegisterMenuItem.Name = ResourceStrings2.cl(1477234580)
-        Me.SetRegisterMenuItem.Size = New System.Drawing.Size(176, 24)
-        Me.SetRegisterMenuItem.Text = ResourceStrings2.cl(1477234612)
+        Me.savePlaylistMenuItem.Name = ResourceStrings2.cl(1477234580)
+        Me.savePlaylistMenuItem.Size = New System.Drawing.Size(176, 24)
+        Me.savePlaylistMenuItem.Text = ResourceStrings2.cl(1477234612)
         '
-        'SetDonateMenuItem
+        'saveSelectedMenuItem
         '
-        Me.SetDonateMenuItem.Name = ResourceStrings2.cl(1477234628)
-        Me.SetDonateMenuItem.Size = New System.Drawing.Size(176, 24)
-        Me.SetDonateMenuItem.Text = ResourceStrings2.cl(1477234657)
+        Me.saveSelectedMenuItem.Name = ResourceStrings2.cl(1477234628)
+        Me.saveSelectedMenuItem.Size = New System.Drawing.Size(176, 24)
+        Me.saveSelectedMenuItem.Text = ResourceStrings2.cl(1477234657)
         '
         'MenuSeparatorQ
         '
@@ -1139,7 +1139,7 @@ Partial Class frmgarvirio
         Me.MainPanel.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.MainPanel.Controls.Add(Me.ToolStripSecondary)
         Me.MainPanel.Controls.Add(Me.SetStatusLabel)
-        Me.MainPanel.Controls.Add(Me.VolumeUpDown)
+        Me.MainPanel.Controls.Add(Me.balanceUpDown)
         Me.MainPanel.Controls.Add(Me.SetTitleLabel)
         Me.MainPanel.Controls.Add(Me.LabelN)
         Me.MainPanel.Controls.Add(Me.StatusLabel)
@@ -1303,17 +1303,17 @@ Partial Class frmgarvirio
         Me.SetStatusLabel.Size = New System.Drawing.Size(0, 17)
         Me.SetStatusLabel.TabIndex = 8
         '
-        'VolumeUpDown
+        'balanceUpDown
         '
-        Me.VolumeUpDown.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.VolumeUpDown.BackColor = System.Drawing.Color.White
-        Me.VolumeUpDown.Location = New System.Drawing.Point(729, 6)
-        Me.VolumeUpDown.Margin = New System.Windows.Forms.Padding(3, 2, 3, 2)
-        Me.VolumeUpDown.Maximum = New Decimal(New Integer() {10, 0, 0, 0})
-        Me.VolumeUpDown.Minimum = New Decimal(New Integer() {10, 0, 0, -2147483648})
-        Me.VolumeUpDown.Name = ResourceStrings2.cl(1477231846)
-        Me.VolumeUpDown.Size = New System.Drawing.Size(48, 22)
-        Me.VolumeUpDown.TabIndex = 22
+        Me.balanceUpDown.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.balanceUpDown.BackColor = System.Drawing.Color.White
+        Me.balanceUpDown.Location = New System.Drawing.Point(729, 6)
+        Me.balanceUpDown.Margin = New System.Windows.Forms.Padding(3, 2, 3, 2)
+        Me.balanceUpDown.Maximum = New Decimal(New Integer() {10, 0, 0, 0})
+        Me.balanceUpDown.Minimum = New Decimal(New Integer() {10, 0, 0, -2147483648})
+        Me.balanceUpDown.Name = ResourceStrings2.cl(1477231846)
+        Me.balanceUpDown.Size = New System.Drawing.Size(48, 22)
+        Me.balanceUpDown.TabIndex = 22
         '
         'SetTitleLabel
         '
@@ -1400,7 +1400,7 @@ Partial Class frmgarvirio
         Me.TabPageHf.Controls.Add(Me.LabelM)
         Me.TabPageHf.Controls.Add(Me.StatusLabelHn)
         Me.TabPageHf.Controls.Add(Me.SeekBar)
-        Me.TabPageHf.Controls.Add(Me.PlayButton)
+        Me.TabPageHf.Controls.Add(Me.selectFolderButton)
         Me.TabPageHf.Controls.Add(Me.PathTextBox)
         Me.TabPageHf.Controls.Add(Me.StatusLabelHi)
         Me.TabPageHf.Controls.Add(Me.TrackList)
@@ -1415,91 +1415,91 @@ Partial Class frmgarvirio
         'MainToolStrip
         '
         Me.MainToolStrip.BackColor = System.Drawing.SystemColors.ActiveBorder
-        Me.MainToolStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.PositionLabel, Me.PlaylistComboBox, Me.NextButton, Me.PreviousButton, Me.RepeatButton, Me.ShuffleButton, Me.MuteButton, Me.SecondSeparator, Me.VolumeUpButton, Me.TitleLabel})
+        Me.MainToolStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.driveLabel, Me.cdRomComboBox, Me.getFilesButton, Me.selectAllFilesButton, Me.clearAllSelectedButton, Me.clearListFilesButton, Me.ripFilesButton, Me.SecondSeparator, Me.stopRippingButton, Me.TitleLabel})
         Me.MainToolStrip.Location = New System.Drawing.Point(0, 0)
         Me.MainToolStrip.Name = ResourceStrings2.cl(1477232010)
         Me.MainToolStrip.Size = New System.Drawing.Size(1201, 28)
         Me.MainToolStrip.TabIndex = 44
         Me.MainToolStrip.Text = ResourceStrings2.cl(1477232021)
         '
-        'PositionLabel
+        'driveLabel
         '
-        Me.PositionLabel.Name = ResourceStrings2.cl(1477232038)
-        Me.PositionLabel.Size = New System.Drawing.Size(111, 25)
-        Me.PositionLabel.Text = ResourceStrings2.cl(1477232074)
-        Me.PositionLabel.ToolTipText = ResourceStrings2.cl(1477232082)
+        Me.driveLabel.Name = ResourceStrings2.cl(1477232038)
+        Me.driveLabel.Size = New System.Drawing.Size(111, 25)
+        Me.driveLabel.Text = ResourceStrings2.cl(1477232074)
+        Me.driveLabel.ToolTipText = ResourceStrings2.cl(1477232082)
         '
-        'PlaylistComboBox
+        'cdRomComboBox
         '
-        Me.PlaylistComboBox.Name = ResourceStrings2.cl(1477232128)
-        Me.PlaylistComboBox.Size = New System.Drawing.Size(160, 28)
+        Me.cdRomComboBox.Name = ResourceStrings2.cl(1477232128)
+        Me.cdRomComboBox.Size = New System.Drawing.Size(160, 28)
         '
-        'NextButton
+        'getFilesButton
         '
-        Me.NextButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.NextButton.Image = CType(resources.GetObject(ResourceStrings2.cl(1477232168)), System.Drawing.Image)
-        Me.NextButton.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.NextButton.Name = ResourceStrings2.cl(1477232201)
-        Me.NextButton.Size = New System.Drawing.Size(23, 25)
-        Me.NextButton.Text = ResourceStrings2.cl(1477234996)
-        Me.NextButton.ToolTipText = ResourceStrings2.cl(1477232236)
+        Me.getFilesButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.getFilesButton.Image = CType(resources.GetObject(ResourceStrings2.cl(1477232168)), System.Drawing.Image)
+        Me.getFilesButton.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.getFilesButton.Name = ResourceStrings2.cl(1477232201)
+        Me.getFilesButton.Size = New System.Drawing.Size(23, 25)
+        Me.getFilesButton.Text = ResourceStrings2.cl(1477234996)
+        Me.getFilesButton.ToolTipText = ResourceStrings2.cl(1477232236)
         '
-        'PreviousButton
+        'selectAllFilesButton
         '
-        Me.PreviousButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.PreviousButton.Image = CType(resources.GetObject(ResourceStrings2.cl(1477232240)), System.Drawing.Image)
-        Me.PreviousButton.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.PreviousButton.Name = ResourceStrings2.cl(1477232303)
-        Me.PreviousButton.Size = New System.Drawing.Size(23, 25)
-        Me.PreviousButton.Text = ResourceStrings2.cl(1477234996)
-        Me.PreviousButton.ToolTipText = ResourceStrings2.cl(1477232328)
+        Me.selectAllFilesButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.selectAllFilesButton.Image = CType(resources.GetObject(ResourceStrings2.cl(1477232240)), System.Drawing.Image)
+        Me.selectAllFilesButton.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.selectAllFilesButton.Name = ResourceStrings2.cl(1477232303)
+        Me.selectAllFilesButton.Size = New System.Drawing.Size(23, 25)
+        Me.selectAllFilesButton.Text = ResourceStrings2.cl(1477234996)
+        Me.selectAllFilesButton.ToolTipText = ResourceStrings2.cl(1477232328)
         '
-        'RepeatButton
+        'clearAllSelectedButton
         '
-        Me.RepeatButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.RepeatButton.Image = CType(resources.GetObject(ResourceStrings2.cl(1477232367)), System.Drawing.Image)
-        Me.RepeatButton.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.RepeatButton.Name = ResourceStrings2.cl(1477232384)
-        Me.RepeatButton.Size = New System.Drawing.Size(23, 25)
-        Me.RepeatButton.Text = ResourceStrings2.cl(1477234996)
-        Me.RepeatButton.ToolTipText = ResourceStrings2.cl(1477232419)
+        Me.clearAllSelectedButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.clearAllSelectedButton.Image = CType(resources.GetObject(ResourceStrings2.cl(1477232367)), System.Drawing.Image)
+        Me.clearAllSelectedButton.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.clearAllSelectedButton.Name = ResourceStrings2.cl(1477232384)
+        Me.clearAllSelectedButton.Size = New System.Drawing.Size(23, 25)
+        Me.clearAllSelectedButton.Text = ResourceStrings2.cl(1477234996)
+        Me.clearAllSelectedButton.ToolTipText = ResourceStrings2.cl(1477232419)
         '
-        'ShuffleButton
+        'clearListFilesButton
         '
-        Me.ShuffleButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.ShuffleButton.Image = CType(resources.GetObject(ResourceStrings2.cl(1477232494)), System.Drawing.Image)
-        Me.ShuffleButton.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.ShuffleButton.Name = ResourceStrings2.cl(1477232517)
-        Me.ShuffleButton.Size = New System.Drawing.Size(23, 25)
-        Me.ShuffleButton.Text = ResourceStrings2.cl(1477234996)
-        Me.ShuffleButton.ToolTipText = ResourceStrings2.cl(1477232550)
+        Me.clearListFilesButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.clearListFilesButton.Image = CType(resources.GetObject(ResourceStrings2.cl(1477232494)), System.Drawing.Image)
+        Me.clearListFilesButton.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.clearListFilesButton.Name = ResourceStrings2.cl(1477232517)
+        Me.clearListFilesButton.Size = New System.Drawing.Size(23, 25)
+        Me.clearListFilesButton.Text = ResourceStrings2.cl(1477234996)
+        Me.clearListFilesButton.ToolTipText = ResourceStrings2.cl(1477232550)
         '
-        'MuteButton
+        'ripFilesButton
         '
-        Me.MuteButton.BackColor = System.Drawing.SystemColors.Control
-        Me.MuteButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.MuteButton.Image = CType(resources.GetObject(ResourceStrings2.cl(1477232598)), System.Drawing.Image)
-        Me.MuteButton.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.MuteButton.Name = ResourceStrings2.cl(1477232631)
-        Me.MuteButton.Size = New System.Drawing.Size(23, 25)
-        Me.MuteButton.Text = ResourceStrings2.cl(1477234996)
-        Me.MuteButton.ToolTipText = ResourceStrings2.cl(1477230618)
+        Me.ripFilesButton.BackColor = System.Drawing.SystemColors.Control
+        Me.ripFilesButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.ripFilesButton.Image = CType(resources.GetObject(ResourceStrings2.cl(1477232598)), System.Drawing.Image)
+        Me.ripFilesButton.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.ripFilesButton.Name = ResourceStrings2.cl(1477232631)
+        Me.ripFilesButton.Size = New System.Drawing.Size(23, 25)
+        Me.ripFilesButton.Text = ResourceStrings2.cl(1477234996)
+        Me.ripFilesButton.ToolTipText = ResourceStrings2.cl(1477230618)
         '
         'SecondSeparator
         '
         Me.SecondSeparator.Name = ResourceStrings2.cl(1477230650)
         Me.SecondSeparator.Size = New System.Drawing.Size(6, 28)
         '
-        'VolumeUpButton
+        'stopRippingButton
         '
-        Me.VolumeUpButton.BackColor = System.Drawing.Color.Red
-        Me.VolumeUpButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.VolumeUpButton.Image = CType(resources.GetObject(ResourceStrings2.cl(1477230685)), System.Drawing.Image)
-        Me.VolumeUpButton.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.VolumeUpButton.Name = ResourceStrings2.cl(1477230713)
-        Me.VolumeUpButton.Size = New System.Drawing.Size(23, 25)
-        Me.VolumeUpButton.Text = ResourceStrings2.cl(1477234996)
-        Me.VolumeUpButton.ToolTipText = ResourceStrings2.cl(1477230751)
+        Me.stopRippingButton.BackColor = System.Drawing.Color.Red
+        Me.stopRippingButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.stopRippingButton.Image = CType(resources.GetObject(ResourceStrings2.cl(1477230685)), System.Drawing.Image)
+        Me.stopRippingButton.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.stopRippingButton.Name = ResourceStrings2.cl(1477230713)
+        Me.stopRippingButton.Size = New System.Drawing.Size(23, 25)
+        Me.stopRippingButton.Text = ResourceStrings2.cl(1477234996)
+        Me.stopRippingButton.ToolTipText = ResourceStrings2.cl(1477230751)
         '
         'TitleLabel
         '
@@ -1815,17 +1815,17 @@ Partial Class frmgarvirio
         Me.SeekBar.Style = System.Windows.Forms.ProgressBarStyle.Continuous
         Me.SeekBar.TabIndex = 10
         '
-        'PlayButton
+        'selectFolderButton
         '
-        Me.PlayButton.Enabled = False
-        Me.PlayButton.Location = New System.Drawing.Point(400, 489)
-        Me.PlayButton.Margin = New System.Windows.Forms.Padding(3, 2, 3, 2)
-        Me.PlayButton.Name = ResourceStrings2.cl(1477246159)
-        Me.PlayButton.Size = New System.Drawing.Size(27, 23)
-        Me.PlayButton.TabIndex = 8
-        Me.PlayButton.Text = ResourceStrings2.cl(1477245992)
-        Me.PlayButton.UseVisualStyleBackColor = True
-        Me.PlayButton.Visible = False
+        Me.selectFolderButton.Enabled = False
+        Me.selectFolderButton.Location = New System.Drawing.Point(400, 489)
+        Me.selectFolderButton.Margin = New System.Windows.Forms.Padding(3, 2, 3, 2)
+        Me.selectFolderButton.Name = ResourceStrings2.cl(1477246159)
+        Me.selectFolderButton.Size = New System.Drawing.Size(27, 23)
+        Me.selectFolderButton.TabIndex = 8
+        Me.selectFolderButton.Text = ResourceStrings2.cl(1477245992)
+        Me.selectFolderButton.UseVisualStyleBackColor = True
+        Me.selectFolderButton.Visible = False
         '
         'PathTextBox
         '
@@ -2033,7 +2033,7 @@ Partial Class frmgarvirio
         '
         'CdToolStrip
         '
-        Me.CdToolStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripLabelD, Me.VolumeComboBox, Me.ToolStripButtonTwentyFive, Me.ToolStripButtonTwentyThree, Me.OpenFileButton, Me.ToolStripButtonTwentyFour, Me.PauseButton, Me.ToolStripLabelC, Me.StopButton, Me.EjectButton, Me.FirstSeparator, Me.FullscreenButton, Me.ThirdSeparator, Me.FourthSeparator, Me.FifthSeparator, Me.SixthSeparator, Me.SeekForwardButton, Me.StatusToolStripLabel, Me.AboutButton})
+        Me.CdToolStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.burnDriveLabel, Me.burnCdComboBox, Me.ToolStripButtonTwentyFive, Me.ToolStripButtonTwentyThree, Me.selectAllBurnFilesButton, Me.ToolStripButtonTwentyFour, Me.clearFileListButton, Me.fileSizesLabel, Me.checkFileSizeButton, Me.EjectButton, Me.FirstSeparator, Me.burnSelectedButton, Me.ThirdSeparator, Me.FourthSeparator, Me.FifthSeparator, Me.SixthSeparator, Me.SeekForwardButton, Me.StatusToolStripLabel, Me.AboutButton})
         Me.CdToolStrip.LayoutStyle = System.Windows.Forms.ToolStripLayoutStyle.HorizontalStackWithOverflow
         Me.CdToolStrip.Location = New System.Drawing.Point(3, 2)
         Me.CdToolStrip.Name = ResourceStrings2.cl(1477246808)
@@ -2041,16 +2041,16 @@ Partial Class frmgarvirio
         Me.CdToolStrip.TabIndex = 40
         Me.CdToolStrip.Text = ResourceStrings2.cl(1477235742)
         '
-        'ToolStripLabelD
+        'burnDriveLabel
         '
-        Me.ToolStripLabelD.Name = ResourceStrings2.cl(1477246820)
-        Me.ToolStripLabelD.Size = New System.Drawing.Size(95, 25)
-        Me.ToolStripLabelD.Text = ResourceStrings2.cl(1477246835)
+        Me.burnDriveLabel.Name = ResourceStrings2.cl(1477246820)
+        Me.burnDriveLabel.Size = New System.Drawing.Size(95, 25)
+        Me.burnDriveLabel.Text = ResourceStrings2.cl(1477246835)
         '
-        'VolumeComboBox
+        'burnCdComboBox
         '
-        Me.VolumeComboBox.Name = ResourceStrings2.cl(1477246872)
-        Me.VolumeComboBox.Size = New System.Drawing.Size(121, 28)
+        Me.burnCdComboBox.Name = ResourceStrings2.cl(1477246872)
+        Me.burnCdComboBox.Size = New System.Drawing.Size(121, 28)
         '
         'ToolStripButtonTwentyFive
         '
@@ -2072,14 +2072,14 @@ Partial Class frmgarvirio
         Me.ToolStripButtonTwentyThree.Text = ResourceStrings2.cl(1477234996)
         Me.ToolStripButtonTwentyThree.ToolTipText = ResourceStrings2.cl(1477244986)
         '
-        'OpenFileButton
+        'selectAllBurnFilesButton
         '
-        Me.OpenFileButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.OpenFileButton.Image = CType(resources.GetObject(ResourceStrings2.cl(1477244995)), System.Drawing.Image)
-        Me.OpenFileButton.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.OpenFileButton.Name = ResourceStrings2.cl(1477245047)
-        Me.OpenFileButton.Size = New System.Drawing.Size(23, 25)
-        Me.OpenFileButton.Text = ResourceStrings2.cl(1477245101)
+        Me.selectAllBurnFilesButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.selectAllBurnFilesButton.Image = CType(resources.GetObject(ResourceStrings2.cl(1477244995)), System.Drawing.Image)
+        Me.selectAllBurnFilesButton.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.selectAllBurnFilesButton.Name = ResourceStrings2.cl(1477245047)
+        Me.selectAllBurnFilesButton.Size = New System.Drawing.Size(23, 25)
+        Me.selectAllBurnFilesButton.Text = ResourceStrings2.cl(1477245101)
         '
         'ToolStripButtonTwentyFour
         '
@@ -2090,31 +2090,31 @@ Partial Class frmgarvirio
         Me.ToolStripButtonTwentyFour.Size = New System.Drawing.Size(23, 25)
         Me.ToolStripButtonTwentyFour.Text = ResourceStrings2.cl(1477245198)
         '
-        'PauseButton
+        'clearFileListButton
         '
-        Me.PauseButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.PauseButton.Image = CType(resources.GetObject(ResourceStrings2.cl(1477245216)), System.Drawing.Image)
-        Me.PauseButton.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.PauseButton.Name = ResourceStrings2.cl(1477245278)
-        Me.PauseButton.Size = New System.Drawing.Size(23, 25)
-        Me.PauseButton.Text = ResourceStrings2.cl(1477233126)
-        Me.PauseButton.ToolTipText = ResourceStrings2.cl(1477245310)
+        Me.clearFileListButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.clearFileListButton.Image = CType(resources.GetObject(ResourceStrings2.cl(1477245216)), System.Drawing.Image)
+        Me.clearFileListButton.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.clearFileListButton.Name = ResourceStrings2.cl(1477245278)
+        Me.clearFileListButton.Size = New System.Drawing.Size(23, 25)
+        Me.clearFileListButton.Text = ResourceStrings2.cl(1477233126)
+        Me.clearFileListButton.ToolTipText = ResourceStrings2.cl(1477245310)
         '
-        'ToolStripLabelC
+        'fileSizesLabel
         '
-        Me.ToolStripLabelC.Name = ResourceStrings2.cl(1477245339)
-        Me.ToolStripLabelC.Size = New System.Drawing.Size(118, 25)
-        Me.ToolStripLabelC.Text = ResourceStrings2.cl(1477245349)
+        Me.fileSizesLabel.Name = ResourceStrings2.cl(1477245339)
+        Me.fileSizesLabel.Size = New System.Drawing.Size(118, 25)
+        Me.fileSizesLabel.Text = ResourceStrings2.cl(1477245349)
         '
-        'StopButton
+        'checkFileSizeButton
         '
-        Me.StopButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.StopButton.Image = CType(resources.GetObject(ResourceStrings2.cl(1477245391)), System.Drawing.Image)
-        Me.StopButton.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.StopButton.Name = ResourceStrings2.cl(1477245419)
-        Me.StopButton.Size = New System.Drawing.Size(23, 25)
-        Me.StopButton.Text = ResourceStrings2.cl(1477233230)
-        Me.StopButton.ToolTipText = ResourceStrings2.cl(1477245449)
+        Me.checkFileSizeButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.checkFileSizeButton.Image = CType(resources.GetObject(ResourceStrings2.cl(1477245391)), System.Drawing.Image)
+        Me.checkFileSizeButton.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.checkFileSizeButton.Name = ResourceStrings2.cl(1477245419)
+        Me.checkFileSizeButton.Size = New System.Drawing.Size(23, 25)
+        Me.checkFileSizeButton.Text = ResourceStrings2.cl(1477233230)
+        Me.checkFileSizeButton.ToolTipText = ResourceStrings2.cl(1477245449)
         '
         'EjectButton
         '
@@ -2132,16 +2132,16 @@ Partial Class frmgarvirio
         Me.FirstSeparator.Name = ResourceStrings2.cl(1477245595)
         Me.FirstSeparator.Size = New System.Drawing.Size(6, 28)
         '
-        'FullscreenButton
+        'burnSelectedButton
         '
-        Me.FullscreenButton.BackColor = System.Drawing.Color.Red
-        Me.FullscreenButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.FullscreenButton.Image = CType(resources.GetObject(ResourceStrings2.cl(1477245630)), System.Drawing.Image)
-        Me.FullscreenButton.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.FullscreenButton.Name = ResourceStrings2.cl(1477245663)
-        Me.FullscreenButton.Size = New System.Drawing.Size(23, 25)
-        Me.FullscreenButton.Text = ResourceStrings2.cl(1477234996)
-        Me.FullscreenButton.ToolTipText = ResourceStrings2.cl(1477245666)
+        Me.burnSelectedButton.BackColor = System.Drawing.Color.Red
+        Me.burnSelectedButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.burnSelectedButton.Image = CType(resources.GetObject(ResourceStrings2.cl(1477245630)), System.Drawing.Image)
+        Me.burnSelectedButton.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.burnSelectedButton.Name = ResourceStrings2.cl(1477245663)
+        Me.burnSelectedButton.Size = New System.Drawing.Size(23, 25)
+        Me.burnSelectedButton.Text = ResourceStrings2.cl(1477234996)
+        Me.burnSelectedButton.ToolTipText = ResourceStrings2.cl(1477245666)
         '
         'ThirdSeparator
         '
@@ -2704,7 +2704,7 @@ Partial Class frmgarvirio
         Me.MainPanel.PerformLayout()
         Me.ToolStripSecondary.ResumeLayout(False)
         Me.ToolStripSecondary.PerformLayout()
-        CType(Me.VolumeUpDown, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.balanceUpDown, System.ComponentModel.ISupportInitialize).EndInit()
         Me.SetMainTabs.ResumeLayout(False)
         Me.SetFirstTabPage.ResumeLayout(False)
         Me.TabPageHf.ResumeLayout(False)
@@ -2735,7 +2735,7 @@ Partial Class frmgarvirio
     End Sub
 
     Friend WithEvents SetMenuBar As System.Windows.Forms.MenuStrip
-    Friend WithEvents SetFileMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents playPauseMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SetViewMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents MenuItemTwelve As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents MenuItemThirteen As System.Windows.Forms.ToolStripMenuItem
@@ -2763,7 +2763,7 @@ Partial Class frmgarvirio
     Friend WithEvents MenuItemL As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents MenuItemN As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents MenuSeparatorM As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents SetPlayMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents fullScreenMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents MenuSeparatorO As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents MenuItemZ As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SeparatorThree As System.Windows.Forms.ToolStripSeparator
@@ -2797,7 +2797,6 @@ Partial Class frmgarvirio
     Friend WithEvents ToolStripButtonNineteen As System.Windows.Forms.ToolStripButton
     Friend WithEvents ToolStripButtonTwenty As System.Windows.Forms.ToolStripButton
     Friend WithEvents ToolStripButtonTwentyOne As System.Windows.Forms.ToolStripButton
-    Friend WithEvents VolumeDownButton As System.Windows.Forms.ToolStripButton
     Friend WithEvents ToolStripButtonTwentyTwo As System.Windows.Forms.ToolStripButton
     Friend WithEvents SetNetworkTree As System.Windows.Forms.TreeView
     Friend WithEvents TrackContextMenu As System.Windows.Forms.ContextMenuStrip
@@ -2830,8 +2829,8 @@ Partial Class frmgarvirio
     Friend WithEvents SetUpdateMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SetSecondSeparator As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents SetOptionsMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents SetRegisterMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents SetDonateMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents savePlaylistMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents saveSelectedMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents MenuSeparatorQ As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents MenuItemS As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents MenuItemU As System.Windows.Forms.ToolStripMenuItem
@@ -2855,7 +2854,6 @@ Partial Class frmgarvirio
     Friend WithEvents ProgressBarSecondary As System.Windows.Forms.ToolStripProgressBar
     Friend WithEvents ToolStripLabelSecondary As System.Windows.Forms.ToolStripLabel
     Friend WithEvents SetStatusLabel As System.Windows.Forms.Label
-    Friend WithEvents VolumeUpDown As System.Windows.Forms.NumericUpDown
     Friend WithEvents SetTitleLabel As System.Windows.Forms.Label
     Friend WithEvents LabelN As System.Windows.Forms.Label
     Friend WithEvents StatusLabel As System.Windows.Forms.Label
@@ -2863,15 +2861,7 @@ Partial Class frmgarvirio
     Friend WithEvents SetFirstTabPage As System.Windows.Forms.TabPage
     Friend WithEvents TabPageHf As System.Windows.Forms.TabPage
     Friend WithEvents MainToolStrip As System.Windows.Forms.ToolStrip
-    Friend WithEvents PositionLabel As System.Windows.Forms.ToolStripLabel
-    Friend WithEvents PlaylistComboBox As System.Windows.Forms.ToolStripComboBox
-    Friend WithEvents NextButton As System.Windows.Forms.ToolStripButton
-    Friend WithEvents PreviousButton As System.Windows.Forms.ToolStripButton
-    Friend WithEvents RepeatButton As System.Windows.Forms.ToolStripButton
-    Friend WithEvents ShuffleButton As System.Windows.Forms.ToolStripButton
-    Friend WithEvents MuteButton As System.Windows.Forms.ToolStripButton
     Friend WithEvents SecondSeparator As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents VolumeUpButton As System.Windows.Forms.ToolStripButton
     Friend WithEvents TitleLabel As System.Windows.Forms.ToolStripLabel
     Friend WithEvents LabelB As System.Windows.Forms.Label
     Friend WithEvents LabelA As System.Windows.Forms.Label
@@ -2901,7 +2891,6 @@ Partial Class frmgarvirio
     Friend WithEvents LabelM As System.Windows.Forms.Label
     Friend WithEvents StatusLabelHn As System.Windows.Forms.Label
     Friend WithEvents SeekBar As System.Windows.Forms.ProgressBar
-    Friend WithEvents PlayButton As System.Windows.Forms.Button
     Friend WithEvents PathTextBox As System.Windows.Forms.TextBox
     Friend WithEvents StatusLabelHi As System.Windows.Forms.Label
     Friend WithEvents TrackList As System.Windows.Forms.ListView
@@ -2922,18 +2911,11 @@ Partial Class frmgarvirio
     Friend WithEvents StatusTextLabel As System.Windows.Forms.Label
     Friend WithEvents LabelJ As System.Windows.Forms.Label
     Friend WithEvents CdToolStrip As System.Windows.Forms.ToolStrip
-    Friend WithEvents ToolStripLabelD As System.Windows.Forms.ToolStripLabel
-    Friend WithEvents VolumeComboBox As System.Windows.Forms.ToolStripComboBox
     Friend WithEvents ToolStripButtonTwentyFive As System.Windows.Forms.ToolStripButton
     Friend WithEvents ToolStripButtonTwentyThree As System.Windows.Forms.ToolStripButton
-    Friend WithEvents OpenFileButton As System.Windows.Forms.ToolStripButton
     Friend WithEvents ToolStripButtonTwentyFour As System.Windows.Forms.ToolStripButton
-    Friend WithEvents PauseButton As System.Windows.Forms.ToolStripButton
-    Friend WithEvents ToolStripLabelC As System.Windows.Forms.ToolStripLabel
-    Friend WithEvents StopButton As System.Windows.Forms.ToolStripButton
     Friend WithEvents EjectButton As System.Windows.Forms.ToolStripButton
     Friend WithEvents FirstSeparator As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents FullscreenButton As System.Windows.Forms.ToolStripButton
     Friend WithEvents ThirdSeparator As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents FourthSeparator As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents FifthSeparator As System.Windows.Forms.ToolStripSeparator

@@ -104,10 +104,10 @@ Public Class MusicListTests
         F.MenuItemR.PerformClick()
         Assert.That(Names(), [Is].EqualTo({"a.wav"}))
         Harness.Answer(DialogResult.No)
-        F.VolumeDownButton.PerformClick()
+        F.clearMusicListButton.PerformClick()
         Assert.That(Names(), [Is].EqualTo({"a.wav"}))
         Harness.Answer(DialogResult.Yes)
-        F.VolumeDownButton.PerformClick()
+        F.clearMusicListButton.PerformClick()
         Assert.That(Names(), [Is].Empty)
     End Sub
 
@@ -167,7 +167,7 @@ Public Class MusicListTests
         CreatePlaylist(name, True)
         Assert.That(F.cmdmlists.Items.Contains(name))
         Harness.Answer(DialogResult.Yes)
-        F.VolumeDownButton.PerformClick()
+        F.clearMusicListButton.PerformClick()
         F.cmdmlists.SelectedItem = name
         Harness.Pump()
         Assert.That(Names(), [Is].EqualTo({"a.wav"}))
@@ -189,10 +189,10 @@ Public Class MusicListTests
         AppSettings.SavePlaylist(name, New ArrayList)
         AppSettings.loadplaylists(name)
         Add(Path.Combine(dir, "a.wav"), Path.Combine(dir, "b.wav"))
-        F.SetRegisterMenuItem.PerformClick()
+        F.savePlaylistMenuItem.PerformClick()
         Assert.That(AppSettings.ReadListFile(file), [Is].EqualTo({dir & "\a.wav", dir & "\b.wav"}))
         SelectRows("b.wav")
-        F.SetDonateMenuItem.PerformClick()
+        F.saveSelectedMenuItem.PerformClick()
         Assert.That(AppSettings.ReadListFile(file), [Is].EqualTo({dir & "\b.wav"}))
     End Sub
 
