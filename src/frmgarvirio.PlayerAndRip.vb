@@ -52,11 +52,11 @@ Partial Public Class frmgarvirio
         End Try
     End Sub
 
-    Private Sub ShowSettingsDialog2(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItemW.Click
+    Private Sub ShowSettingsFromTreeMenu(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItemW.Click
         frmsettings.ShowDialog()
     End Sub
 
-    Private Sub HideMainWindow(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles timermenu.Tick
+    Private Sub HideListContextMenu(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles timermenu.Tick
 
         ' Each tick hides the menu. The timer is not stopped here, so it keeps ticking until
         ' stopped elsewhere.
@@ -64,16 +64,16 @@ Partial Public Class frmgarvirio
 
     End Sub
 
-    Private Sub CheckMediaPlaybackState(ByVal sender As Object, ByVal e As System.EventArgs) Handles AxWindowsMediaPlayer1.Leave
+    Private Sub OnPlayerLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles AxWindowsMediaPlayer1.Leave
         If AppSettings.screennumber = 1 Then
 
         End If
     End Sub
 
-    Private Sub HandleIdleTick(ByVal sender As Object, ByVal e As System.EventArgs) Handles AxWindowsMediaPlayer1.Move
+    Private Sub OnPlayerMove(ByVal sender As Object, ByVal e As System.EventArgs) Handles AxWindowsMediaPlayer1.Move
     End Sub
 
-    Private Sub CheckMenuPlaybackState(ByVal sender As Object, ByVal e As System.EventArgs) Handles AxWindowsMediaPlayer1.LostFocus
+    Private Sub OnPlayerLostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles AxWindowsMediaPlayer1.LostFocus
         If AppSettings.screennumber = 1 Then
 
         End If
@@ -84,7 +84,7 @@ Partial Public Class frmgarvirio
         End If
     End Sub
 
-    Private Sub OnPlayerMouseActivity(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles SetMusicList.MouseMove
+    Private Sub OnMusicListMouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles SetMusicList.MouseMove
         If AppSettings.screennumber = 1 Then
             ' The hide timer restarts only on screen number 1.
             timermenu.Start()
@@ -265,7 +265,7 @@ Partial Public Class frmgarvirio
 
     End Sub
 
-    Private Sub HandleTabIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SelectionComboBox.SelectedIndexChanged
+    Private Sub SelectRipFormat(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SelectionComboBox.SelectedIndexChanged
 
         ' Indexes 0 to 3 choose the rip target, and any other index, including -1, does nothing.
         Select Case SelectionComboBox.SelectedIndex
@@ -294,7 +294,7 @@ Partial Public Class frmgarvirio
             AppSettings.CopyTextToClipboard(ex.Message.ToString, ResourceStrings2.Data(1477221456))
         End Try
     End Sub
-    Private Sub EnablePlaybackMode(ByVal sender As Object, ByVal e As System.EventArgs) Handles RepeatRadio.CheckedChanged
+    Private Sub EnableOverwriteDestination(ByVal sender As Object, ByVal e As System.EventArgs) Handles RepeatRadio.CheckedChanged
         ' The sender's property is read by name and converted to Boolean. Enable sets 1, while
         ' Disable and Reset both set 0.
         If CallByName(sender, ResourceStrings2.Data(1477221497), CallType.Get) Then
@@ -302,13 +302,13 @@ Partial Public Class frmgarvirio
         End If
     End Sub
 
-    Private Sub DisablePlaybackMode(ByVal sender As Object, ByVal e As System.EventArgs) Handles OptionRadioA.CheckedChanged
+    Private Sub DisableOverwriteDestination(ByVal sender As Object, ByVal e As System.EventArgs) Handles OptionRadioA.CheckedChanged
         If CallByName(sender, ResourceStrings2.Data(1477221497), CallType.Get) Then
             AppSettings.coverwritedestinationfile = 0
         End If
     End Sub
 
-    Private Sub ResetPlaybackMode(ByVal sender As Object, ByVal e As System.EventArgs) Handles OptionRadioB.CheckedChanged
+    Private Sub ResetOverwriteDestination(ByVal sender As Object, ByVal e As System.EventArgs) Handles OptionRadioB.CheckedChanged
         If CallByName(sender, ResourceStrings2.Data(1477221497), CallType.Get) Then
             AppSettings.coverwritedestinationfile = 0
         End If
