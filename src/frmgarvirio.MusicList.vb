@@ -189,9 +189,9 @@ Partial Public Class frmgarvirio
             For Each _playlists In playlists
                 SetRemoveMenuItem.DropDownItems.Add(_playlists)
 
-                ' sender.ToString in mylist_Click returns this item's text, which is the playlist
+                ' sender.ToString in LoadClickedPlaylist returns this item's text, which is the playlist
                 ' name.
-                AddHandler SetRemoveMenuItem.DropDownItems(_counter).Click, AddressOf mylist_Click
+                AddHandler SetRemoveMenuItem.DropDownItems(_counter).Click, AddressOf LoadClickedPlaylist
                 _counter += 1
             Next
         Catch ex As Exception
@@ -202,7 +202,7 @@ Partial Public Class frmgarvirio
     Private Sub OnListMenuOpening(ByVal sender As Object, ByVal e As System.EventArgs)
 
     End Sub
-    Public Sub mylist_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Public Sub LoadClickedPlaylist(ByVal sender As Object, ByVal e As System.EventArgs)
         Try
             Dim selectedlists As String = sender.ToString
             loadplaylists(selectedlists)
@@ -227,7 +227,7 @@ Partial Public Class frmgarvirio
             For Each _playlists In playlists
                 SetAboutMenuItem.DropDownItems.Add(_playlists)
 
-                AddHandler SetAboutMenuItem.DropDownItems(_counter).Click, AddressOf mylistAdd_Click
+                AddHandler SetAboutMenuItem.DropDownItems(_counter).Click, AddressOf AddSelectedToPlaylist
 
                 _counter += 1
             Next
@@ -235,7 +235,7 @@ Partial Public Class frmgarvirio
             writelog(ex.Message.ToString, "mnuadd_opening()")
         End Try
     End Sub
-    Public Sub mylistAdd_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Public Sub AddSelectedToPlaylist(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim arlist As New ArrayList
         Dim list As Integer
         Dim _songname As String = String.Empty
@@ -261,7 +261,7 @@ Partial Public Class frmgarvirio
         End Try
     End Sub
 
-    Private Sub ShowOptionsDialog(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItemU.Click, MenuItemThirteen.Click
+    Private Sub ShowInfoDialog(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItemU.Click, MenuItemThirteen.Click
         Try
             frminfo.ShowDialog()
 
@@ -293,7 +293,7 @@ Partial Public Class frmgarvirio
         End Try
     End Sub
     'this is for play next
-    Private Sub ClearSelectedItems(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripButtonTwenty.Click
+    Private Sub MoveSelectedToPlayNext(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripButtonTwenty.Click
         Dim strAudio As New ArrayList
         Dim intMusic As Integer
         Dim strMusicName As String = String.Empty
@@ -378,7 +378,7 @@ Partial Public Class frmgarvirio
     End Sub
 
 
-    Private Sub StopPlayback(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripButtonSix.Click, MenuItemZ.Click
+    Private Sub ClearPlaybackDetails(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripButtonSix.Click, MenuItemZ.Click
         cleardisplayDetails()
     End Sub
 
@@ -394,7 +394,7 @@ Partial Public Class frmgarvirio
 
     End Sub
 
-    Private Sub OnContextMenuOpening(ByVal sender As Object, ByVal e As System.EventArgs) Handles AxWindowsMediaPlayer1.Enter
+    Private Sub OnPlayerEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles AxWindowsMediaPlayer1.Enter
 
     End Sub
 

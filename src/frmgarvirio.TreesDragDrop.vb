@@ -740,7 +740,7 @@ End Sub
 
     End Sub
 
-    Private Sub ShowPlayerControls(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles SetMusicList.MouseDown
+    Private Sub ShowListMenuItems(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles SetMusicList.MouseDown
 
         SetOptionsMenuItem.Visible = True
         SetExitMenuItem.Visible = True
