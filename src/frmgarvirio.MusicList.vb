@@ -333,7 +333,7 @@ Partial Public Class frmgarvirio
                         ' again and reshows the list.
                         If gblautocancel = 1 Then timermenu.Start()
                     End If
-                Case 9
+                Case WMPLib.WMPPlayState.wmppsTransitioning
                     SetProgressTimer.Stop()
                 Case WMPLib.WMPPlayState.wmppsMediaEnded
                     SetProgressTimer.Stop()
@@ -383,10 +383,8 @@ Partial Public Class frmgarvirio
     End Sub
 
     Private Sub UpdateMenuState(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles mnumediaplayer.Opening
-        Dim _automenu As Integer = AxWindowsMediaPlayer1.playState
-
-        Select Case _automenu
-            Case 3
+        Select Case AxWindowsMediaPlayer1.playState
+            Case WMPLib.WMPPlayState.wmppsPlaying
                 SetPlayMenuItem.Enabled = True
             Case Else
                 SetPlayMenuItem.Enabled = False
@@ -471,11 +469,11 @@ Partial Public Class frmgarvirio
             If SetMusicList.Items.Count > 0 Then
                 _selection = MsgBox("Delete all playlist", MsgBoxStyle.YesNo)
                 Select Case _selection
-                    ' Only an answer of 6 falls through to clearing. Every other answer leaves the
+                    ' Only a Yes answer falls through to clearing. Every other answer leaves the
                     ' list untouched.
-                    Case 6
+                    Case MsgBoxResult.Yes
 
-                    Case 7
+                    Case MsgBoxResult.No
                         Exit Sub
                     Case Else
                         Exit Sub
@@ -585,13 +583,13 @@ Partial Public Class frmgarvirio
 
                     resultYesNo = MsgBox("Do you wish to delete " & selectedTreenode.Name & " from parent folder", MsgBoxStyle.YesNo)
                     Select Case resultYesNo
-                        Case 6
+                        Case MsgBoxResult.Yes
                             selectedTreenode.Remove()
                             SetNetworkTree.Refresh()
                             ' Saved right after Remove() so the stored tree matches what is shown.
                             savefileslists(SetNetworkTree)
 
-                        Case 7
+                        Case MsgBoxResult.No
                         Case Else
 
 
