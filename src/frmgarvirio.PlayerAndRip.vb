@@ -209,18 +209,18 @@ Partial Public Class frmgarvirio
     Private Sub UpdateRipProgress(ByVal sender As Object, ByVal e As System.EventArgs) Handles PlaybackTimer.Tick
         Dim cdrom As WMPLib.IWMPCdrom
         Dim wmpsourcemedia As WMPLib.IWMPMedia
-        Dim wmpdestplaylist As WMPLib.IWMPPlaylist
+        Dim discPlaylist As WMPLib.IWMPPlaylist
         Dim cdromrip As WMPLib.IWMPCdromRip
         Dim cdromselectedtrack As String
-        Dim wmpdragndropdata As String
+        Dim rippingTrackIndex As String
         ' This lookup sits outside the Try, so an exception from an empty or unknown drive reaches
         ' the caller instead of the clipboard handler.
         cdrom = AxWindowsMediaPlayer1.cdromCollection.getByDriveSpecifier(PlaylistComboBox.Text.Remove(PlaylistComboBox.Text.Length - 1, 1))
         cdromrip = cdrom
         wmpsourcemedia = AxWindowsMediaPlayer1.currentMedia
-        wmpdestplaylist = AxWindowsMediaPlayer1.cdromCollection.getByDriveSpecifier(PlaylistComboBox.Text.Remove(PlaylistComboBox.Text.Length - 1, 1)).Playlist
+        discPlaylist = AxWindowsMediaPlayer1.cdromCollection.getByDriveSpecifier(PlaylistComboBox.Text.Remove(PlaylistComboBox.Text.Length - 1, 1)).Playlist
         cdromselectedtrack = String.Empty
-        wmpdragndropdata = String.Empty
+        rippingTrackIndex = String.Empty
         Try
             Select Case cdromrip.ripState
                 Case WMPLib.WMPRipState.wmprsRipping
@@ -229,10 +229,10 @@ Partial Public Class frmgarvirio
                     SeekBar.Value = cdromrip.ripProgress
                     PlaylistComboBox.Enabled = False
                     MenuItemE.Text = cdromrip.ripProgress.ToString + ResourceStrings2.Data(1477239640)
-                    wmpdragndropdata = wmpdestplaylist.getItemInfo(ResourceStrings2.Data(1477239632))
-                    StatusLabelHl.Text = wmpdestplaylist.Item(wmpdragndropdata).name
-                    VolumeBar.Value = wmpdestplaylist.Item(wmpdragndropdata).getItemInfo(ResourceStrings2.Data(1477239675))
-                    LabelA.Text = wmpdestplaylist.Item(wmpdragndropdata).getItemInfo(ResourceStrings2.Data(1477239675)).ToString + ResourceStrings2.Data(1477239640)
+                    rippingTrackIndex = discPlaylist.getItemInfo(ResourceStrings2.Data(1477239632))
+                    StatusLabelHl.Text = discPlaylist.Item(rippingTrackIndex).name
+                    VolumeBar.Value = discPlaylist.Item(rippingTrackIndex).getItemInfo(ResourceStrings2.Data(1477239675))
+                    LabelA.Text = discPlaylist.Item(rippingTrackIndex).getItemInfo(ResourceStrings2.Data(1477239675)).ToString + ResourceStrings2.Data(1477239640)
                     If cdromrip.ripProgress = 100 Then
                         PlaybackTimer.Stop()
                         refreshripcontrols(True)
@@ -636,9 +636,9 @@ Partial Public Class frmgarvirio
         ' DoDragDrop does not return until the drag ends, so the lines below run only after the
         ' drop or cancel.
         Me.DoDragDrop(e.Item, DragDropEffects.Move)
-        Dim myvariabla As String
-        myvariabla = Nothing
-        myvariabla = myvariabla & CallByName(e.Item, ResourceStrings2.Data(1477241740), CallType.Get).ToString
+        Dim draggedItemValue As String
+        draggedItemValue = Nothing
+        draggedItemValue = draggedItemValue & CallByName(e.Item, ResourceStrings2.Data(1477241740), CallType.Get).ToString
     End Sub
 
     Private Sub OnTabControlSelected(ByVal sender As System.Object, ByVal e As System.Windows.Forms.TabControlEventArgs)
