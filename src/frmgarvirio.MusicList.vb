@@ -12,7 +12,7 @@ Partial Public Class frmgarvirio
     ''' carry the full path in Name; Explorer drops carry a String array of paths.
     ''' </summary>
     Private Sub HandleDragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles SetMusicList.DragDrop, AxWindowsMediaPlayer1.DragDrop
-        Dim _folderorfilename As New ArrayList
+        Dim _codecCheck As New ArrayList
 
         Dim _FolderOrFileInTree As System.Windows.Forms.TreeNode
         Dim _folderorfile As String
@@ -27,20 +27,20 @@ Partial Public Class frmgarvirio
                 If Directory.Exists(_folderorfile) Then
                     getfileslist(_folderorfile, True)
                 ElseIf File.Exists(_folderorfile) Then
-                    _folderorfilename = AllowedVideoCodecFound(_folderorfile)
+                    _codecCheck = AllowedVideoCodecFound(_folderorfile)
                     ' The first entry of the returned list is used as a flag, and only then is the
                     ' file queued.
-                    If _folderorfilename(0) Then OpensubFoldersloaded.Add(_folderorfile)
+                    If _codecCheck(0) Then OpensubFoldersloaded.Add(_folderorfile)
                 Else
-                    Dim tnsubstr As System.Windows.Forms.TreeNode
-                    For Each tnsubstr In _FolderOrFileInTree.Nodes
-                        If File.Exists(tnsubstr.Name) Then
-                            OpensubFoldersloaded.Add(tnsubstr.Name)
-                        ElseIf Directory.Exists(tnsubstr.Name) Then
-                            getfileslist(tnsubstr.Name, True)
+                    Dim childNode As System.Windows.Forms.TreeNode
+                    For Each childNode In _FolderOrFileInTree.Nodes
+                        If File.Exists(childNode.Name) Then
+                            OpensubFoldersloaded.Add(childNode.Name)
+                        ElseIf Directory.Exists(childNode.Name) Then
+                            getfileslist(childNode.Name, True)
                         End If
-                        Dim tnsubstr2 As System.Windows.Forms.TreeNode
-                        For Each tnsubstr2 In tnsubstr.Nodes
+                        Dim grandChildNode As System.Windows.Forms.TreeNode
+                        For Each grandChildNode In childNode.Nodes
                         Next
                     Next
                 End If
@@ -319,9 +319,9 @@ Partial Public Class frmgarvirio
     Private Sub OnPlayStateChanged(ByVal sender As Object, ByVal e As AxWMPLib._WMPOCXEvents_PlayStateChangeEvent) Handles AxWindowsMediaPlayer1.PlayStateChange
         ' This Select reads the control's current playState, while the title text below uses
         ' e.newState from the event.
-        Dim _memory As Integer = AxWindowsMediaPlayer1.playState
+        Dim _currentState As Integer = AxWindowsMediaPlayer1.playState
         Try
-            Select Case _memory
+            Select Case _currentState
                 Case WMPLib.WMPPlayState.wmppsStopped, WMPLib.WMPPlayState.wmppsPaused, WMPLib.WMPPlayState.wmppsPlaying, WMPLib.WMPPlayState.wmppsScanForward, WMPLib.WMPPlayState.wmppsScanReverse
                     ' Details are refreshed and the progress timer started only when there is a
                     ' current item with a source URL.
