@@ -318,7 +318,7 @@ End Sub
         Dim treeViewName As String = treeview_Control.Name
         Dim validdirectory As Boolean = False
         Dim filterdArray As New ArrayList
-        Dim errArray As New ArrayList
+        Dim titleFiles As New ArrayList
 
         Dim grandChildNodes() As TreeNode
         Dim direct As String
@@ -485,8 +485,8 @@ End Sub
                             ' The player URL is set in every case. The title list and the switch
                             ' back from the browser pane happen only when LoadPlayListbutton is 1.
                             If LoadPlayListbutton = 1 Then
-                                errArray.Add(direct)
-                                DispTitle(errArray)
+                                titleFiles.Add(direct)
+                                DispTitle(titleFiles)
 
                                 If WebBrowserPane.Visible Then
                                     WebBrowserPane.Visible = False
@@ -525,8 +525,8 @@ End Sub
         Dim directSplit() As String
         Dim direct As String = Nothing
         Dim directName As String
-        Dim lastBackSlash As Integer
-        Dim lastSubstring As String
+        Dim lastDot As Integer
+        Dim extension As String
 
 
         Try
@@ -604,15 +604,15 @@ End Sub
                                 direct = FilesName
                             End If
 
-                            lastBackSlash = directName.LastIndexOf(".")
-                            lastSubstring = directName.Substring(lastBackSlash + 1, directName.Length - (lastBackSlash + 1))
+                            lastDot = directName.LastIndexOf(".")
+                            extension = directName.Substring(lastDot + 1, directName.Length - (lastDot + 1))
 
 
-                            ' A file is added only when lastSubstring equals an entry of
+                            ' A file is added only when extension equals an entry of
                             ' extensionList and it is not listed by its key yet. Exit For keeps a
                             ' repeated entry from adding the file twice.
                             For i As Integer = 0 To extensionList.Count - 1
-                                If lastSubstring = extensionList(i) And e.Node.Nodes.Find(direct, False).Length = 0 Then
+                                If extension = extensionList(i) And e.Node.Nodes.Find(direct, False).Length = 0 Then
 
 
                                     Dim newfileNameNode As TreeNode
@@ -669,15 +669,15 @@ End Sub
 
     Private Sub ConfirmCloseWhileBusy(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
-        Dim Common As WMPLib.IWMPCdrom
+        Dim ripDrive As WMPLib.IWMPCdrom
         ' The drive is looked up by the combo text without its trailing backslash, e.g. "E:\"
         ' gives "E:". An empty text finds no drive.
-        Common = AxWindowsMediaPlayer1.cdromCollection.getByDriveSpecifier(PlaylistComboBox.Text.TrimEnd("\"c))
+        ripDrive = AxWindowsMediaPlayer1.cdromCollection.getByDriveSpecifier(PlaylistComboBox.Text.TrimEnd("\"c))
         Dim cdromB As WMPLib.IWMPCdromBurn = Nothing
         Dim cdromR As WMPLib.IWMPCdromRip
         ' The conversion to IWMPCdromRip happens at run time on the drive object returned above,
         ' and ripState is read on every close.
-        cdromR = Common
+        cdromR = ripDrive
         Dim result As Integer = 0
 
 
