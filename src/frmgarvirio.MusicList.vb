@@ -78,8 +78,8 @@ Partial Public Class frmgarvirio
         ' DoDragDrop blocks until the drop finishes, so the lines after it run only once the drag
         ' has ended.
         Me.DoDragDrop(e.Item, DragDropEffects.Move)
-        Dim _query As String = Nothing
-        _query = _query + e.Item.SubItems.ToString
+        Dim _subItemsText As String = Nothing
+        _subItemsText = _subItemsText + e.Item.SubItems.ToString
     End Sub
 
     Private Sub PlaySelected(ByVal sender As Object, ByVal e As System.EventArgs) Handles SetMusicList.DoubleClick, MenuItemTwentyFive.Click
@@ -236,7 +236,7 @@ Partial Public Class frmgarvirio
         End Try
     End Sub
     Public Sub AddSelectedToPlaylist(ByVal sender As Object, ByVal e As System.EventArgs)
-        Dim arlist As New ArrayList
+        Dim selectedFiles As New ArrayList
         Dim list As Integer
         Dim _songname As String = String.Empty
         Dim _songpath As String = String.Empty
@@ -249,12 +249,12 @@ Partial Public Class frmgarvirio
                 For list = 0 To SetMusicList.SelectedItems.Count - 1
                     _songname = SetMusicList.SelectedItems(list).Text
                     _songpath = SetMusicList.SelectedItems(list).SubItems(3).Text
-                    arlist.Add(_songpath & "\" & _songname)
+                    selectedFiles.Add(_songpath & "\" & _songname)
                 Next
             End If
 
             ' Called even when nothing is selected, in which case savelists gets an empty list.
-            savelists(_playlist, arlist)
+            savelists(_playlist, selectedFiles)
 
         Catch ex As Exception
             writelog(ex.Message.ToString, "mnuadd_done_click()")
