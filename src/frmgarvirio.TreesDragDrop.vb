@@ -331,7 +331,7 @@ End Sub
         Dim allFiles() As String
         Dim eachFilesFirst As String
         Dim eachFilesLast As String
-        Dim fullPath As String
+        Dim lastSegment As String
         Dim uriStuff As Uri = Nothing
 
         Try
@@ -429,7 +429,7 @@ End Sub
 
                             thirdBackSlash = eachFilesLast.LastIndexOf("")
 
-                            fullPath = eachFilesLast.Substring(thirdBackSlash + 1, eachFilesLast.Length - (thirdBackSlash + 1))
+                            lastSegment = eachFilesLast.Substring(thirdBackSlash + 1, eachFilesLast.Length - (thirdBackSlash + 1))
                             filterdArray = Isfiles(eachFilesLast)
                             ' In the Isfiles result, entry 0 decides whether the file is added (once:
                             ' a file already listed by its key is skipped) and entry 2 chooses image 5 or 8.
@@ -455,7 +455,7 @@ End Sub
 
                     lastBackSlash = direct.LastIndexOf("\")
 
-                    fullPath = direct.Substring(lastBackSlash + 1, direct.Length - (lastBackSlash + 1))
+                    lastSegment = direct.Substring(lastBackSlash + 1, direct.Length - (lastBackSlash + 1))
                     filterdArray = Isfiles(direct)
                     If filterdArray(0) Then
 
