@@ -12,7 +12,7 @@ Partial Public Class frmgarvirio
     ''' carry the full path in Name; Explorer drops carry a String array of paths.
     ''' </summary>
     Private Sub HandleDragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles SetMusicList.DragDrop, AxWindowsMediaPlayer1.DragDrop
-        Dim _folderorfilename As New ArrayList
+        Dim _codecCheck As New ArrayList
 
         Dim _FolderOrFileInTree As System.Windows.Forms.TreeNode
         Dim _folderorfile As String
@@ -27,20 +27,20 @@ Partial Public Class frmgarvirio
                 If Directory.Exists(_folderorfile) Then
                     getfileslist(_folderorfile, True)
                 ElseIf File.Exists(_folderorfile) Then
-                    _folderorfilename = mediafileinfo(_folderorfile)
+                    _codecCheck = mediafileinfo(_folderorfile)
                     ' The first entry of the returned list is used as a flag, and only then is the
                     ' file queued.
-                    If _folderorfilename(0) Then OpensubFoldersloaded.Add(_folderorfile)
+                    If _codecCheck(0) Then OpensubFoldersloaded.Add(_folderorfile)
                 Else
-                    Dim tnsubstr As System.Windows.Forms.TreeNode
-                    For Each tnsubstr In _FolderOrFileInTree.Nodes
-                        If File.Exists(tnsubstr.Name) Then
-                            OpensubFoldersloaded.Add(tnsubstr.Name)
-                        ElseIf Directory.Exists(tnsubstr.Name) Then
-                            getfileslist(tnsubstr.Name, True)
+                    Dim childNode As System.Windows.Forms.TreeNode
+                    For Each childNode In _FolderOrFileInTree.Nodes
+                        If File.Exists(childNode.Name) Then
+                            OpensubFoldersloaded.Add(childNode.Name)
+                        ElseIf Directory.Exists(childNode.Name) Then
+                            getfileslist(childNode.Name, True)
                         End If
-                        Dim tnsubstr2 As System.Windows.Forms.TreeNode
-                        For Each tnsubstr2 In tnsubstr.Nodes
+                        Dim grandChildNode As System.Windows.Forms.TreeNode
+                        For Each grandChildNode In childNode.Nodes
                         Next
                     Next
                 End If
@@ -78,8 +78,8 @@ Partial Public Class frmgarvirio
         ' DoDragDrop blocks until the drop finishes, so the lines after it run only once the drag
         ' has ended.
         Me.DoDragDrop(e.Item, DragDropEffects.Move)
-        Dim _query As String = Nothing
-        _query = _query + e.Item.SubItems.ToString
+        Dim _subItemsText As String = Nothing
+        _subItemsText = _subItemsText + e.Item.SubItems.ToString
     End Sub
 
     Private Sub PlaySelected(ByVal sender As Object, ByVal e As System.EventArgs) Handles SetMusicList.DoubleClick, MenuItemTwentyFive.Click
@@ -189,9 +189,9 @@ Partial Public Class frmgarvirio
             For Each _playlists In playlists
                 SetRemoveMenuItem.DropDownItems.Add(_playlists)
 
-                ' sender.ToString in mylist_Click returns this item's text, which is the playlist
+                ' sender.ToString in LoadClickedPlaylist returns this item's text, which is the playlist
                 ' name.
-                AddHandler SetRemoveMenuItem.DropDownItems(_counter).Click, AddressOf mylist_Click
+                AddHandler SetRemoveMenuItem.DropDownItems(_counter).Click, AddressOf LoadClickedPlaylist
                 _counter += 1
             Next
         Catch ex As Exception
@@ -202,7 +202,7 @@ Partial Public Class frmgarvirio
     Private Sub OnListMenuOpening(ByVal sender As Object, ByVal e As System.EventArgs)
 
     End Sub
-    Public Sub mylist_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Public Sub LoadClickedPlaylist(ByVal sender As Object, ByVal e As System.EventArgs)
         Try
             Dim selectedlists As String = sender.ToString
             loadplaylists(selectedlists)
@@ -227,7 +227,7 @@ Partial Public Class frmgarvirio
             For Each _playlists In playlists
                 SetAboutMenuItem.DropDownItems.Add(_playlists)
 
-                AddHandler SetAboutMenuItem.DropDownItems(_counter).Click, AddressOf mylistAdd_Click
+                AddHandler SetAboutMenuItem.DropDownItems(_counter).Click, AddressOf AddSelectedToPlaylist
 
                 _counter += 1
             Next
@@ -235,8 +235,8 @@ Partial Public Class frmgarvirio
             writelog(ex.Message.ToString, "mnuadd_opening()")
         End Try
     End Sub
-    Public Sub mylistAdd_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        Dim arlist As New ArrayList
+    Public Sub AddSelectedToPlaylist(ByVal sender As Object, ByVal e As System.EventArgs)
+        Dim selectedFiles As New ArrayList
         Dim list As Integer
         Dim _songname As String = String.Empty
         Dim _songpath As String = String.Empty
@@ -249,19 +249,19 @@ Partial Public Class frmgarvirio
                 For list = 0 To SetMusicList.SelectedItems.Count - 1
                     _songname = SetMusicList.SelectedItems(list).Text
                     _songpath = SetMusicList.SelectedItems(list).SubItems(3).Text
-                    arlist.Add(_songpath & "\" & _songname)
+                    selectedFiles.Add(_songpath & "\" & _songname)
                 Next
             End If
 
             ' Called even when nothing is selected, in which case savelists gets an empty list.
-            savelists(_playlist, arlist)
+            savelists(_playlist, selectedFiles)
 
         Catch ex As Exception
             writelog(ex.Message.ToString, "mnuadd_done_click()")
         End Try
     End Sub
 
-    Private Sub ShowOptionsDialog(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItemU.Click, MenuItemThirteen.Click
+    Private Sub ShowInfoDialog(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItemU.Click, MenuItemThirteen.Click
         Try
             frminfo.ShowDialog()
 
@@ -293,7 +293,7 @@ Partial Public Class frmgarvirio
         End Try
     End Sub
     'this is for play next
-    Private Sub ClearSelectedItems(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripButtonTwenty.Click
+    Private Sub MoveSelectedToPlayNext(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripButtonTwenty.Click
         Dim strAudio As New ArrayList
         Dim intMusic As Integer
         Dim strMusicName As String = String.Empty
@@ -319,9 +319,9 @@ Partial Public Class frmgarvirio
     Private Sub OnPlayStateChanged(ByVal sender As Object, ByVal e As AxWMPLib._WMPOCXEvents_PlayStateChangeEvent) Handles AxWindowsMediaPlayer1.PlayStateChange
         ' This Select reads the control's current playState, while the title text below uses
         ' e.newState from the event.
-        Dim _memory As Integer = AxWindowsMediaPlayer1.playState
+        Dim _currentState As Integer = AxWindowsMediaPlayer1.playState
         Try
-            Select Case _memory
+            Select Case _currentState
                 Case WMPLib.WMPPlayState.wmppsStopped, WMPLib.WMPPlayState.wmppsPaused, WMPLib.WMPPlayState.wmppsPlaying, WMPLib.WMPPlayState.wmppsScanForward, WMPLib.WMPPlayState.wmppsScanReverse
                     ' Details are refreshed and the progress timer started only when there is a
                     ' current item with a source URL.
@@ -333,7 +333,7 @@ Partial Public Class frmgarvirio
                         ' again and reshows the list.
                         If autohidemenu = 1 Then timermenu.Start()
                     End If
-                Case 9
+                Case WMPLib.WMPPlayState.wmppsTransitioning
                     SetProgressTimer.Stop()
                 Case WMPLib.WMPPlayState.wmppsMediaEnded
                     SetProgressTimer.Stop()
@@ -378,15 +378,13 @@ Partial Public Class frmgarvirio
     End Sub
 
 
-    Private Sub StopPlayback(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripButtonSix.Click, MenuItemZ.Click
+    Private Sub ClearPlaybackDetails(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripButtonSix.Click, MenuItemZ.Click
         cleardisplayDetails()
     End Sub
 
     Private Sub UpdateMenuState(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles mnumediaplayer.Opening
-        Dim _automenu As Integer = AxWindowsMediaPlayer1.playState
-
-        Select Case _automenu
-            Case 3
+        Select Case AxWindowsMediaPlayer1.playState
+            Case WMPLib.WMPPlayState.wmppsPlaying
                 fullScreenMenuItem.Enabled = True
             Case Else
                 fullScreenMenuItem.Enabled = False
@@ -394,7 +392,7 @@ Partial Public Class frmgarvirio
 
     End Sub
 
-    Private Sub OnContextMenuOpening(ByVal sender As Object, ByVal e As System.EventArgs) Handles AxWindowsMediaPlayer1.Enter
+    Private Sub OnPlayerEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles AxWindowsMediaPlayer1.Enter
 
     End Sub
 
@@ -471,11 +469,11 @@ Partial Public Class frmgarvirio
             If SetMusicList.Items.Count > 0 Then
                 _selection = MsgBox("Delete all playlist", MsgBoxStyle.YesNo)
                 Select Case _selection
-                    ' Only an answer of 6 falls through to clearing. Every other answer leaves the
+                    ' Only a Yes answer falls through to clearing. Every other answer leaves the
                     ' list untouched.
-                    Case 6
+                    Case MsgBoxResult.Yes
 
-                    Case 7
+                    Case MsgBoxResult.No
                         Exit Sub
                     Case Else
                         Exit Sub
@@ -585,13 +583,13 @@ Partial Public Class frmgarvirio
 
                     resultYesNo = MsgBox("Do you wish to delete " & selectedTreenode.Name & " from parent folder", MsgBoxStyle.YesNo)
                     Select Case resultYesNo
-                        Case 6
+                        Case MsgBoxResult.Yes
                             selectedTreenode.Remove()
                             SetNetworkTree.Refresh()
                             ' Saved right after Remove() so the stored tree matches what is shown.
                             savefileslists(SetNetworkTree)
 
-                        Case 7
+                        Case MsgBoxResult.No
                         Case Else
 
 

@@ -52,11 +52,11 @@ Partial Public Class frmgarvirio
         End Try
     End Sub
 
-    Private Sub ShowSettingsDialog2(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItemW.Click
+    Private Sub ShowSettingsFromTreeMenu(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItemW.Click
         frmsettings.ShowDialog()
     End Sub
 
-    Private Sub HideMainWindow(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles timermenu.Tick
+    Private Sub HideListContextMenu(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles timermenu.Tick
 
         ' Each tick hides the menu. The timer is not stopped here, so it keeps ticking until
         ' stopped elsewhere.
@@ -64,16 +64,16 @@ Partial Public Class frmgarvirio
 
     End Sub
 
-    Private Sub CheckMediaPlaybackState(ByVal sender As Object, ByVal e As System.EventArgs) Handles AxWindowsMediaPlayer1.Leave
+    Private Sub OnPlayerLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles AxWindowsMediaPlayer1.Leave
         If AppSettings.screennumber = 1 Then
 
         End If
     End Sub
 
-    Private Sub HandleIdleTick(ByVal sender As Object, ByVal e As System.EventArgs) Handles AxWindowsMediaPlayer1.Move
+    Private Sub OnPlayerMove(ByVal sender As Object, ByVal e As System.EventArgs) Handles AxWindowsMediaPlayer1.Move
     End Sub
 
-    Private Sub CheckMenuPlaybackState(ByVal sender As Object, ByVal e As System.EventArgs) Handles AxWindowsMediaPlayer1.LostFocus
+    Private Sub OnPlayerLostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles AxWindowsMediaPlayer1.LostFocus
         If AppSettings.screennumber = 1 Then
 
         End If
@@ -84,7 +84,7 @@ Partial Public Class frmgarvirio
         End If
     End Sub
 
-    Private Sub OnPlayerMouseActivity(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles SetMusicList.MouseMove
+    Private Sub OnMusicListMouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles SetMusicList.MouseMove
         If AppSettings.screennumber = 1 Then
             ' The hide timer restarts only on screen number 1.
             timermenu.Start()
@@ -209,18 +209,18 @@ Partial Public Class frmgarvirio
     Private Sub UpdateRipProgress(ByVal sender As Object, ByVal e As System.EventArgs) Handles PlaybackTimer.Tick
         Dim cdrom As WMPLib.IWMPCdrom
         Dim wmpsourcemedia As WMPLib.IWMPMedia
-        Dim wmpdestplaylist As WMPLib.IWMPPlaylist
+        Dim discPlaylist As WMPLib.IWMPPlaylist
         Dim cdromrip As WMPLib.IWMPCdromRip
         Dim cdromselectedtrack As String
-        Dim wmpdragndropdata As String
+        Dim rippingTrackIndex As String
         ' This lookup sits outside the Try, so an exception from an empty or unknown drive reaches
         ' the caller instead of the clipboard handler.
         cdrom = AxWindowsMediaPlayer1.cdromCollection.getByDriveSpecifier(cdRomComboBox.Text.Remove(cdRomComboBox.Text.Length - 1, 1))
         cdromrip = cdrom
         wmpsourcemedia = AxWindowsMediaPlayer1.currentMedia
-        wmpdestplaylist = AxWindowsMediaPlayer1.cdromCollection.getByDriveSpecifier(cdRomComboBox.Text.Remove(cdRomComboBox.Text.Length - 1, 1)).Playlist
+        discPlaylist = AxWindowsMediaPlayer1.cdromCollection.getByDriveSpecifier(cdRomComboBox.Text.Remove(cdRomComboBox.Text.Length - 1, 1)).Playlist
         cdromselectedtrack = String.Empty
-        wmpdragndropdata = String.Empty
+        rippingTrackIndex = String.Empty
         Try
             Select Case cdromrip.ripState
                 Case WMPLib.WMPRipState.wmprsRipping
@@ -229,10 +229,10 @@ Partial Public Class frmgarvirio
                     SeekBar.Value = cdromrip.ripProgress
                     cdRomComboBox.Enabled = False
                     MenuItemE.Text = cdromrip.ripProgress.ToString + ResourceStrings2.Data(1477239640)
-                    wmpdragndropdata = wmpdestplaylist.getItemInfo(ResourceStrings2.Data(1477239632))
-                    StatusLabelHl.Text = wmpdestplaylist.Item(wmpdragndropdata).name
-                    VolumeBar.Value = wmpdestplaylist.Item(wmpdragndropdata).getItemInfo(ResourceStrings2.Data(1477239675))
-                    LabelA.Text = wmpdestplaylist.Item(wmpdragndropdata).getItemInfo(ResourceStrings2.Data(1477239675)).ToString + ResourceStrings2.Data(1477239640)
+                    rippingTrackIndex = discPlaylist.getItemInfo(ResourceStrings2.Data(1477239632))
+                    StatusLabelHl.Text = discPlaylist.Item(rippingTrackIndex).name
+                    VolumeBar.Value = discPlaylist.Item(rippingTrackIndex).getItemInfo(ResourceStrings2.Data(1477239675))
+                    LabelA.Text = discPlaylist.Item(rippingTrackIndex).getItemInfo(ResourceStrings2.Data(1477239675)).ToString + ResourceStrings2.Data(1477239640)
                     If cdromrip.ripProgress = 100 Then
                         PlaybackTimer.Stop()
                         refreshripcontrols(True)
@@ -265,7 +265,7 @@ Partial Public Class frmgarvirio
 
     End Sub
 
-    Private Sub HandleTabIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SelectionComboBox.SelectedIndexChanged
+    Private Sub SelectRipFormat(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SelectionComboBox.SelectedIndexChanged
 
         ' Indexes 0 to 3 choose the rip target, and any other index, including -1, does nothing.
         Select Case SelectionComboBox.SelectedIndex
@@ -294,7 +294,7 @@ Partial Public Class frmgarvirio
             AppSettings.CopyTextToClipboard(ex.Message.ToString, ResourceStrings2.Data(1477221456))
         End Try
     End Sub
-    Private Sub EnablePlaybackMode(ByVal sender As Object, ByVal e As System.EventArgs) Handles RepeatRadio.CheckedChanged
+    Private Sub EnableOverwriteDestination(ByVal sender As Object, ByVal e As System.EventArgs) Handles RepeatRadio.CheckedChanged
         ' The sender's property is read by name and converted to Boolean. Enable sets 1, while
         ' Disable and Reset both set 0.
         If CallByName(sender, ResourceStrings2.Data(1477221497), CallType.Get) Then
@@ -302,13 +302,13 @@ Partial Public Class frmgarvirio
         End If
     End Sub
 
-    Private Sub DisablePlaybackMode(ByVal sender As Object, ByVal e As System.EventArgs) Handles OptionRadioA.CheckedChanged
+    Private Sub DisableOverwriteDestination(ByVal sender As Object, ByVal e As System.EventArgs) Handles OptionRadioA.CheckedChanged
         If CallByName(sender, ResourceStrings2.Data(1477221497), CallType.Get) Then
             AppSettings.coverwritedestinationfile = 0
         End If
     End Sub
 
-    Private Sub ResetPlaybackMode(ByVal sender As Object, ByVal e As System.EventArgs) Handles OptionRadioB.CheckedChanged
+    Private Sub ResetOverwriteDestination(ByVal sender As Object, ByVal e As System.EventArgs) Handles OptionRadioB.CheckedChanged
         If CallByName(sender, ResourceStrings2.Data(1477221497), CallType.Get) Then
             AppSettings.coverwritedestinationfile = 0
         End If
@@ -636,9 +636,9 @@ Partial Public Class frmgarvirio
         ' DoDragDrop does not return until the drag ends, so the lines below run only after the
         ' drop or cancel.
         Me.DoDragDrop(e.Item, DragDropEffects.Move)
-        Dim myvariabla As String
-        myvariabla = Nothing
-        myvariabla = myvariabla & CallByName(e.Item, ResourceStrings2.Data(1477241740), CallType.Get).ToString
+        Dim draggedItemValue As String
+        draggedItemValue = Nothing
+        draggedItemValue = draggedItemValue & CallByName(e.Item, ResourceStrings2.Data(1477241740), CallType.Get).ToString
     End Sub
 
     Private Sub OnTabControlSelected(ByVal sender As System.Object, ByVal e As System.Windows.Forms.TabControlEventArgs)
