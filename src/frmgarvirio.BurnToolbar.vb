@@ -195,7 +195,7 @@ Partial Public Class frmgarvirio
     Private Sub OnShowBurnSizeClicked(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles checkFileSizeButton.Click, MenuItemTwentySix.Click
         Dim arrlistnames As New ArrayList
         Dim selectedPath As String
-        Dim objleiistsize As System.IO.FileInfo
+        Dim entryFileInfo As System.IO.FileInfo
         Dim lngsizeoffiles As Long = 0
         Try
             ' The total is reset before the walk because getfileslist adds to it. The file
@@ -211,8 +211,8 @@ Partial Public Class frmgarvirio
                     getfileslist(selectedPath, False)
                 Else
                     If File.Exists(selectedPath) = True Then
-                        objleiistsize = My.Computer.FileSystem.GetFileInfo(selectedPath)
-                        g_Longstreeviewtottl = g_Longstreeviewtottl + objleiistsize.Length
+                        entryFileInfo = My.Computer.FileSystem.GetFileInfo(selectedPath)
+                        g_Longstreeviewtottl = g_Longstreeviewtottl + entryFileInfo.Length
                     End If
                 End If
                 ' A zero total, such as an empty folder or a path that no longer exists, shows
@@ -237,7 +237,7 @@ Partial Public Class frmgarvirio
     ''' </summary>
     Sub getfileslist(ByVal strdir As String, ByVal bextcheck As Boolean)
         Dim arrresultofextcheck, array As New ArrayList
-        Dim objleiistsize As System.IO.FileInfo
+        Dim entryFileInfo As System.IO.FileInfo
         Dim strdirectories As String()
         Dim strdirectory As String
         Dim fileEntries() As String
@@ -254,8 +254,8 @@ Partial Public Class frmgarvirio
                 Else
                     g_Strtreeviewstartstruct.Add(fileEntrie)
                 End If
-                objleiistsize = My.Computer.FileSystem.GetFileInfo(fileEntrie)
-                g_Longstreeviewtottl = g_Longstreeviewtottl + objleiistsize.Length
+                entryFileInfo = My.Computer.FileSystem.GetFileInfo(fileEntrie)
+                g_Longstreeviewtottl = g_Longstreeviewtottl + entryFileInfo.Length
             Next
             ' Recurse into subdirectories of this directory.
             strdirectories = Directory.GetDirectories(strdir)

@@ -49,14 +49,14 @@ Partial Public Class frmgarvirio
 
                 ' Explorer drops give full paths. Files are queued directly and folders are
                 ' expanded through getfileslist.
-                Dim _MP3Files() As String = CType(e.Data.GetData(DataFormats.FileDrop, False), String())
+                Dim _droppedPaths() As String = CType(e.Data.GetData(DataFormats.FileDrop, False), String())
                 Dim _i As Integer
-                For _i = 0 To _MP3Files.Length - 1
+                For _i = 0 To _droppedPaths.Length - 1
 
-                    If File.Exists(_MP3Files(_i)) Then
-                        OpensubFoldersloaded.Add(_MP3Files(_i))
-                    ElseIf Directory.Exists(_MP3Files(_i)) Then
-                        getfileslist(_MP3Files(_i), True)
+                    If File.Exists(_droppedPaths(_i)) Then
+                        OpensubFoldersloaded.Add(_droppedPaths(_i))
+                    ElseIf Directory.Exists(_droppedPaths(_i)) Then
+                        getfileslist(_droppedPaths(_i), True)
                     End If
 
                 Next

@@ -13,7 +13,7 @@ Partial Public Class frmgarvirio
     Inherits System.Windows.Forms.Form
 
     Private Sub HandleNodeLabelEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.NodeLabelEditEventArgs) Handles SetNetworkTree.AfterLabelEdit
-        Dim existingtrackslist As New ArrayList
+        Dim mediaCheck As New ArrayList
         Try
             If Not IsNothing(e.Label) Then
                 ' Label is Nothing when the edit ends without a new value, so the outer If skips
@@ -27,7 +27,7 @@ Partial Public Class frmgarvirio
                 e.Node.EndEdit(False)
 
                 e.Node.Text = e.Label
-                existingtrackslist = AppSettings.VerifyInputMediafile(e.Node.Text)
+                mediaCheck = AppSettings.VerifyInputMediafile(e.Node.Text)
                 ' Name follows the new label only in these cases: the old Name equals this
                 ' resource value, the label is an existing folder, or the label is an existing
                 ' accepted media file. Otherwise the old key stays.
@@ -38,7 +38,7 @@ Partial Public Class frmgarvirio
                     e.Node.Name = e.Label
                 End If
                 If File.Exists(e.Node.Text) Then
-                    If existingtrackslist(0) Then
+                    If mediaCheck(0) Then
                         e.Node.Name = e.Label
                     End If
                 End If
@@ -567,7 +567,7 @@ Partial Public Class frmgarvirio
     End Sub
 
     Private Sub DropFilesOntoTree(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles SetTreeSplitter.Panel1.DragDrop
-        Dim existingtrackslist As New ArrayList
+        Dim mediaCheck As New ArrayList
         Try
             ' The shared list is cleared first so entries from an earlier drop are not added
             ' again.
@@ -580,8 +580,8 @@ Partial Public Class frmgarvirio
                 If IO.Directory.Exists(filepath) Then
                     getfileslist(filepath, True)
                 ElseIf IO.File.Exists(filepath) Then
-                    existingtrackslist = VerifyInputMediafile(filepath)
-                    If existingtrackslist(0) Then
+                    mediaCheck = VerifyInputMediafile(filepath)
+                    If mediaCheck(0) Then
                         ListeDefichiers.Add(filepath)
                     End If
                 Else

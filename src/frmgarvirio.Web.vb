@@ -16,7 +16,7 @@ Partial Public Class frmgarvirio
     ''' </summary>
     Private Sub ExecuteBrowserCommand(ByVal command As Integer)
         Dim sep As ArrayList
-        Dim wscriptn() As Control
+        Dim webControls() As Control
         Dim ss As Integer
         Dim carruri As String = String.Empty
         Dim carrurl As String = String.Empty
@@ -26,21 +26,21 @@ Partial Public Class frmgarvirio
         Dim newwebvalue As Uri = Nothing
         Try
             If Not SetMainTabs.SelectedIndex = -1 Then
-                wscriptn = SetMainTabs.SelectedTab.Controls.Find("webcontrol", True)
-                If wscriptn.Length = 0 Then
-                    wscriptn = SetMainTabs.SelectedTab.Controls.Find("webcontrol", True)
+                webControls = SetMainTabs.SelectedTab.Controls.Find("webcontrol", True)
+                If webControls.Length = 0 Then
+                    webControls = SetMainTabs.SelectedTab.Controls.Find("webcontrol", True)
                 End If
-                If wscriptn.Length <= 0 Then
+                If webControls.Length <= 0 Then
                     ' Fallback for browsers whose name carries a numeric suffix: tabs from
                     ' OpenUrlInNewTab get "webcontrol" plus the tab's TabIndex.
-                    wscriptn = SetMainTabs.SelectedTab.Controls.Find("webcontrol" + SetMainTabs.SelectedTab.TabIndex.ToString, True)
+                    webControls = SetMainTabs.SelectedTab.Controls.Find("webcontrol" + SetMainTabs.SelectedTab.TabIndex.ToString, True)
                 End If
                 ' The command runs only when exactly one browser matched. With no match or several
                 ' matches it is silently ignored.
-                If wscriptn.Length = 1 Then
+                If webControls.Length = 1 Then
                     ss = SetMainTabs.SelectedIndex
                     carruri = SetMainTabs.TabPages(ss).Text
-                    carrweb = CType(wscriptn(0), WebBrowser)
+                    carrweb = CType(webControls(0), WebBrowser)
                     Select Case command
                         Case 0
                             If Uri.TryCreate(SearchTextBox.Text, UriKind.RelativeOrAbsolute, newwebvalue) Then
@@ -529,8 +529,8 @@ Partial Public Class frmgarvirio
     End Sub
     Private Sub OpenFilesClick(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripButtonOne.Click
         Dim fname As String = String.Empty
-        Dim mimetype As New ArrayList
-        Dim lmimetype As New ArrayList
+        Dim typeInfo As New ArrayList
+        Dim mediaFiles As New ArrayList
         Dim valid As Uri = Nothing
         Try
             With SetOpenFileDialog
@@ -542,25 +542,25 @@ Partial Public Class frmgarvirio
                         For Each fname In .FileNames
                             ' Element 0 of the result decides whether a file is kept. The branches
                             ' below test element 2 of the first kept file's own result.
-                            mimetype = AppSettings.filetypeinfo(fname)
-                            If CType(mimetype(0), Boolean) Then
-                                lmimetype.Add(fname)
+                            typeInfo = AppSettings.filetypeinfo(fname)
+                            If CType(typeInfo(0), Boolean) Then
+                                mediaFiles.Add(fname)
                             End If
                         Next
                         If AppSettings.isuriallow = 1 Then
-                            If lmimetype.Count > 1 Then
+                            If mediaFiles.Count > 1 Then
                                 ' And does not short-circuit, so element 2 is evaluated even
                                 ' when TryCreate fails.
-                                If Uri.TryCreate(CType(lmimetype(0), String), UriKind.RelativeOrAbsolute, valid) And AppSettings.filetypeinfo(lmimetype(0))(2) Then
+                                If Uri.TryCreate(CType(mediaFiles(0), String), UriKind.RelativeOrAbsolute, valid) And AppSettings.filetypeinfo(mediaFiles(0))(2) Then
                                     SetNetworkTree.Nodes.Add(valid.ToString, valid.ToString)
                                 Else
-                                    AppSettings.refresh_RecentIEFavourites(lmimetype)
+                                    AppSettings.refresh_RecentIEFavourites(mediaFiles)
                                 End If
-                            ElseIf lmimetype.Count = 1 Then
-                                If Uri.TryCreate(CType(lmimetype(0), String), UriKind.RelativeOrAbsolute, valid) And AppSettings.filetypeinfo(lmimetype(0))(2) Then
+                            ElseIf mediaFiles.Count = 1 Then
+                                If Uri.TryCreate(CType(mediaFiles(0), String), UriKind.RelativeOrAbsolute, valid) And AppSettings.filetypeinfo(mediaFiles(0))(2) Then
                                     WebBrowserPane.Navigate(valid)
                                 Else
-                                    Me.AxWindowsMediaPlayer1.URL = lmimetype(0)
+                                    Me.AxWindowsMediaPlayer1.URL = mediaFiles(0)
                                 End If
                             End If
                         End If
